@@ -1,0 +1,55 @@
+Partial Class Startform
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DsLorvinixDB1 As BelriLin.dsLorvinixDB
+    Friend WithEvents DataGridViewArtikel As System.Windows.Forms.DataGridView
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxKommission As System.Windows.Forms.TextBox
+    Friend WithEvents BackgroundWorkerSortimenteLaden As System.ComponentModel.BackgroundWorker
+    Friend WithEvents DataGridViewBestellpositionen As System.Windows.Forms.DataGridView
+    Friend WithEvents ToolStripDropDownButton1 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents SortimenteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripDropDownButton2 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents KostenstellenLieferadressenLadenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RadioButtonPaketdienst As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonTour As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBoxTeillieferung As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxAuftragsbemerkung As System.Windows.Forms.TextBox
+    Friend WithEvents ToolStrip2 As System.Windows.Forms.ToolStrip
+    Friend WithEvents BHT300ScannereinstellungenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TimerBHT300 As System.Windows.Forms.Timer
+    Friend WithEvents BackgroundWorkerArtikelPreisUndLieferfaehigkeit As System.ComponentModel.BackgroundWorker
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents ToolStripProgressBarPreisLiferzeit As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents ToolStripLabelPreisupdate As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents BELSAROZugangsdatenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LaberZugang As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripDropDownButton5 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents TextBoxLiefTel As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxLiefOrt As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxLiefPLZ As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxLiefStr As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxLiefName1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents LinkLabelLieferanschriftwaehlen As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxLiefName2 As System.Windows.Forms.TextBox
+    Friend WithEvents LabelKostenstelle As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents PrintDocumentListe As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintDialogListe As System.Windows.Forms.PrintDialog
+    Friend WithEvents PrintDocumentBarcodeliste As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintDialogBarcodeliste As System.Windows.Forms.PrintDialog
+    Friend WithEvents TextBoxKontaktName As System.Windows.Forms.TextBox
+    Friend WithEvents EinstellungenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSplitButton1 As System.Windows.Forms.ToolStripDropDownButton
+End Class
