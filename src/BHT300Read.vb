@@ -528,3 +528,7 @@ Public Class BHT300Read
     End Sub
 
 End Class
+
+Public Enum BaudRate As Integer
+    CBR_115200 = 115200
+End Enum

@@ -138,4 +138,8 @@ Namespace ws_belsaro24LogInCheck
             End Get
         End Property
     End Class
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub loginSuccessfulCompletedEventHandler(ByVal sender As Object, ByVal e As loginSuccessfulCompletedEventArgs)
+    
 End Namespace

@@ -137,4 +137,8 @@ Namespace ws_belsaro24_Assortment
             End Get
         End Property
     End Class
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub assortmentRequestXmlCompletedEventHandler(ByVal sender As Object, ByVal e As assortmentRequestXmlCompletedEventArgs)
+    
 End Namespace

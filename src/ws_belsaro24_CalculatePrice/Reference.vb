@@ -280,4 +280,16 @@ Namespace ws_belsaro24_CalculatePrice
             End Get
         End Property
     End Class
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getPriceInfoCompletedEventHandler(ByVal sender As Object, ByVal e As getPriceInfoCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getPriceXmlCompletedEventHandler(ByVal sender As Object, ByVal e As getPriceXmlCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getPriceCompletedEventHandler(ByVal sender As Object, ByVal e As getPriceCompletedEventArgs)
+    
 End Namespace

@@ -479,4 +479,20 @@ Namespace ws_belsaro24_order
             End Get
         End Property
     End Class
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub orderRequestXmlCompletedEventHandler(ByVal sender As Object, ByVal e As orderRequestXmlCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getDeliveryAddressCompletedEventHandler(ByVal sender As Object, ByVal e As getDeliveryAddressCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getArticleinfoCompletedEventHandler(ByVal sender As Object, ByVal e As getArticleinfoCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getAmountUnitDescriptionCompletedEventHandler(ByVal sender As Object, ByVal e As getAmountUnitDescriptionCompletedEventArgs)
+    
 End Namespace

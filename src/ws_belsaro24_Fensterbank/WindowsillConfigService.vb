@@ -253,4 +253,24 @@ Namespace ws_belsaro24_Fensterbank
         End Function
     End Class
     
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getConfigurationCompletedEventHandler(ByVal sender As Object, ByVal e As getConfigurationCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getTestCompletedEventHandler(ByVal sender As Object, ByVal e As getTestCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getConfigurationIdCompletedEventHandler(ByVal sender As Object, ByVal e As getConfigurationIdCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getWindowsillRequestCompletedEventHandler(ByVal sender As Object, ByVal e As getWindowsillRequestCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getTest2CompletedEventHandler(ByVal sender As Object, ByVal e As getTest2CompletedEventArgs)
+    
 End Namespace

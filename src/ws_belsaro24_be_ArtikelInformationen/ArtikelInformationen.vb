@@ -367,4 +367,36 @@ Namespace ws_belsaro24_be_ArtikelInformationen
         End Function
     End Class
 
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getArtikelInformationenBelgiumCompletedEventHandler(ByVal sender As Object, ByVal e As getArtikelInformationenBelgiumCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getArtikelInformationenBelgiumMitLieferantenartikelnummerCompletedEventHandler(ByVal sender As Object, ByVal e As getArtikelInformationenBelgiumMitLieferantenartikelnummerCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getArtikelInformationenBelgiumMitBELSARODeutschlandArtikelnummerCompletedEventHandler(ByVal sender As Object, ByVal e As getArtikelInformationenBelgiumMitBELSARODeutschlandArtikelnummerCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getArtikelInformationenSylevioCompletedEventHandler(ByVal sender As Object, ByVal e As getArtikelInformationenSylevioCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getArtikelInformationenSylevioMitLieferantenartikelnummerCompletedEventHandler(ByVal sender As Object, ByVal e As getArtikelInformationenSylevioMitLieferantenartikelnummerCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getArtikelInformationenSylevioPlusBELSARODeuschlandArtikelnummerCompletedEventHandler(ByVal sender As Object, ByVal e As getArtikelInformationenSylevioPlusBELSARODeuschlandArtikelnummerCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getArtikelInformationenSylevioMitLieferantenartikelnummerPlusBELSARODeuschlandArtikelnummerCompletedEventHandler(ByVal sender As Object, ByVal e As getArtikelInformationenSylevioMitLieferantenartikelnummerPlusBELSARODeuschlandArtikelnummerCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getArtikelInformationenSylevioMitBELSARODeutschlandArtikelnummerCompletedEventHandler(ByVal sender As Object, ByVal e As getArtikelInformationenSylevioMitBELSARODeutschlandArtikelnummerCompletedEventArgs)
+    
 End Namespace

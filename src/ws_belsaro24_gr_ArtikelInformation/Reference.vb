@@ -200,4 +200,12 @@ Namespace ws_belsaro24_gr_ArtikelInformation
         End Property
     End Class
     
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getArtikelInformationenGriechenlandCompletedEventHandler(ByVal sender As Object, ByVal e As getArtikelInformationenGriechenlandCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getArtikelInformationenGriechenlandArtikelnummerZweiCompletedEventHandler(ByVal sender As Object, ByVal e As getArtikelInformationenGriechenlandArtikelnummerZweiCompletedEventArgs)
+    
 End Namespace

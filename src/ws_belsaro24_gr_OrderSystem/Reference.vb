@@ -208,4 +208,12 @@ Namespace ws_belsaro24_gr_OrderSystem
         End Property
     End Class
     
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub addOrderVersion1CompletedEventHandler(ByVal sender As Object, ByVal e As addOrderVersion1CompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getCustomerIdCompletedEventHandler(ByVal sender As Object, ByVal e As getCustomerIdCompletedEventArgs)
+    
 End Namespace

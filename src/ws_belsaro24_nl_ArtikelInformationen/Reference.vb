@@ -140,4 +140,8 @@ Namespace ws_belsaro24_nl_ArtikelInformationen
         End Property
     End Class
     
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getArtikelInformationenNiederlandeCompletedEventHandler(ByVal sender As Object, ByVal e As getArtikelInformationenNiederlandeCompletedEventArgs)
+    
 End Namespace

@@ -201,4 +201,12 @@ Namespace ws_belsaro_lorvinix_OrderTracking
             End Get
         End Property
     End Class
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub orderOverviewCompletedEventHandler(ByVal sender As Object, ByVal e As orderOverviewCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub ordertrackingDetailsCompletedEventHandler(ByVal sender As Object, ByVal e As ordertrackingDetailsCompletedEventArgs)
+    
 End Namespace

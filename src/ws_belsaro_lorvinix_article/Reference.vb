@@ -308,4 +308,20 @@ Namespace ws_belsaro_lorvinix_article
             End Get
         End Property
     End Class
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getArticleinfoCompletedEventHandler(ByVal sender As Object, ByVal e As getArticleinfoCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getCustomerArticleStockInfoCompletedEventHandler(ByVal sender As Object, ByVal e As getCustomerArticleStockInfoCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getArticleImageURICompletedEventHandler(ByVal sender As Object, ByVal e As getArticleImageURICompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getAmountUnitDescriptionCompletedEventHandler(ByVal sender As Object, ByVal e As getAmountUnitDescriptionCompletedEventArgs)
+    
 End Namespace

@@ -503,4 +503,32 @@ Namespace ws_belsaro_lorvinix_com_user
             End Get
         End Property
     End Class
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub loginCheckCompletedEventHandler(ByVal sender As Object, ByVal e As loginCheckCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub loginCheckInternalCompletedEventHandler(ByVal sender As Object, ByVal e As loginCheckInternalCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub updateLastAgentLoginCompletedEventHandler(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub updateUserCompletedEventHandler(ByVal sender As Object, ByVal e As updateUserCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getCustomerAssignmentCompletedEventHandler(ByVal sender As Object, ByVal e As getCustomerAssignmentCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getCustomerDataCompletedEventHandler(ByVal sender As Object, ByVal e As getCustomerDataCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getCustomerContactPersonCompletedEventHandler(ByVal sender As Object, ByVal e As getCustomerContactPersonCompletedEventArgs)
+    
 End Namespace

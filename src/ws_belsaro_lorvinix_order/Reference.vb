@@ -255,4 +255,16 @@ Namespace ws_belsaro_lorvinix_order
             End Get
         End Property
     End Class
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getCustomerArticleInfoCompletedEventHandler(ByVal sender As Object, ByVal e As getCustomerArticleInfoCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getCustomerDesiredDateCompletedEventHandler(ByVal sender As Object, ByVal e As getCustomerDesiredDateCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub transferOrderCompletedEventHandler(ByVal sender As Object, ByVal e As transferOrderCompletedEventArgs)
+    
 End Namespace

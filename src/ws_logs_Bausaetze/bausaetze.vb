@@ -479,4 +479,52 @@ Namespace ws_logs_Bausaetze
         End Function
     End Class
     
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub GetAllPublicURLBausaetzeCompletedEventHandler(ByVal sender As Object, ByVal e As GetAllPublicURLBausaetzeCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub GetAllPrivateURLBausaetzeCompletedEventHandler(ByVal sender As Object, ByVal e As GetAllPrivateURLBausaetzeCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub GetPrivateCustomerBausaetzeCompletedEventHandler(ByVal sender As Object, ByVal e As GetPrivateCustomerBausaetzeCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub GetPublicCustomerBausaetzeCompletedEventHandler(ByVal sender As Object, ByVal e As GetPublicCustomerBausaetzeCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub SetPrivateCustomerBausaetzeCompletedEventHandler(ByVal sender As Object, ByVal e As SetPrivateCustomerBausaetzeCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub SetPublicCustomerBausaetzeCompletedEventHandler(ByVal sender As Object, ByVal e As SetPublicCustomerBausaetzeCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub GetAllPublicBausaetzeCompletedEventHandler(ByVal sender As Object, ByVal e As GetAllPublicBausaetzeCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub GetAllBausaetzePruefenCompletedEventHandler(ByVal sender As Object, ByVal e As GetAllBausaetzePruefenCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub GetAllBausaetzeVonAllenKundenCompletedEventHandler(ByVal sender As Object, ByVal e As GetAllBausaetzeVonAllenKundenCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub GetPublicBausatzLadenCompletedEventHandler(ByVal sender As Object, ByVal e As GetPublicBausatzLadenCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub GetPrivateBausatzLadenCompletedEventHandler(ByVal sender As Object, ByVal e As GetPrivateBausatzLadenCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub GetAllPublicURLBausaetzeInternationalCompletedEventHandler(ByVal sender As Object, ByVal e As GetAllPublicURLBausaetzeInternationalCompletedEventArgs)
+    
 End Namespace

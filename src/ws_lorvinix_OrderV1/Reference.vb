@@ -983,4 +983,11 @@ Namespace ws_lorvinix_OrderV1
         End Function
     End Class
     
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.33440"),  _
+     System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://order-transfer.example/public/order/")>  _
+    Public Class order
+    End Class
+    
 End Namespace

@@ -194,4 +194,12 @@ Namespace ws_lorvinix_belsaro_artikelAktion
             End Get
         End Property
     End Class
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getArtikelAktionCompletedEventHandler(ByVal sender As Object, ByVal e As getArtikelAktionCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getArtikelAktionThemenShopMontageCompletedEventHandler(ByVal sender As Object, ByVal e As getArtikelAktionThemenShopMontageCompletedEventArgs)
+    
 End Namespace

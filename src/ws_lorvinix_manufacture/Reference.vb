@@ -194,4 +194,12 @@ Namespace ws_lorvinix_manufacture
             End Get
         End Property
     End Class
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub GetPublicManufactureLadenCompletedEventHandler(ByVal sender As Object, ByVal e As GetPublicManufactureLadenCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub GetAllPublicManufactureCompletedEventHandler(ByVal sender As Object, ByVal e As GetAllPublicManufactureCompletedEventArgs)
+    
 End Namespace

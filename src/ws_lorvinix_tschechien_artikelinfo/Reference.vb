@@ -132,4 +132,8 @@ Namespace ws_lorvinix_tschechien_artikelinfo
             End Get
         End Property
     End Class
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub getArtikelInformationenTschechienCompletedEventHandler(ByVal sender As Object, ByVal e As getArtikelInformationenTschechienCompletedEventArgs)
+    
 End Namespace

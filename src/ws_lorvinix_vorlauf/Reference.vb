@@ -133,4 +133,8 @@ Namespace ws_lorvinix_vorlauf
         End Property
     End Class
     
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub VorlaufEmailVersendenCompletedEventHandler(ByVal sender As Object, ByVal e As VorlaufEmailVersendenCompletedEventArgs)
+    
 End Namespace
