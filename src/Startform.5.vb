@@ -49,7 +49,7 @@ Partial Public Class Startform
         If PreisLieferzeitAbfrageAktiv = False Then
             ' Flag "L" and order type "lager" are fixed here, as in 2012Zwei, so the caller cannot
             ' pass its own.
-            DsLorvinixDB1.Auftragspositionen.AddAuftragspositionenRow(BELSAROArtikelnummer, ProdArtNr, EAN, EigeneArtikelnummer, Bezeichnung, Menge, "", "", "", "", "", "", VPE, MngE, "", "", "", Min, Max, Richtmenge, Lagerort, "L", "lager", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", Artikelpositionstext)
+            DsLorvinixDB1.Auftragspositionen.AddAuftragspositionenRow(BELSAROArtikelnummer, ProdArtNr, EAN, EigeneArtikelnummer, Bezeichnung, Menge, "", "", "", "", "", "", VPE, MngE, "", "", "", Min, Max, Richtmenge, Lagerort, "L", "lager", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", Artikelpositionstext)
         Else
             MsgBox(languageModule.lang_messages_keineArtikelHinzufuegenDatenWerdenVerarbeitet)
         End If
@@ -60,7 +60,7 @@ Partial Public Class Startform
     Public Sub ArtikelPositionHinzufuegen2012Zwei(ByVal BELSAROArtikelnummer As String, ByVal Bezeichnung As String, ByVal Menge As Double, ByVal ProdArtNr As String, ByVal EAN As String, ByVal VPE As String, ByVal MngE As String, ByVal Min As String, ByVal Max As String, ByVal Richtmenge As String, ByVal Lagerort As String, ByVal EigeneArtikelnummer As String, ByVal Kategorie As String, ByVal Produktgruppe As String, ByVal Lieferantenartikelnummer2 As String, ByVal Artikelpositionstext As String)
 
         If PreisLieferzeitAbfrageAktiv = False Then
-            DsLorvinixDB1.Auftragspositionen.AddAuftragspositionenRow(BELSAROArtikelnummer, ProdArtNr, EAN, EigeneArtikelnummer, Bezeichnung, Menge, "", "", "", "", "", "", VPE, MngE, "", "", "", Min, Max, Richtmenge, Lagerort, "L", "lager", "", Lieferantenartikelnummer2, Kategorie, Produktgruppe, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", Artikelpositionstext)
+            DsLorvinixDB1.Auftragspositionen.AddAuftragspositionenRow(BELSAROArtikelnummer, ProdArtNr, EAN, EigeneArtikelnummer, Bezeichnung, Menge, "", "", "", "", "", "", VPE, MngE, "", "", "", Min, Max, Richtmenge, Lagerort, "L", "lager", "", Lieferantenartikelnummer2, Kategorie, Produktgruppe, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", Artikelpositionstext)
         Else
             MsgBox(languageModule.lang_messages_keineArtikelHinzufuegenDatenWerdenVerarbeitet)
         End If

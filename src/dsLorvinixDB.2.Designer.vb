@@ -4,6 +4,11 @@ Option Explicit On
 Partial Public Class dsLorvinixDB
     Inherits Global.System.Data.DataSet
     
+    '''<summary>
+    '''Represents the strongly named DataTable class.
+    '''</summary>
+    <Global.System.Serializable(),  _
+     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
     Partial Public Class ArtikelDataTable
         Inherits Global.System.Data.TypedTableBase(Of ArtikelRow)
         
@@ -46,6 +51,291 @@ Partial Public Class dsLorvinixDB
         Private columnProduktgruppe As Global.System.Data.DataColumn
         
         Private columnPosition As Global.System.Data.DataColumn
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New()
+            MyBase.New
+            Me.TableName = "Artikel"
+            Me.BeginInit
+            Me.InitClass
+            Me.EndInit
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New
+            Me.TableName = table.TableName
+            If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
+                Me.Locale = table.Locale
+            End If
+            If (table.Namespace <> table.DataSet.Namespace) Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+            Me.InitVars
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property IDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnID
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Eigene_ArtikelnummerColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnEigene_Artikelnummer
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property BELSARO_ArtikelnummerColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBELSARO_Artikelnummer
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Produzenten_ArtikelnummerColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnProduzenten_Artikelnummer
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property VerpackungseinheitColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVerpackungseinheit
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property MengeneinheitColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMengeneinheit
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property BezeichnungKurzColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBezeichnungKurz
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Bezeichnung_langColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBezeichnung_lang
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property BeschreibungColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBeschreibung
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ArtikelbildColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnArtikelbild
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property EANColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnEAN
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ArtikelkennzeichenColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnArtikelkennzeichen
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property LagerortColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLagerort
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property MinColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMin
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property MaxColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMax
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property RichtmengeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRichtmenge
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property LieferantenArtikelnummerColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLieferantenArtikelnummer
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property KategorieColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKategorie
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ProduktgruppeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnProduktgruppe
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property PositionColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPosition
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Browsable(false)>  _
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Default ReadOnly Property Item(ByVal index As Integer) As ArtikelRow
+            Get
+                Return CType(Me.Rows(index),ArtikelRow)
+            End Get
+        End Property
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event ArtikelRowChanging As ArtikelRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event ArtikelRowChanged As ArtikelRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event ArtikelRowDeleting As ArtikelRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event ArtikelRowDeleted As ArtikelRowChangeEventHandler
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overloads Sub AddArtikelRow(ByVal row As ArtikelRow)
+            Me.Rows.Add(row)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overloads Function AddArtikelRow(ByVal Eigene_Artikelnummer As String, ByVal BELSARO_Artikelnummer As String, ByVal Produzenten_Artikelnummer As String, ByVal Verpackungseinheit As Double, ByVal Mengeneinheit As String, ByVal BezeichnungKurz As String, ByVal Bezeichnung_lang As String, ByVal Beschreibung As String, ByVal Artikelbild As Byte(), ByVal EAN As String, ByVal Artikelkennzeichen As String, ByVal Lagerort As String, ByVal Min As String, ByVal Max As String, ByVal Richtmenge As String, ByVal LieferantenArtikelnummer As String, ByVal Kategorie As String, ByVal Produktgruppe As String, ByVal Position As String) As ArtikelRow
+            Dim rowArtikelRow As ArtikelRow = CType(Me.NewRow,ArtikelRow)
+            Dim columnValuesArray() As Object = New Object() {Nothing, Eigene_Artikelnummer, BELSARO_Artikelnummer, Produzenten_Artikelnummer, Verpackungseinheit, Mengeneinheit, BezeichnungKurz, Bezeichnung_lang, Beschreibung, Artikelbild, EAN, Artikelkennzeichen, Lagerort, Min, Max, Richtmenge, LieferantenArtikelnummer, Kategorie, Produktgruppe, Position}
+            rowArtikelRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowArtikelRow)
+            Return rowArtikelRow
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function FindByID(ByVal ID As Long) As ArtikelRow
+            Return CType(Me.Rows.Find(New Object() {ID}),ArtikelRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As ArtikelDataTable = CType(MyBase.Clone,ArtikelDataTable)
+            cln.InitVars
+            Return cln
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New ArtikelDataTable()
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub InitVars()
+            Me.columnID = MyBase.Columns("ID")
+            Me.columnEigene_Artikelnummer = MyBase.Columns("Eigene Artikelnummer")
+            Me.columnBELSARO_Artikelnummer = MyBase.Columns("BELSARO Artikelnummer")
+            Me.columnProduzenten_Artikelnummer = MyBase.Columns("Produzenten Artikelnummer")
+            Me.columnVerpackungseinheit = MyBase.Columns("Verpackungseinheit")
+            Me.columnMengeneinheit = MyBase.Columns("Mengeneinheit")
+            Me.columnBezeichnungKurz = MyBase.Columns("BezeichnungKurz")
+            Me.columnBezeichnung_lang = MyBase.Columns("Bezeichnung lang")
+            Me.columnBeschreibung = MyBase.Columns("Beschreibung")
+            Me.columnArtikelbild = MyBase.Columns("Artikelbild")
+            Me.columnEAN = MyBase.Columns("EAN")
+            Me.columnArtikelkennzeichen = MyBase.Columns("Artikelkennzeichen")
+            Me.columnLagerort = MyBase.Columns("Lagerort")
+            Me.columnMin = MyBase.Columns("Min")
+            Me.columnMax = MyBase.Columns("Max")
+            Me.columnRichtmenge = MyBase.Columns("Richtmenge")
+            Me.columnLieferantenArtikelnummer = MyBase.Columns("LieferantenArtikelnummer")
+            Me.columnKategorie = MyBase.Columns("Kategorie")
+            Me.columnProduktgruppe = MyBase.Columns("Produktgruppe")
+            Me.columnPosition = MyBase.Columns("Position")
+        End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
