@@ -75,6 +75,8 @@ Public Class BHT300Read
 
     Private str() As String
 
+    Private zeichenEmpfangen As SerialDataReceivedEventArgs = Activator.CreateInstance(GetType(SerialDataReceivedEventArgs), Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, New Object() {SerialData.Chars}, Nothing)
+
     ''' <summary>
     ''' myComPort stays Nothing if the constructor found no serial ports. Both timers stop only once
     ''' the port is really closed.
@@ -163,8 +165,6 @@ Public Class BHT300Read
                 .Parity = Parity.None
                 .Encoding = System.Text.Encoding.GetEncoding(862)
 
-                .ReceivedBytesThreshold = 1
-
                 ' Opens the port and starts both timers. Buffers are discarded afterwards, so
                 ' bytes received before the transfer are dropped.
                 ComPortVerbindungherstellen()
@@ -201,8 +201,6 @@ Public Class BHT300Read
                 .Parity = Parity.None
                 .Encoding = System.Text.Encoding.GetEncoding(862)
                 .PortName = ComPort
-
-                .ReceivedBytesThreshold = 1
 
                 .Open()
 
@@ -515,7 +513,11 @@ Public Class BHT300Read
 
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
-        myComPort.ReceivedBytesThreshold = 1
+        ' Mono raises no DataReceived and has no ReceivedBytesThreshold (whose setter raised the
+        ' event here), so each tick hands the waiting characters to the handler itself.
+        Do While myComPort.BytesToRead > 0
+            myComPort_DataReceived(myComPort, zeichenEmpfangen)
+        Loop
 
     End Sub
 
