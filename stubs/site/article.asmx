@@ -1,1 +1,2 @@
+<%-- Stand-in (kein Teil des Programms) für ws_belsaro_lorvinix_article.ArticleService (Kundenartikeldaten) --%>
 <%@ WebService Class="StubServices.ArticleService" %>
