@@ -1,7 +1,7 @@
 ' Stand-in host (kein Teil des Programms): nimmt auf http://127.0.0.1:PORT/ Anfragen mit einem
 ' HttpListener an und reicht sie an ASP.NET (HttpRuntime) weiter, das die .asmx-Dienste des
-' Site-Ordners ausführt. Statische Dateien (Artikelbilder, Fertigungsdateien) kommen direkt aus
-' dem Ordner www der Stand-in-Daten. Aufruf: mono StubHost.exe [PORT] [SITEORDNER]
+' Site-Ordners ausführt. Statische Dateien (Fertigungsdateien) kommen direkt aus dem Ordner www
+' der Stand-in-Daten; Artikel- und Fertigungsbilder sind leere Platzhalterbilder. Aufruf: mono StubHost.exe [PORT] [SITEORDNER]
 ' Sobald der Listener läuft, steht auf der Konsole die Zeile "ready".
 Imports System.Net
 Imports System.Threading
@@ -61,7 +61,7 @@ Module Programm
             Dim antwort As HttpListenerResponse = kontext.Response
             Dim pfad As String = Uri.UnescapeDataString(anfrage.Url.AbsolutePath)
 
-            If anfrage.HttpMethod = "GET" AndAlso StatischeDateiSenden(pfad, antwort) Then
+            If anfrage.HttpMethod = "GET" AndAlso (StatischeDateiSenden(pfad, antwort) OrElse PlatzhalterbildSenden(pfad, antwort)) Then
                 Return
             End If
 
@@ -125,6 +125,31 @@ Module Programm
             Case Else
                 antwort.ContentType = "application/octet-stream"
         End Select
+        antwort.ContentLength64 = inhalt.Length
+        antwort.OutputStream.Write(inhalt, 0, inhalt.Length)
+        antwort.OutputStream.Close()
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Die Bilder gibt es hier nicht: für jeden Artikel der Daten (PIC/THU + Artikelnummer) und die
+    ''' Fertigungsbilder (FERT/) kommt ein leeres weißes JPEG als Platzhalter.
+    ''' </summary>
+    Private Function PlatzhalterbildSenden(ByVal pfad As String, ByVal antwort As HttpListenerResponse) As Boolean
+        Dim treffer = Text.RegularExpressions.Regex.Match(pfad, "^/vbhpictures/(?:(?:PIC|THU)/(?:PIC|THU)(\d+)|FERT/[\w-]+)\.jpg$")
+        If Not treffer.Success Then Return False
+        If treffer.Groups(1).Success AndAlso Not XDocument.Load(Path.Combine(_www, "..", "artikel.xml")).Root.Elements("artikel").Any(Function(a) a.@nummer = treffer.Groups(1).Value) Then
+            Return False
+        End If
+        Dim inhalt() As Byte
+        Using bild As New Drawing.Bitmap(8, 8), ms As New MemoryStream
+            Using g As Drawing.Graphics = Drawing.Graphics.FromImage(bild)
+                g.Clear(Drawing.Color.White)
+            End Using
+            bild.Save(ms, Drawing.Imaging.ImageFormat.Jpeg)
+            inhalt = ms.ToArray()
+        End Using
+        antwort.ContentType = "image/jpeg"
         antwort.ContentLength64 = inhalt.Length
         antwort.OutputStream.Write(inhalt, 0, inhalt.Length)
         antwort.OutputStream.Close()
