@@ -170,7 +170,7 @@ Module ArtikelFunktionenAb2015
                         If Eingabeartikel.BELSAROArtikelnummer.Trim <> Ergebnisartikel.LieferbareBELSAROArtikelnummer.Trim Then
                             Eingabeartikel.BELSAROInformation = Eingabeartikel.BELSAROInformation & " ACHTUNG: Artikel: " & Eingabeartikel.BELSAROArtikelnummer & " wurde durch " & Ergebnisartikel.LieferbareBELSAROArtikelnummer & " ersetzt!"
                             Eingabeartikel.BELSAROArtikelnummer = Ergebnisartikel.LieferbareBELSAROArtikelnummer.Trim
-                            Eingabeartikel.Bezeichnung = Ergebnisartikel.Bezeichnung
+                            Eingabeartikel.Bezeichnung = Ergebnisartikel.Beschreibung
                         End If
                     End If
                 Next
