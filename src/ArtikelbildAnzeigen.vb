@@ -88,9 +88,11 @@ Public Class ArtikelbildAnzeigen
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim graphic As Graphics = e.Graphics
         ' From here on all coordinates and font sizes are millimetres.
-        graphic.PageUnit = GraphicsUnit.Millimeter
-        Dim font As Font = New Font("Arial", 10, FontStyle.Regular, GraphicsUnit.Millimeter)
-        Dim Font2 As Font = New Font("Arial", 4, FontStyle.Regular, GraphicsUnit.Millimeter)
+        ' Millimetres as world units, since Mono places text and pictures without PageUnit.
+        graphic.PageUnit = GraphicsUnit.Point
+        graphic.Transform = New Drawing2D.Matrix(72 / 25.4, 0, 0, 72 / 25.4, 0, 0)
+        Dim font As Font = New Font("Arial", 10, FontStyle.Regular, GraphicsUnit.World)
+        Dim Font2 As Font = New Font("Arial", 4, FontStyle.Regular, GraphicsUnit.World)
         ' LineLimit draws only whole lines inside the 35 mm box, so a long description is cut at
         ' the last full line.
         Dim Stringformat As New StringFormat(StringFormatFlags.LineLimit)
@@ -100,7 +102,7 @@ Public Class ArtikelbildAnzeigen
         Dim BarCode = New code128()
         Dim Bitmap As Bitmap = BarCode.getbarcode128(_Artikelnummer)
         ' The barcode is drawn at 165/17 mm and the plain number 8 mm lower, at y 25.
-        graphic.DrawImage(Bitmap, 165, 17)
+        graphic.DrawImage(Bitmap, 165, 17, Bitmap.Width * 25.4F / 96, Bitmap.Height * 25.4F / 96)
         graphic.DrawString(_Artikelnummer, Font2, Brushes.Black, 165, 25)
         graphic.DrawString(_Bezeichnung, font, Brushes.Black, RectangleF, Stringformat)
 
@@ -112,39 +114,39 @@ Public Class ArtikelbildAnzeigen
                 If Common.IsURLAvail(My.Settings.belsaro24rooturl & "/vbhpictures/PIC/PIC" & _Artikelnummer & ".jpg") = True Then
                     Dim ImagePic As Bitmap = Common.belsaro24artikelbilder(My.Settings.belsaro24rooturl & "/vbhpictures/PIC/PIC" & _Artikelnummer & ".jpg")
                     ' Drawn at y 55, 5 mm below the description box, which ends at 50.
-                    graphic.DrawImage(ImagePic, 15, 55)
+                    graphic.DrawImage(ImagePic, 15, 55, ImagePic.Width * 25.4F / 96, ImagePic.Height * 25.4F / 96)
                 End If
             Case "DeutschlandThemenShopMontage"
                 If Common.IsURLAvail(My.Settings.belsaro24rooturl & "/vbhpictures/PIC/PIC" & _Artikelnummer & ".jpg") = True Then
                     Dim ImagePic As Bitmap = Common.belsaro24artikelbilder(My.Settings.belsaro24rooturl & "/vbhpictures/PIC/PIC" & _Artikelnummer & ".jpg")
-                    graphic.DrawImage(ImagePic, 15, 55)
+                    graphic.DrawImage(ImagePic, 15, 55, ImagePic.Width * 25.4F / 96, ImagePic.Height * 25.4F / 96)
                 End If
             Case "DeutschlandIntern"
                 If Common.IsURLAvail(My.Settings.belsaro24rooturl & "/vbhpictures/PIC/PIC" & _Artikelnummer & ".jpg") = True Then
                     Dim ImagePic As Bitmap = Common.belsaro24artikelbilder(My.Settings.belsaro24rooturl & "/vbhpictures/PIC/PIC" & _Artikelnummer & ".jpg")
-                    graphic.DrawImage(ImagePic, 15, 55)
+                    graphic.DrawImage(ImagePic, 15, 55, ImagePic.Width * 25.4F / 96, ImagePic.Height * 25.4F / 96)
                 End If
             Case "BelgienSylevio"
                 If Common.IsURLAvail("http://images.example/public/pics/belgien/sylevio/" & _Artikelnummer & ".jpg") = True Then
                     Dim ImagePic As Bitmap = Common.belsaro24artikelbilder("http://images.example/public/pics/belgien/sylevio/" & _Artikelnummer & ".jpg")
-                    graphic.DrawImage(ImagePic, 15, 55)
+                    graphic.DrawImage(ImagePic, 15, 55, ImagePic.Width * 25.4F / 96, ImagePic.Height * 25.4F / 96)
                 End If
             Case "Belgien"
 
                 If Common.IsURLAvail("http://images.example/public/pics/belgien/beringen/" & _Artikelnummer & ".jpg") = True Then
                     Dim ImagePic As Bitmap = Common.belsaro24artikelbilder("http://images.example/public/pics/belgien/beringen/" & _Artikelnummer & ".jpg")
-                    graphic.DrawImage(ImagePic, 15, 55)
+                    graphic.DrawImage(ImagePic, 15, 55, ImagePic.Width * 25.4F / 96, ImagePic.Height * 25.4F / 96)
                 End If
 
             Case "Niederlande"
                 If Common.IsURLAvail("http://images.example/public/pics/niederlande/" & _Artikelnummer & ".jpg") = True Then
                     Dim ImagePic As Bitmap = Common.belsaro24artikelbilder("http://images.example/public/pics/niederlande/" & _Artikelnummer & ".jpg")
-                    graphic.DrawImage(ImagePic, 15, 55)
+                    graphic.DrawImage(ImagePic, 15, 55, ImagePic.Width * 25.4F / 96, ImagePic.Height * 25.4F / 96)
                 End If
             Case "Italien"
                 If Common.IsURLAvail("http://images.example/public/pics/italien/" & Replace(Replace(_Artikelnummer, ".", ""), "/", "") & ".jpg") = True Then
                     Dim ImagePic As Bitmap = Common.belsaro24artikelbilder("http://images.example/public/pics/italien/" & Replace(Replace(_Artikelnummer, ".", ""), "/", "") & ".jpg")
-                    graphic.DrawImage(ImagePic, 15, 55)
+                    graphic.DrawImage(ImagePic, 15, 55, ImagePic.Width * 25.4F / 96, ImagePic.Height * 25.4F / 96)
                 End If
         End Select
 

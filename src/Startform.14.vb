@@ -259,15 +259,17 @@ Partial Public Class Startform
         Dim bV As Integer = 11
         Dim span As Integer = 10
         Dim g As Drawing.Graphics = e.Graphics
-        g.PageUnit = GraphicsUnit.Millimeter
-        ' Font sizes are given in millimetres, so the text height does not depend on the page
-        ' unit.
-        Dim ItemCodeFont2 As Font = New Font("Arial", 7, FontStyle.Regular, GraphicsUnit.Millimeter)
-        Dim ItemDescFont As Font = New Font("Arial", 5, FontStyle.Regular, GraphicsUnit.Millimeter)
-        Dim ItemDescFontSmall As Font = New Font("Arial", 4, FontStyle.Regular, GraphicsUnit.Millimeter)
-        Dim printFontSmall As Font = New Font("Arial", 3, FontStyle.Regular, GraphicsUnit.Millimeter)
+        ' Millimetres as world units, since Mono places text and pictures without PageUnit.
+        g.PageUnit = GraphicsUnit.Point
+        g.Transform = New Drawing2D.Matrix(72 / 25.4, 0, 0, 72 / 25.4, 0, 0)
+        ' Font sizes are given in millimetres (world units), so the text height does not depend on
+        ' the page unit.
+        Dim ItemCodeFont2 As Font = New Font("Arial", 7, FontStyle.Regular, GraphicsUnit.World)
+        Dim ItemDescFont As Font = New Font("Arial", 5, FontStyle.Regular, GraphicsUnit.World)
+        Dim ItemDescFontSmall As Font = New Font("Arial", 4, FontStyle.Regular, GraphicsUnit.World)
+        Dim printFontSmall As Font = New Font("Arial", 3, FontStyle.Regular, GraphicsUnit.World)
         Dim StringDisplayFormat As StringFormat = New StringFormat(StringFormatFlags.LineLimit)
-        ' Pen widths are in page units, so 0.5 and 0.2 mean millimetres.
+        ' Pen widths are in world units, so 0.5 and 0.2 mean millimetres.
         Dim linePen As Pen = New Pen(Color.Black, 0.5)
         Dim dottedLinePen As Pen = New Pen(Color.Gray, 0.2)
         Dim x, y As Integer
@@ -293,9 +295,9 @@ Partial Public Class Startform
                     End Select
 
 
-                    ' The page unit is millimetres, so every coordinate here is in mm. The left
+                    ' The world unit is millimetres, so every coordinate here is in mm. The left
                     ' label starts at x = 10 (span). The right label starts at x = 115.
-                    g.DrawImage(image, 0 + span, (25) * y + 1 + bV)
+                    g.DrawImage(image, 0 + span, (25) * y + 1 + bV, image.Width * 25.4F / 96, image.Height * 25.4F / 96)
                     Dim drawRect1 = New RectangleF(0 + span, (25) * y + 14 + bV, 100 - span, 9)
                     g.DrawString((DsLorvinixDB1.Auftragspositionen(DruckerStandardEtikettPositionszaehler).Bezeichnungkurz), ItemDescFontSmall, Brushes.Black, drawRect1)
 
@@ -333,7 +335,7 @@ Partial Public Class Startform
                     End Select
 
 
-                    g.DrawImage(image, 105 + span, (25) * y + 1 + bV)
+                    g.DrawImage(image, 105 + span, (25) * y + 1 + bV, image.Width * 25.4F / 96, image.Height * 25.4F / 96)
                     Dim drawRect1 = New RectangleF(105 + span, (25) * y + 15 + bV, 100 - span, 9)
                     g.DrawString((DsLorvinixDB1.Auftragspositionen(DruckerStandardEtikettPositionszaehler).Bezeichnungkurz), ItemDescFontSmall, Brushes.Black, drawRect1)
 

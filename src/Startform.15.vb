@@ -15,12 +15,14 @@ Partial Public Class Startform
         Dim gr As System.Drawing.Graphics = e.Graphics
         ' All coordinates and font sizes below are in millimetres. The two columns are 90 mm wide,
         ' at x = 10 and x = 105, and the rows are 50 mm apart, starting at y = 60.
-        gr.PageUnit = GraphicsUnit.Millimeter
+        ' Millimetres as world units, since Mono places text and pictures without PageUnit.
+        gr.PageUnit = GraphicsUnit.Point
+        gr.Transform = New Drawing2D.Matrix(72 / 25.4, 0, 0, 72 / 25.4, 0, 0)
 
-        Dim FonteinsD10 As New Font("Arial", 7, FontStyle.Regular, GraphicsUnit.Millimeter)
-        Dim FonteinsD7 As New Font("Arial", 5, FontStyle.Regular, GraphicsUnit.Millimeter)
-        Dim FonteinsD6 As New Font("Arial", 4, FontStyle.Regular, GraphicsUnit.Millimeter)
-        Dim FonteinsD5 As New Font("Arial", 3, FontStyle.Regular, GraphicsUnit.Millimeter)
+        Dim FonteinsD10 As New Font("Arial", 7, FontStyle.Regular, GraphicsUnit.World)
+        Dim FonteinsD7 As New Font("Arial", 5, FontStyle.Regular, GraphicsUnit.World)
+        Dim FonteinsD6 As New Font("Arial", 4, FontStyle.Regular, GraphicsUnit.World)
+        Dim FonteinsD5 As New Font("Arial", 3, FontStyle.Regular, GraphicsUnit.World)
         Dim Fontformat As New StringFormat(StringFormatFlags.LineLimit)
         Dim Stift As New Pen(Color.Black, 0.5)
         Dim rechteck As RectangleF
@@ -47,7 +49,7 @@ Partial Public Class Startform
             ' Lorvinix up to 180 by 140 pixels are drawn at their own size. Larger ones are scaled to
             ' fit.
             If imageFirmenlogo.Width <= 180 And imageFirmenlogo.Height <= 140 Then
-                gr.DrawImage(imageFirmenlogo, 150, 10)
+                gr.DrawImage(imageFirmenlogo, 150, 10, imageFirmenlogo.Width * 25.4F / 96, imageFirmenlogo.Height * 25.4F / 96)
             ElseIf imageFirmenlogo.Width >= imageFirmenlogo.Height + 40 Then
                 heightFirmenlogo = (imageFirmenlogo.Height / imageFirmenlogo.Width) * 50
                 gr.DrawImage(imageFirmenlogo, 150, 10, 50, heightFirmenlogo)
@@ -124,7 +126,7 @@ Partial Public Class Startform
                 'Barcode
                 Dim neuerBarcode As New code128
                 Dim Barcode As Bitmap = neuerBarcode.getbarcode128(DruckerKatalogArtikelliste(DruckerKatalogPositionszaehler).BELSAROArtikelnummer)
-                gr.DrawImage(Barcode, 15, (50 * j) + 97)
+                gr.DrawImage(Barcode, 15, (50 * j) + 97, Barcode.Width * 25.4F / 96, Barcode.Height * 25.4F / 96)
             End If
             ' The counter advances for every slot, drawn or not, so each page uses exactly eight
             ' positions: four rows of two columns.
@@ -189,7 +191,7 @@ Partial Public Class Startform
                 'Barcode
                 Dim neuerBarcode As New code128
                 Dim Barcode As Bitmap = neuerBarcode.getbarcode128(DruckerKatalogArtikelliste(DruckerKatalogPositionszaehler).BELSAROArtikelnummer)
-                gr.DrawImage(Barcode, 110, (50 * j) + 97)
+                gr.DrawImage(Barcode, 110, (50 * j) + 97, Barcode.Width * 25.4F / 96, Barcode.Height * 25.4F / 96)
             End If
             DruckerKatalogPositionszaehler += 1
         Next

@@ -9,16 +9,18 @@ Partial Public Class Startform
     ''' <param name="sender">Standartparameter beim Druck</param>
     ''' <param name="e">Standartparameter beim Druck</param>
     Private Sub PrintDocumentEtikettMitPreis_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocumentEtikettMitPreis.PrintPage
-        ' Page unit is millimetres. Row a starts at 25 * a + 11 mm from the top, so the last row
+        ' World unit is millimetres. Row a starts at 25 * a + 11 mm from the top, so the last row
         ' (a = 10) starts at 261 mm. The left margin is 10 mm.
         Dim UraufabstandUP As Integer = 11
         Dim LinksRechtsabstand As Integer = 10
         Dim Zeichner As Graphics = e.Graphics
-        Zeichner.PageUnit = GraphicsUnit.Millimeter
-        Dim schriftartArtikelnummerBarcode = New Font("Arial", 7, FontStyle.Regular, GraphicsUnit.Millimeter)
-        Dim schriftartArtikelbezeichnung = New Font("Arial", 5, FontStyle.Regular, GraphicsUnit.Millimeter)
-        Dim schriftartArtikelbezeichnungkurz = New Font("Arial", 4, FontStyle.Regular, GraphicsUnit.Millimeter)
-        Dim schriftartMingeneffect = New Font("Arial", 3, FontStyle.Regular, GraphicsUnit.Millimeter)
+        ' Millimetres as world units, since Mono places text and pictures without PageUnit.
+        Zeichner.PageUnit = GraphicsUnit.Point
+        Zeichner.Transform = New Drawing2D.Matrix(72 / 25.4, 0, 0, 72 / 25.4, 0, 0)
+        Dim schriftartArtikelnummerBarcode = New Font("Arial", 7, FontStyle.Regular, GraphicsUnit.World)
+        Dim schriftartArtikelbezeichnung = New Font("Arial", 5, FontStyle.Regular, GraphicsUnit.World)
+        Dim schriftartArtikelbezeichnungkurz = New Font("Arial", 4, FontStyle.Regular, GraphicsUnit.World)
+        Dim schriftartMingeneffect = New Font("Arial", 3, FontStyle.Regular, GraphicsUnit.World)
         Dim Arial3Zentrum As New StringFormat(StringFormatFlags.LineLimit)
         Dim linieifab As New Pen(Color.Black, 0.5F)
         Dim lininealt As New Pen(Color.Gray, 0.2F)
@@ -53,7 +55,7 @@ Partial Public Class Startform
                         Case Else
                             Barcode = Barcodeerstellungsvariable.getbarcode128(DsLorvinixDB1.Auftragspositionen.Item(DruckerStandardEtikettPositionszaehler).BELSAROArtikelnummer)
                     End Select
-                    Zeichner.DrawImage(Barcode, 0 + LinksRechtsabstand, 25 * a + 1 + UraufabstandUP)
+                    Zeichner.DrawImage(Barcode, 0 + LinksRechtsabstand, 25 * a + 1 + UraufabstandUP, Barcode.Width * 25.4F / 96, Barcode.Height * 25.4F / 96)
                     Dim anreissrechteckBarcodeArtikelbezeichnungkurz = New RectangleF(0 + LinksRechtsabstand, 25 * a + 14 + UraufabstandUP, 100 - LinksRechtsabstand, 9) ' x,y,breite,hoehe
                     Zeichner.DrawString(DsLorvinixDB1.Auftragspositionen.Item(DruckerStandardEtikettPositionszaehler).Bezeichnungkurz, schriftartArtikelbezeichnungkurz, Brushes.Black, anreissrechteckBarcodeArtikelbezeichnungkurz)
                     Dim anreissrechteckBarcodeArtikelnummer = New RectangleF(0 + LinksRechtsabstand, 25 * a + 8 + UraufabstandUP, 100 - LinksRechtsabstand, 8) ' x,y,breite,hoehe
@@ -78,7 +80,7 @@ Partial Public Class Startform
                         Case Else
                             Barcode2 = Barcodeerstellungsvariable2.getbarcode128(DsLorvinixDB1.Auftragspositionen.Item(DruckerStandardEtikettPositionszaehler).BELSAROArtikelnummer)
                     End Select
-                    Zeichner.DrawImage(Barcode2, 105 + LinksRechtsabstand, 25 * a + 1 + UraufabstandUP)
+                    Zeichner.DrawImage(Barcode2, 105 + LinksRechtsabstand, 25 * a + 1 + UraufabstandUP, Barcode2.Width * 25.4F / 96, Barcode2.Height * 25.4F / 96)
                     Dim anreissrechteckBarcodeArtikelbezeichnungkurz2 = New RectangleF(105 + LinksRechtsabstand, 25 * a + 15 + UraufabstandUP, 100 - LinksRechtsabstand, 9) ' x,y,breite,hoehe
                     Zeichner.DrawString(DsLorvinixDB1.Auftragspositionen.Item(DruckerStandardEtikettPositionszaehler).Bezeichnungkurz, schriftartArtikelbezeichnungkurz, Brushes.Black, anreissrechteckBarcodeArtikelbezeichnungkurz2)
                     Dim anreissrechteckBarcodeArtikelnummer2 = New RectangleF(105 + LinksRechtsabstand, 25 * a + 8 + UraufabstandUP, 100 - LinksRechtsabstand, 9) ' x,y,breite,hoehe
@@ -149,11 +151,13 @@ Partial Public Class Startform
         Dim UraufabstandUP As Integer = 11
         Dim LinksRechtsabstand As Integer = 10
         Dim Zeichner As Graphics = e.Graphics
-        Zeichner.PageUnit = GraphicsUnit.Millimeter
-        Dim Schriftartueberschrift = New Font("Arial", 7, FontStyle.Regular, GraphicsUnit.Millimeter)
-        Dim Schriftartmittel = New Font("Arial", 5, FontStyle.Regular, GraphicsUnit.Millimeter)
-        Dim schriftartKleinVBHQUBE = New Font("Arial", 4, FontStyle.Regular, GraphicsUnit.Millimeter)
-        Dim schriftartMingeneffect = New Font("Arial", 3, FontStyle.Regular, GraphicsUnit.Millimeter)
+        ' Millimetres as world units, since Mono places text and pictures without PageUnit.
+        Zeichner.PageUnit = GraphicsUnit.Point
+        Zeichner.Transform = New Drawing2D.Matrix(72 / 25.4, 0, 0, 72 / 25.4, 0, 0)
+        Dim Schriftartueberschrift = New Font("Arial", 7, FontStyle.Regular, GraphicsUnit.World)
+        Dim Schriftartmittel = New Font("Arial", 5, FontStyle.Regular, GraphicsUnit.World)
+        Dim schriftartKleinVBHQUBE = New Font("Arial", 4, FontStyle.Regular, GraphicsUnit.World)
+        Dim schriftartMingeneffect = New Font("Arial", 3, FontStyle.Regular, GraphicsUnit.World)
         Dim Arial3Zentrum As New StringFormat(StringFormatFlags.LineLimit)
         Dim linieifab As New Pen(Color.Black, 0.5F)
         Dim lininealt As New Pen(Color.Gray, 0.2F)
@@ -176,7 +180,7 @@ Partial Public Class Startform
                         Case Else
                             Barcode = Barcodeerstellungsvariable.getbarcode128(DsLorvinixDB1.Auftragspositionen.Item(DruckerStandardEtikettPositionszaehler).BELSAROArtikelnummer)
                     End Select
-                    Zeichner.DrawImage(Barcode, 0 + LinksRechtsabstand, 35 * a + 1 + UraufabstandUP)
+                    Zeichner.DrawImage(Barcode, 0 + LinksRechtsabstand, 35 * a + 1 + UraufabstandUP, Barcode.Width * 25.4F / 96, Barcode.Height * 25.4F / 96)
 
 
                     Dim anreissrechteckBarcodeArtikelbezeichnungkurz = New RectangleF(0 + LinksRechtsabstand, 35 * a + 22 + UraufabstandUP, 100 - LinksRechtsabstand, 11) ' x,y,breite,hoehe
@@ -213,7 +217,7 @@ Partial Public Class Startform
                         Case Else
                             Barcode2 = Barcodeerstellungsvariable2.getbarcode128(DsLorvinixDB1.Auftragspositionen.Item(DruckerStandardEtikettPositionszaehler).BELSAROArtikelnummer)
                     End Select
-                    Zeichner.DrawImage(Barcode2, 105 + LinksRechtsabstand, 35 * a + 1 + UraufabstandUP)
+                    Zeichner.DrawImage(Barcode2, 105 + LinksRechtsabstand, 35 * a + 1 + UraufabstandUP, Barcode2.Width * 25.4F / 96, Barcode2.Height * 25.4F / 96)
                     Dim anreissrechteckBarcodeArtikelbezeichnungkurz2 = New RectangleF(105 + LinksRechtsabstand, 35 * a + 22 + UraufabstandUP, 100 - LinksRechtsabstand, 11) ' x,y,breite,hoehe
                     Zeichner.DrawString(DsLorvinixDB1.Auftragspositionen.Item(DruckerStandardEtikettPositionszaehler).Bezeichnungkurz, Schriftartmittel, Brushes.Black, anreissrechteckBarcodeArtikelbezeichnungkurz2)
                     Dim anreissrechteckBarcodeArtikelnummer2 = New RectangleF(105 + LinksRechtsabstand, 35 * a + 8 + UraufabstandUP, 100 - LinksRechtsabstand, 9) ' x,y,breite,hoehe

@@ -442,8 +442,9 @@ Partial Public Class Startform
             SplitContainer1.SplitterDistance = My.Settings.BreiteVomSplitter
         End If
         ' OrdnerBilder and OrdnerFirmenLogo are appended with no separator, so each setting has to
-        ' start with a backslash.
-        FirmenlogoPfad = My.Settings.OrdnerStamm & "\" & common.BELSAROKundennummer & My.Settings.OrdnerBilder & My.Settings.OrdnerFirmenLogo & "\logo.jpg"
+        ' start with a backslash. FullName gives the path with the system's separators, which Mono's
+        ' image loading needs.
+        FirmenlogoPfad = New IO.FileInfo(My.Settings.OrdnerStamm & "\" & common.BELSAROKundennummer & My.Settings.OrdnerBilder & My.Settings.OrdnerFirmenLogo & "\logo.jpg").FullName
         ToolStripMenuItemPreisUndLieferzeitPruefen.Enabled = AbfrageObPreisabfrageErlaubt()
         BELSAROZugangsdatenToolStripMenuItem.Enabled = AbfrageObNochWeiterBELSARO24ZugangsdatenMoeglichsind()
 

@@ -1271,11 +1271,13 @@ Module common
             Dim BildDatei As New FileInfo(BildPfad)
             If BildDatei.Exists = True Then FileSystem.Kill(BildPfad)
 
-
+            ' Under Mono DownloadFile creates no missing folder and Bitmap needs the path with the
+            ' system's separators (FullName).
+            BildDatei.Directory.Create()
             My.Computer.Network.DownloadFile(url_full, BildPfad)
             ' A Bitmap loaded from a file keeps the file open until the bitmap is disposed, so
             ' ClearTempBilderordner cannot delete pictures still in use.
-            Dim bmp As New Bitmap(BildPfad)
+            Dim bmp As New Bitmap(BildDatei.FullName)
             BildDatei = New FileInfo(BildPfad)
             Return bmp
         Catch ex As Exception
@@ -1296,8 +1298,9 @@ Module common
         Dim BildDatei As New FileInfo(BildPfad)
         Try
             If BildDatei.Exists = True Then FileSystem.Kill(BildPfad)
+            BildDatei.Directory.Create()
             My.Computer.Network.DownloadFile(url_full, BildPfad)
-            Dim bmp As New Bitmap(BildPfad)
+            Dim bmp As New Bitmap(BildDatei.FullName)
             Return bmp
         Catch
             Dim bmp As New Bitmap(1, 1)

@@ -33,13 +33,15 @@ Partial Public Class Startform
         grafik = e.Graphics
 
         ' Standardeinheit umstellen
-        grafik.PageUnit = GraphicsUnit.Millimeter
+        ' Millimetres as world units, since Mono places text and pictures without PageUnit.
+        grafik.PageUnit = GraphicsUnit.Point
+        grafik.Transform = New Drawing2D.Matrix(72 / 25.4, 0, 0, 72 / 25.4, 0, 0)
 
-        ' The sizes are in millimetres to match the page unit set above.
-        schriftgroesse = New Font("Arial", 7, FontStyle.Regular, GraphicsUnit.Millimeter)
-        schriftgrosskursiv5 = New Font("Arial", 5, FontStyle.Regular, GraphicsUnit.Millimeter)
-        schriftgrosskursiv4 = New Font("Arial", 4, FontStyle.Regular, GraphicsUnit.Millimeter)
-        schriftgrosskursiv = New Font("Arial", 3, FontStyle.Regular, GraphicsUnit.Millimeter)
+        ' The sizes are in millimetres to match the world unit set above.
+        schriftgroesse = New Font("Arial", 7, FontStyle.Regular, GraphicsUnit.World)
+        schriftgrosskursiv5 = New Font("Arial", 5, FontStyle.Regular, GraphicsUnit.World)
+        schriftgrosskursiv4 = New Font("Arial", 4, FontStyle.Regular, GraphicsUnit.World)
+        schriftgrosskursiv = New Font("Arial", 3, FontStyle.Regular, GraphicsUnit.World)
         bemerkungmehrzeilig = New StringFormat(StringFormatFlags.LineLimit)
 
         Linie = New Pen(Color.Black, 0.5)
@@ -160,7 +162,7 @@ Partial Public Class Startform
 
             Barcode = bargen.getBarcodeBitmap(logosauftragsnummer, False)
 
-            grafik.DrawImage(Barcode, 135, 15)
+            grafik.DrawImage(Barcode, 135, 15, Barcode.Width * 25.4F / 96, Barcode.Height * 25.4F / 96)
 
             ' Ende Code für den Logoslieferschein 
         ElseIf My.Settings.FirmenlogoAn = True Then
@@ -174,11 +176,11 @@ Partial Public Class Startform
 
                 firmenlogo = Image.FromFile(FirmenlogoPfad)
 
-                ' Width and height are in pixels. The page unit is millimetres, so an image drawn
-                ' without a size appears at its own physical size from its resolution. Small lorvinix
+                ' Width and height are in pixels. The world unit is millimetres, and an image is drawn
+                ' at 96 pixels per inch unless a size is given. Small lorvinix
                 ' are drawn unscaled at 150/10 mm.
                 If firmenlogo.Width <= 180 And firmenlogo.Height <= 140 Then
-                    grafik.DrawImage(firmenlogo, 150, 10)
+                    grafik.DrawImage(firmenlogo, 150, 10, firmenlogo.Width * 25.4F / 96, firmenlogo.Height * 25.4F / 96)
                 ElseIf firmenlogo.Width >= firmenlogo.Height + 40 Then
                     ' VB's "/" divides in floating point, so the ratio is not truncated before the
                     ' multiply. Example: a 400 x 200 logo is drawn 50 mm wide and 25 mm high.
@@ -398,12 +400,14 @@ Partial Public Class Startform
         grafik = e.Graphics
 
         ' Standardeinheit umstellen
-        grafik.PageUnit = GraphicsUnit.Millimeter
+        ' Millimetres as world units, since Mono places text and pictures without PageUnit.
+        grafik.PageUnit = GraphicsUnit.Point
+        grafik.Transform = New Drawing2D.Matrix(72 / 25.4, 0, 0, 72 / 25.4, 0, 0)
 
-        schriftgroesse = New Font("Arial", 7, FontStyle.Regular, GraphicsUnit.Millimeter)
-        schriftgrosskursiv5 = New Font("Arial", 5, FontStyle.Regular, GraphicsUnit.Millimeter)
-        schriftgrosskursiv4 = New Font("Arial", 4, FontStyle.Regular, GraphicsUnit.Millimeter)
-        schriftgrosskursiv = New Font("Arial", 3, FontStyle.Regular, GraphicsUnit.Millimeter)
+        schriftgroesse = New Font("Arial", 7, FontStyle.Regular, GraphicsUnit.World)
+        schriftgrosskursiv5 = New Font("Arial", 5, FontStyle.Regular, GraphicsUnit.World)
+        schriftgrosskursiv4 = New Font("Arial", 4, FontStyle.Regular, GraphicsUnit.World)
+        schriftgrosskursiv = New Font("Arial", 3, FontStyle.Regular, GraphicsUnit.World)
         bemerkungmehrzeilig = New StringFormat(StringFormatFlags.LineLimit)
 
         Linie = New Pen(Color.Black, 0.5)
@@ -438,7 +442,7 @@ Partial Public Class Startform
                 firmenlogo = Image.FromFile(FirmenlogoPfad)
 
                 If firmenlogo.Width <= 180 And firmenlogo.Height <= 140 Then
-                    grafik.DrawImage(firmenlogo, 150, 10)
+                    grafik.DrawImage(firmenlogo, 150, 10, firmenlogo.Width * 25.4F / 96, firmenlogo.Height * 25.4F / 96)
                 ElseIf firmenlogo.Width >= firmenlogo.Height + 40 Then
                     hoeheauslichstift = CType(((firmenlogo.Height / firmenlogo.Width) * 50), Integer)
                     grafik.DrawImage(firmenlogo, 150, 10, 50, hoeheauslichstift)
@@ -470,7 +474,7 @@ Partial Public Class Startform
                     ' Barcode
                     Dim barcodegen As New code128
                     Dim Barcode As Bitmap = barcodegen.getbarcode128(DruckerBarcodelisteArtikelliste(DruckerBarcodelistePositionszaehler).BELSAROArtikelnummer)
-                    grafik.DrawImage(Barcode, 150, 10 * positioncounter + 60)
+                    grafik.DrawImage(Barcode, 150, 10 * positioncounter + 60, Barcode.Width * 25.4F / 96, Barcode.Height * 25.4F / 96)
 
                 End If
 
