@@ -306,7 +306,7 @@ Public Class BestellungenAnzeigen
                 ' The shown quantity keeps the raw text, because the subitem was added above. The
                 ' Artikel gets 1 whenever the text is not numeric, e.g. "" or "abc".
                 If Not IsNumeric(newOrderQuantity) Then : newOrderQuantity = 1 : End If
-                itm.Tag = New Artikel(newBelsaroItemNumber, newDescription, "", "", "", Nothing, newOrderQuantity)
+                itm.Tag = New Artikel(newBelsaroItemNumber, newDescription, "", "", "", Nothing, CDbl(newOrderQuantity))
             Next
         Catch ex As Exception
         End Try

@@ -460,13 +460,13 @@ Public Class BestellungenVerwalten
     ''' </summary>
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
         Dim Tmp_ImportiertEtwas As Boolean = False
-        Dim tmpArtikel As Artikel
+        Dim tmpArtikel As New Artikel
 
         Try
             For i As Integer = 0 To (Me.DataGridViewPositionen.Rows.Count - 1)
                 ' Cells 0 to 2 are read below, so rows are only imported when the grid has at
-                ' least three columns.
-                If Me.DataGridViewPositionen.Columns.Count >= 3 Then
+                ' least three columns, and the empty new row at the end is skipped.
+                If Me.DataGridViewPositionen.Columns.Count >= 3 AndAlso Not Me.DataGridViewPositionen.Rows(i).IsNewRow Then
                     Dim tmpMenge As Double = 0
                     ' An empty or non-numeric quantity is imported as 0. CDbl follows the current
                     ' culture, so under a German culture "2,5" becomes 2.5.
