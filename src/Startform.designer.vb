@@ -406,7 +406,6 @@ Partial Class Startform
         'BindingSource1
         '
         Me.BindingSource1.DataSource = Me.ArtikelBindingSource
-        Me.BindingSource1.Sort = "Position"
         '
         'ArtikelBindingSource
         '
@@ -1685,6 +1684,7 @@ Partial Class Startform
         CType(Me.BindingSource1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ArtikelBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DsLorvinixDB1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.BindingSource1.Sort = "Position"
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         Me.ToolStrip1.ResumeLayout(False)
