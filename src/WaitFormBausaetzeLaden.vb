@@ -1,9 +1,11 @@
 ''' <summary>
 ''' Borderless wait window. It closes when the worker completes or when Abbrechen is clicked.
 ''' </summary>
-Public Class waitformBausaetze
+Public Class WaitFormBausaetzeLaden
 
     Private Sub BackgroundWorkerBausaetzeLaden_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorkerBausaetzeLaden.DoWork
+        ' Refreshes the assortment and catalogue folders of the current account.
+        common.sortimenteLadenvbh24(common.BELSAROKundennummer)
     End Sub
 
     Private Sub BackgroundWorkerBausaetzeLaden_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorkerBausaetzeLaden.RunWorkerCompleted
@@ -20,6 +22,8 @@ Public Class waitformBausaetze
     End Sub
 
     Private Sub waitformBausaetze_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.Label1.Text = lang_WaitSortimentLadenForm_label_name_Aktualisieren
+        Me.ToolStripButton1.Text = lang_WaitSortimentLadenForm_label_name_Abbrechen
         ' This must be set before starting, otherwise CancelAsync throws
         ' InvalidOperationException.
         Me.BackgroundWorkerBausaetzeLaden.WorkerSupportsCancellation = True
