@@ -150,7 +150,6 @@ Public Class ArtikelbildAnzeigen
                 End If
         End Select
 
-        graphic.Dispose()
     End Sub
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
         ' Opens the default mail client with subject and body filled from the article number and
