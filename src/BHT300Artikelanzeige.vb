@@ -13,7 +13,8 @@ Public Class BHT300Artikelanzeige
         ' Add any initialization after the InitializeComponent() call.
         Try
             ds = New dsLorvinixDB
-            ds.ReadXml(DatenXmlDateipfad)
+            ' Without a catalogue file yet (before the first close), the articles are looked up online.
+            If New IO.FileInfo(DatenXmlDateipfad).Exists Then ds.ReadXml(DatenXmlDateipfad)
 
 
             ' Any exception below ends the whole loop. Records after the failing one are not read,
