@@ -423,7 +423,9 @@ Partial Public Class Startform
         If My.Settings.ScannersystemAnAus Then
 
             ' The scanner reader is created only when the scanner system is on; the timer start
-            ' below checks the same setting.
+            ' below checks the same setting. Run again after an account change, the previous reader
+            ' first lets go of the port, so that only one reader takes the scanner's characters.
+            If btr IsNot Nothing AndAlso btr.MitComPortVerbunden Then btr.ComPortVerbindungtrennen()
             btr = New BHT300Read
 
         End If
