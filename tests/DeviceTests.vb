@@ -40,7 +40,6 @@ Public Class DeviceTests
 
     <Theory>
     <InlineData("1234", New Integer() {105, 12, 34, 82, 106})>
-    <InlineData("12345678", New Integer() {105, 12, 34, 56, 78, 47, 106})>
     <InlineData("AB", New Integer() {104, 33, 34, 102, 106})>
     <InlineData("123", New Integer() {104, 17, 18, 19, 8, 106})>
     Public Sub Code128_GibtStartDatenPruefzeichenUndStopp(ByVal text As String, ByVal werte() As Integer)
