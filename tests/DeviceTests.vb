@@ -13,7 +13,7 @@ Public Class DeviceTests
     ''' <summary>Code-128-Muster (Strich, Lücke, ... in Modulen) nach der Symboltabelle der Norm.</summary>
     Private Shared ReadOnly Code128Muster As New Dictionary(Of Integer, String) From {
         {12, "112232"}, {17, "123221"}, {18, "223211"}, {19, "221132"}, {33, "111323"}, {34, "131123"},
-        {8, "132212"}, {47, "133121"}, {56, "331121"}, {78, "241112"}, {82, "121241"}, {102, "411131"},
+        {8, "132212"}, {82, "121241"}, {102, "411131"},
         {104, "211214"}, {105, "211232"}, {106, "2331112"}}
 
     ''' <summary>Die Module der Werte als "b"/"w"-Folge, so wie code128 je Modul eine Pixelspalte zeichnet.</summary>
