@@ -22,10 +22,13 @@ Public Class StartTests
     <Fact>
     Public Sub EveryFormCanBeCreated()
         NeuerStammordner()
-        Dim formen = GetType(Startform).Assembly.GetTypes().Where(Function(t) GetType(Form).IsAssignableFrom(t) AndAlso Not t.IsAbstract AndAlso t.GetConstructor(Type.EmptyTypes) IsNot Nothing).ToList()
-        Assert.True(formen.Count > 25, formen.Count.ToString())
+        Dim formen = GetType(Startform).Assembly.GetTypes().Where(Function(t) GetType(Form).IsAssignableFrom(t) AndAlso Not t.IsAbstract).ToList()
+        Assert.True(formen.Count > 35, formen.Count.ToString())
         For Each t In formen
-            Dim f = CType(Activator.CreateInstance(t), Form)
+            ' Forms that take an article, a list or texts get a plain one of each.
+            Dim konstruktor = t.GetConstructors().OrderBy(Function(k) k.GetParameters().Length).First()
+            Dim argumente = konstruktor.GetParameters().Select(Function(p) If(p.ParameterType Is GetType(Artikel), New Artikel("1000100001", "Schraube"), If(p.ParameterType Is GetType(String), "", Activator.CreateInstance(p.ParameterType)))).ToArray()
+            Dim f = CType(konstruktor.Invoke(argumente), Form)
             f.Dispose()
         Next
     End Sub
