@@ -65,14 +65,15 @@ Public Class FertigungAussenfensterbank
         ' chosen.
         TypenEinlesen()
 
-        ' Binding selects the first row. Blanking the text makes the user choose every value, and
+        ' Binding selects the first row. Unselecting blanks the text (a blank Text alone keeps the row
+        ' selected under Mono, so choosing it showed nothing) and makes the user choose every value, and
         ' the check in the add button relies on non-empty text.
-        ComboBoxTyp.Text = ""
-        ComboBoxFarbe.Text = ""
-        ComboBoxAusladung.Text = ""
-        ComboBoxSeitenkantentypLinks.Text = ""
-        ComboBoxSeitenkantentypRechts.Text = ""
-        ComboBoxAntidröhn.Text = ""
+        ComboBoxTyp.SelectedIndex = -1
+        ComboBoxFarbe.SelectedIndex = -1
+        ComboBoxAusladung.SelectedIndex = -1
+        ComboBoxSeitenkantentypLinks.SelectedIndex = -1
+        ComboBoxSeitenkantentypRechts.SelectedIndex = -1
+        ComboBoxAntidröhn.SelectedIndex = -1
     End Sub
     Private Sub TypenEinlesen()
         Try
@@ -336,11 +337,11 @@ Public Class FertigungAussenfensterbank
         Try
             Dim TypZeile As DataRowView = CType(ComboBoxTyp.SelectedItem, DataRowView)
             FarbenEinlesen(TypZeile.Item("ausgabewert"))
-            ComboBoxFarbe.Text = ""
-            ComboBoxAusladung.Text = ""
-            ComboBoxSeitenkantentypLinks.Text = ""
-            ComboBoxSeitenkantentypRechts.Text = ""
-            ComboBoxAntidröhn.Text = ""
+            ComboBoxFarbe.SelectedIndex = -1
+            ComboBoxAusladung.SelectedIndex = -1
+            ComboBoxSeitenkantentypLinks.SelectedIndex = -1
+            ComboBoxSeitenkantentypRechts.SelectedIndex = -1
+            ComboBoxAntidröhn.SelectedIndex = -1
         Catch
 
         End Try
@@ -352,10 +353,10 @@ Public Class FertigungAussenfensterbank
             Dim FarbeZeile As DataRowView = CType(ComboBoxFarbe.SelectedItem, DataRowView)
             AusladungEinlesen(TypZeile.Item("ausgabewert"), FarbeZeile.Item("ausgabewert"))
 
-            ComboBoxAusladung.Text = ""
-            ComboBoxSeitenkantentypLinks.Text = ""
-            ComboBoxSeitenkantentypRechts.Text = ""
-            ComboBoxAntidröhn.Text = ""
+            ComboBoxAusladung.SelectedIndex = -1
+            ComboBoxSeitenkantentypLinks.SelectedIndex = -1
+            ComboBoxSeitenkantentypRechts.SelectedIndex = -1
+            ComboBoxAntidröhn.SelectedIndex = -1
         Catch
 
         End Try
@@ -369,9 +370,9 @@ Public Class FertigungAussenfensterbank
         ' runs second and sets the length limits last.
         SeitenkantenEinlesenLinks(TypZeile.Item("ausgabewert"), FarbeZeile.Item("ausgabewert"), AusladungZeile.Item("ausgabewert"))
         SeitenkantenEinlesenRechts(TypZeile.Item("ausgabewert"), FarbeZeile.Item("ausgabewert"), AusladungZeile.Item("ausgabewert"))
-        ComboBoxSeitenkantentypLinks.Text = ""
-        ComboBoxSeitenkantentypRechts.Text = ""
-        ComboBoxAntidröhn.Text = ""
+        ComboBoxSeitenkantentypLinks.SelectedIndex = -1
+        ComboBoxSeitenkantentypRechts.SelectedIndex = -1
+        ComboBoxAntidröhn.SelectedIndex = -1
     End Sub
 
     ''' <summary>

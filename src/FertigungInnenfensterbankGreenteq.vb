@@ -56,12 +56,13 @@ Public Class FertigungInnenfensterbankGreenteq
 
         Call TypenEinlesen()
 
-        ' Binding selects the first row. Blanking the text means the empty-text check in
+        ' Binding selects the first row. Unselecting blanks the text (a blank Text alone keeps the row
+        ' selected under Mono, so choosing it showed nothing), so the empty-text check in
         ' ButtonHinzufuegen_Click fails until the user has picked each field.
-        ComboBoxTyp.Text = ""
-        ComboBoxFarbe.Text = ""
-        ComboBoxAusladung.Text = ""
-        ComboBoxSeitenkantentypLinks.Text = ""
+        ComboBoxTyp.SelectedIndex = -1
+        ComboBoxFarbe.SelectedIndex = -1
+        ComboBoxAusladung.SelectedIndex = -1
+        ComboBoxSeitenkantentypLinks.SelectedIndex = -1
     End Sub
 
     Private Sub TypenEinlesen()
@@ -325,9 +326,9 @@ Public Class FertigungInnenfensterbankGreenteq
 
             ' The lower levels are blanked so that an old colour, depth or edge choice cannot be
             ' combined with the new type.
-            ComboBoxFarbe.Text = ""
-            ComboBoxAusladung.Text = ""
-            ComboBoxSeitenkantentypLinks.Text = ""
+            ComboBoxFarbe.SelectedIndex = -1
+            ComboBoxAusladung.SelectedIndex = -1
+            ComboBoxSeitenkantentypLinks.SelectedIndex = -1
         Catch
         End Try
     End Sub
@@ -338,8 +339,8 @@ Public Class FertigungInnenfensterbankGreenteq
 
             Call AusladungEinlesen(rowTyp("ausgabewert"), rowFarbe("ausgabewert"))
 
-            ComboBoxAusladung.Text = ""
-            ComboBoxSeitenkantentypLinks.Text = ""
+            ComboBoxAusladung.SelectedIndex = -1
+            ComboBoxSeitenkantentypLinks.SelectedIndex = -1
         Catch
         End Try
     End Sub
@@ -354,7 +355,7 @@ Public Class FertigungInnenfensterbankGreenteq
 
         Call SeitenkantenEinlesenLinks(rowTyp("ausgabewert"), rowFarbe("ausgabewert"), rowAusladung("ausgabewert"))
 
-        ComboBoxSeitenkantentypLinks.Text = ""
+        ComboBoxSeitenkantentypLinks.SelectedIndex = -1
 
     End Sub
 

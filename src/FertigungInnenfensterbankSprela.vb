@@ -59,14 +59,15 @@ Public Class FertigungInnenfensterbankSprela
 
         TypenEinlesen()
 
-        ' Binding a filled list would show its first entry as chosen. Clearing the text makes the
+        ' Binding a filled list would show its first entry as chosen. Unselecting clears the text (a
+        ' blank Text alone keeps the entry selected under Mono, so choosing it showed nothing) and makes the
         ' user pick one, because the Add check only tests that each Text is non-empty.
-        ComboBoxTyp.Text = ""
-        ComboBoxFarbe.Text = ""
-        ComboBoxAusladung.Text = ""
-        ComboBoxSeitenkantentypLinks.Text = ""
-        ComboBoxSeitenkantentypRechts.Text = ""
-        ComboBoxSeitenkantenfarben.Text = ""
+        ComboBoxTyp.SelectedIndex = -1
+        ComboBoxFarbe.SelectedIndex = -1
+        ComboBoxAusladung.SelectedIndex = -1
+        ComboBoxSeitenkantentypLinks.SelectedIndex = -1
+        ComboBoxSeitenkantentypRechts.SelectedIndex = -1
+        ComboBoxSeitenkantenfarben.SelectedIndex = -1
     End Sub
 
     Private Sub TypenEinlesen()
@@ -397,11 +398,11 @@ Public Class FertigungInnenfensterbankSprela
             ' colour list unchanged.
             Dim typ As DataRowView = CType(ComboBoxTyp.SelectedItem, DataRowView)
             FarbenEinlesen(typ.Item("ausgabewert"))
-            ComboBoxFarbe.Text = ""
-            ComboBoxAusladung.Text = ""
-            ComboBoxSeitenkantentypLinks.Text = ""
-            ComboBoxSeitenkantentypRechts.Text = ""
-            ComboBoxSeitenkantenfarben.Text = ""
+            ComboBoxFarbe.SelectedIndex = -1
+            ComboBoxAusladung.SelectedIndex = -1
+            ComboBoxSeitenkantentypLinks.SelectedIndex = -1
+            ComboBoxSeitenkantentypRechts.SelectedIndex = -1
+            ComboBoxSeitenkantenfarben.SelectedIndex = -1
         Catch ex As Exception
         End Try
     End Sub
@@ -411,10 +412,10 @@ Public Class FertigungInnenfensterbankSprela
             Dim typ As DataRowView = CType(ComboBoxTyp.SelectedItem, DataRowView)
             Dim farbe As DataRowView = CType(ComboBoxFarbe.SelectedItem, DataRowView)
             AusladungEinlesen(typ.Item("ausgabewert"), farbe.Item("ausgabewert"))
-            ComboBoxAusladung.Text = ""
-            ComboBoxSeitenkantentypLinks.Text = ""
-            ComboBoxSeitenkantentypRechts.Text = ""
-            ComboBoxSeitenkantenfarben.Text = ""
+            ComboBoxAusladung.SelectedIndex = -1
+            ComboBoxSeitenkantentypLinks.SelectedIndex = -1
+            ComboBoxSeitenkantentypRechts.SelectedIndex = -1
+            ComboBoxSeitenkantenfarben.SelectedIndex = -1
         Catch ex As Exception
         End Try
     End Sub
@@ -426,9 +427,9 @@ Public Class FertigungInnenfensterbankSprela
         ' Both edge lists and the length limits depend on type, colour and Ausladung together.
         SeitenkantenEinlesenLinks(typ.Item("ausgabewert"), farbe.Item("ausgabewert"), ausladung.Item("ausgabewert"))
         SeitenkantenEinlesenRechts(typ.Item("ausgabewert"), farbe.Item("ausgabewert"), ausladung.Item("ausgabewert"))
-        ComboBoxSeitenkantentypLinks.Text = ""
-        ComboBoxSeitenkantentypRechts.Text = ""
-        ComboBoxSeitenkantenfarben.Text = ""
+        ComboBoxSeitenkantentypLinks.SelectedIndex = -1
+        ComboBoxSeitenkantentypRechts.SelectedIndex = -1
+        ComboBoxSeitenkantenfarben.SelectedIndex = -1
     End Sub
 
     ''' <summary>
@@ -451,7 +452,7 @@ Public Class FertigungInnenfensterbankSprela
                 Case Else
                     SeitenkantenfarbenEinlesen(werz_seitenteil_links.Item("ausgabewert"))
             End Select
-            ComboBoxSeitenkantenfarben.Text = ""
+            ComboBoxSeitenkantenfarben.SelectedIndex = -1
         Catch ex As Exception
 
         End Try

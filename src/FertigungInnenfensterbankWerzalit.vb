@@ -47,13 +47,14 @@ Public Class FertigungInnenfensterbankWerzalit
         ComboBoxSeitenkantenfarben.DataSource = ds.Tables("seitenkantefarben")
         ComboBoxSeitenkantenfarben.DisplayMember = "anzeigewert"
         TypenEinlesen()
-        ' Clears the text shown after binding. The user has to pick each field, and the Add check
+        ' Unselects, which clears the text shown after binding (a blank Text alone keeps the row selected
+        ' under Mono, so choosing it showed nothing). The user has to pick each field, and the Add check
         ' tests each box's Text length.
-        ComboBoxTyp.Text = ""
-        ComboBoxFarbe.Text = ""
-        ComboBoxAusladung.Text = ""
-        ComboBoxSeitenkantentypLinks.Text = ""
-        ComboBoxSeitenkantenfarben.Text = ""
+        ComboBoxTyp.SelectedIndex = -1
+        ComboBoxFarbe.SelectedIndex = -1
+        ComboBoxAusladung.SelectedIndex = -1
+        ComboBoxSeitenkantentypLinks.SelectedIndex = -1
+        ComboBoxSeitenkantenfarben.SelectedIndex = -1
     End Sub
 
     Private Sub TypenEinlesen()
@@ -310,10 +311,10 @@ Public Class FertigungInnenfensterbankWerzalit
             FarbenEinlesen(Typ("ausgabewert"))
             ' Downstream boxes are cleared because their previous choice may not exist for the new
             ' type.
-            ComboBoxFarbe.Text = ""
-            ComboBoxAusladung.Text = ""
-            ComboBoxSeitenkantentypLinks.Text = ""
-            ComboBoxSeitenkantenfarben.Text = ""
+            ComboBoxFarbe.SelectedIndex = -1
+            ComboBoxAusladung.SelectedIndex = -1
+            ComboBoxSeitenkantentypLinks.SelectedIndex = -1
+            ComboBoxSeitenkantenfarben.SelectedIndex = -1
         Catch
         End Try
     End Sub
@@ -323,9 +324,9 @@ Public Class FertigungInnenfensterbankWerzalit
             Dim Typ As DataRowView = ComboBoxTyp.SelectedItem
             Dim Farbe As DataRowView = ComboBoxFarbe.SelectedItem
             AusladungEinlesen(Typ("ausgabewert"), Farbe("ausgabewert"))
-            ComboBoxAusladung.Text = ""
-            ComboBoxSeitenkantentypLinks.Text = ""
-            ComboBoxSeitenkantenfarben.Text = ""
+            ComboBoxAusladung.SelectedIndex = -1
+            ComboBoxSeitenkantentypLinks.SelectedIndex = -1
+            ComboBoxSeitenkantenfarben.SelectedIndex = -1
         Catch
         End Try
     End Sub
@@ -335,8 +336,8 @@ Public Class FertigungInnenfensterbankWerzalit
         Dim Farbe As DataRowView = ComboBoxFarbe.SelectedItem
         Dim Ausladung As DataRowView = ComboBoxAusladung.SelectedItem
         SeitenkantenEinlesenLinks(Typ("ausgabewert"), Farbe("ausgabewert"), Ausladung("ausgabewert"))
-        ComboBoxSeitenkantentypLinks.Text = ""
-        ComboBoxSeitenkantenfarben.Text = ""
+        ComboBoxSeitenkantentypLinks.SelectedIndex = -1
+        ComboBoxSeitenkantenfarben.SelectedIndex = -1
     End Sub
 
     ''' <summary>
@@ -346,7 +347,7 @@ Public Class FertigungInnenfensterbankWerzalit
         Try
             Dim Seitenkantentyp As DataRowView = ComboBoxSeitenkantentypLinks.SelectedItem
             SeitenkantenfarbenEinlesen(Seitenkantentyp("ausgabewert"))
-            ComboBoxSeitenkantenfarben.Text = ""
+            ComboBoxSeitenkantenfarben.SelectedIndex = -1
         Catch
         End Try
     End Sub
