@@ -332,6 +332,9 @@ Public Class SortimenteAnzeigen
 
             TextBoxAMailAdresse.Visible = True
             TextBoxAnsprechpartner.Visible = True
+            ' Mono sizes a ToolStripTextBox to its text (none yet: no width to click in).
+            TextBoxAMailAdresse.TextBox.MinimumSize = New Size(150, 0)
+            TextBoxAnsprechpartner.TextBox.MinimumSize = New Size(150, 0)
             ToolStripSeparator1.Visible = True
             ToolStripSeparator2.Visible = True
             ButtonEMailSenden.Visible = True
