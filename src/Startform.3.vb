@@ -19,7 +19,7 @@ Partial Public Class Startform
             Case "Deutschland"
 
                 'laendereinstellung Deutschland, usw. Deutschland ist das default programm
-                Application.CurrentCulture = New System.Globalization.CultureInfo("de-DE")
+                Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("de-DE")
 
                 ' Only Deutschland and DeutschlandThemenShopMontage read the fixed commission
                 ' text. Every other case hides its label and ignores the setting.
@@ -221,7 +221,7 @@ Partial Public Class Startform
                 MngEn.Visible = False
 
 
-            ' Only the three Deutschland cases set Application.CurrentCulture. This case and the
+            ' Only the three Deutschland cases set the culture. This case and the
             ' ones after it keep whatever culture is already in effect.
             Case "Belgien"
                 TextBoxKommission.MaxLength = 20
