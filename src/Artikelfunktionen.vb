@@ -1415,7 +1415,7 @@ Module ArtikelFunktionen
         Try
 
             My.Computer.Network.DownloadFile(BilderURL, LokaldestinationPfad)
-            Return LokaldestinationPfad
+            Return Destinationdatei.FullName
         Catch
             'Bild generieren im laufenden Betrieb
             Dim Ersatzbild As New Bitmap(52, 20)
@@ -1434,7 +1434,7 @@ Module ArtikelFunktionen
             'Datei speichern mit Hilfsnamenerweiterung
 
             Ersatzbild.Save(LokaldestinationPfad)
-            Return LokaldestinationPfad
+            Return Destinationdatei.FullName
         End Try
     End Function
     ''' <summary>
