@@ -1433,7 +1433,7 @@ Module ArtikelFunktionen
             Paintebene.Dispose()
             'Datei speichern mit Hilfsnamenerweiterung
 
-            Ersatzbild.Save(LokaldestinationPfad)
+            Ersatzbild.Save(Destinationdatei.FullName)
             Return Destinationdatei.FullName
         End Try
     End Function
