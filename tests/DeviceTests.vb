@@ -79,10 +79,7 @@ Public Class DeviceTests
 
     <Fact>
     Public Sub Scanner_ZweiDatensaetzeWerdenZweiPositionen()
-        Dim stamm As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-        While Not File.Exists(Path.Combine(stamm.FullName, "stubs", "scanner", "bht300"))
-            stamm = stamm.Parent
-        End While
+        Dim stamm As New DirectoryInfo(Wurzel())
         Dim skript = Path.Combine(stamm.FullName, "stubs", "scanner", "bht300")
         ' Was die README in ~/.mono/config legt: ohne es öffnet Mono kein Pseudo-Terminal.
         mono_config_parse(Path.Combine(stamm.FullName, "stubs", "scanner", "mono-config"))

@@ -10,19 +10,6 @@ Public Class DiensteTests
         _dienste = dienste
     End Sub
 
-    Private Shared ReadOnly Property Hauptfenster As Startform
-        Get
-            Return BelriLin.My.MyProject.Forms.Startform
-        End Get
-    End Property
-
-    Private Shared Sub Anmelden()
-        common.BELSARO24Username = "mueller"
-        common.BELSARO24Userpass = "holz2024"
-        common.BELSAROKundennummer = "100234"
-        common.KundennameAusKundenzugang = "Tischlerei Müller"
-    End Sub
-
     Private Shared Function ZugangHinzufuegen(ByVal benutzer As String, ByVal passwort As String) As List(Of String)
         Using zugaenge As New BELSAROZugangsdaten
             zugaenge.Show()

@@ -30,8 +30,7 @@ Public Class FormenTests
     <Fact>
     Public Sub DeliveryAddressWaitFormLeavesTheAddressesAndUnits()
         NeuerStammordner()
-        common.BELSARO24Username = "mueller"
-        common.BELSARO24Userpass = "holz2024"
+        Anmelden()
         Using warten As New WaitFormKostenstellenLaden
             warten.ShowDialog()
         End Using
@@ -41,9 +40,8 @@ Public Class FormenTests
 
     <Fact>
     Public Sub AssortmentWaitFormLeavesTheAssortmentsOfTheCustomer()
-        NeuerStammordner("100234")
-        common.BELSARO24Username = "mueller"
-        common.BELSARO24Userpass = "holz2024"
+        NeuerStammordner()
+        Anmelden()
         Using warten As New WaitFormBausaetzeLaden
             warten.ShowDialog()
         End Using

@@ -4,12 +4,6 @@ Imports BelriLin
 ''' <summary>Module OrderFunktionen: the open basket, sent orders and order proposals on disk.</summary>
 Public Class OrderFunktionenTests
 
-    Private ReadOnly Property Hauptfenster As Startform
-        Get
-            Return BelriLin.My.MyProject.Forms.Startform
-        End Get
-    End Property
-
     Private Sub ZweiPositionenInDenSammelkorb()
         Hauptfenster.DsLorvinixDB1.Auftragspositionen.Clear()
         Hauptfenster.ArtikelPositionHinzufuegen("1000100001", "Schraube 4x40", 3, "SPX-440", "4012345000011", "500", "ST", "", "", "", "A-01", "L", "lager", "", "", "", "", "")

@@ -13,10 +13,7 @@ Public Class StandInDienste
     Public ReadOnly Zustand As String = Path.Combine(Path.GetTempPath(), "belrilin-stub-test-" & Guid.NewGuid().ToString("N"))
 
     Public Sub New()
-        Dim wurzel = AppDomain.CurrentDomain.BaseDirectory
-        While Not Directory.Exists(Path.Combine(wurzel, "stubs", "site"))
-            wurzel = Path.GetDirectoryName(wurzel.TrimEnd(Path.DirectorySeparatorChar))
-        End While
+        Dim wurzel = Umgebung.Wurzel()
         Dim start As New ProcessStartInfo("mono", "stubs/site/bin/StubHost.exe 8780 stubs/site") With {.WorkingDirectory = wurzel, .UseShellExecute = False, .RedirectStandardOutput = True}
         start.EnvironmentVariables("BELRILIN_STUB_STATE") = Zustand
         _host = Process.Start(start)

@@ -15,4 +15,28 @@ Module Umgebung
         Return ordner
     End Function
 
+    ''' <summary>The program's main window, the default instance that OrderFunktionen and the forms use.</summary>
+    ReadOnly Property Hauptfenster As Startform
+        Get
+            Return BelriLin.My.MyProject.Forms.Startform
+        End Get
+    End Property
+
+    ''' <summary>Signs in as the stand-in's customer 100234, as choosing that account does.</summary>
+    Sub Anmelden()
+        common.BELSARO24Username = "mueller"
+        common.BELSARO24Userpass = "holz2024"
+        common.BELSAROKundennummer = "100234"
+        common.KundennameAusKundenzugang = "Tischlerei Müller"
+    End Sub
+
+    ''' <summary>The checkout's root folder, found upwards from the test assembly.</summary>
+    Function Wurzel() As String
+        Dim ordner = AppDomain.CurrentDomain.BaseDirectory
+        While Not Directory.Exists(Path.Combine(ordner, "stubs"))
+            ordner = Path.GetDirectoryName(ordner.TrimEnd(Path.DirectorySeparatorChar))
+        End While
+        Return ordner
+    End Function
+
 End Module
