@@ -141,6 +141,7 @@ Partial Public Class Startform
                 If myWebService.inventurUebermitteln_2013_06_11("YOUR_APP_KEY", Auftrag, lang_startform_titel & My.Application.Info.Version.ToString, common.BELSAROKundennummer, common.KundennameAusKundenzugang, TextBoxKommission.Text) = "true" Then
                     'Inventurdaten wurden übertragen
                     DsLorvinixDB1.Auftragspositionen.Clear()
+                    letzteOffeneBestellungSpeichern()
                     TextBoxKommission.Text = ""
                     MsgBox("Inventurdaten wurden erfolgreich übermittelt.")
                 Else

@@ -33,4 +33,21 @@ Public Class StartTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub SettingsSavedOnExitKeepTheirDefaults()
+        ' The next start reads its folders from the saved settings: an empty OrdnerSettings loses the accounts, an empty OrdnerFertigung deletes the customer folder.
+        Dim einstellungen = BelriLin.My.MySettings.Default
+        Dim vorher = einstellungen.BreiteVomSplitter
+        Try
+            einstellungen.BreiteVomSplitter = vorher + 17
+            einstellungen.Save()
+            einstellungen.Reload()
+            Assert.Equal(vorher + 17, einstellungen.BreiteVomSplitter)
+            Assert.Equal("\settings", einstellungen.OrdnerSettings)
+        Finally
+            einstellungen.BreiteVomSplitter = vorher
+            einstellungen.Save()
+        End Try
+    End Sub
+
 End Class
