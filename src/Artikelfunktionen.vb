@@ -1356,7 +1356,7 @@ Module ArtikelFunktionen
         Try
 
             My.Computer.Network.DownloadFile(LokalerPfad, LokaldestinationPfad)
-            Return LokaldestinationPfad
+            Return Destinationdatei.FullName
         Catch
             'Bild generieren im laufenden Betrieb
             Dim Ersatzbild As New Bitmap(52, 20)
@@ -1374,8 +1374,8 @@ Module ArtikelFunktionen
             Paintebene.Dispose()
             'Datei speichern mit Hilfsnamenerweiterung
 
-            Ersatzbild.Save(LokaldestinationPfad)
-            Return LokaldestinationPfad
+            Ersatzbild.Save(Destinationdatei.FullName)
+            Return Destinationdatei.FullName
         End Try
     End Function
     ''' <summary>

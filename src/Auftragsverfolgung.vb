@@ -177,6 +177,8 @@ Public Class Auftragsverfolgung
             Case "naechsteAuslieferung"
                 Dim auftr As New AuftragAuftragsverfolgung
                 auftr.AuftragDetailsAbrufen(typ)
+                ' The widths are fitted to the rows again below; while the columns are added, Mono cannot fit them.
+                DataGridViewPositionen.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
                 DataGridViewPositionen.Columns.Clear()
                 DataGridViewPositionen.Columns.Add("Artikelnummer", "Artikelnummer")
                 DataGridViewPositionen.Columns.Add("Status", "Status")
@@ -202,6 +204,7 @@ Public Class Auftragsverfolgung
             Case "offenePositionen"
                 Dim auftr As New AuftragAuftragsverfolgung
                 auftr.AuftragDetailsAbrufen(typ)
+                DataGridViewPositionen.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
                 DataGridViewPositionen.Columns.Clear()
                 DataGridViewPositionen.Columns.Add("Artikelnummer", "Artikelnummer")
                 DataGridViewPositionen.Columns.Add("Status", "Status")
@@ -230,6 +233,7 @@ Public Class Auftragsverfolgung
                         ' are handled by the cases above.
                         auftrBeschafft.AuftragDetailsAbrufen(typ)
 
+                        DataGridViewPositionen.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
                         DataGridViewPositionen.Columns.Clear()
                         DataGridViewPositionen.Columns.Add("Artikelnummer", "Artikelnummer")
                         DataGridViewPositionen.Columns.Add("Status", "Status")

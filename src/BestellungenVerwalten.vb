@@ -289,6 +289,8 @@ Public Class BestellungenVerwalten
             ' Rows are cleared before the columns are removed and rebuilt for the current country
             ' layout.
             Me.DataGridViewPositionen.Rows.Clear()
+            ' The widths are fitted to the rows again below; while the columns are added, Mono cannot fit them.
+            Me.DataGridViewPositionen.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
             Me.DataGridViewPositionen.Columns.Clear()
             Select Case LaenderModul.LaenderKennzeichen
                 Case "Deutschland"

@@ -52,23 +52,60 @@ Public Class DiensteTests
     End Sub
 
     <Fact>
-    Public Sub SentBasketIsListedByOrderTracking()
+    Public Sub SentBasketsAreListedAndShownByOrderTracking()
         NeuerStammordner()
         Anmelden()
-        Hauptfenster.DsLorvinixDB1.Auftragspositionen.Clear()
-        Hauptfenster.ArtikelPositionHinzufuegen("1000100001", "Spanplattenschraube 4x40 verzinkt", 4, "SPX-440", "4012345000011", "500", "ST", "", "", "", "", "L", "lager", "", "", "", "", "")
-        Hauptfenster.TextBoxKommission.Text = "Baustelle Nord"
-        Hauptfenster.RadioButtonTour.Checked = True
-        Dim texte = Meldungen(Sub() Hauptfenster.ToolStripButton1.PerformClick())
-        Assert.Equal({languageModule.lang_messages_AuftragErfolgreichUebermittelt}, texte)
-        Assert.Equal(0, Hauptfenster.DsLorvinixDB1.Auftragspositionen.Count)
+        For Each kommission In {"Baustelle Nord", "Baustelle Süd"}
+            Hauptfenster.DsLorvinixDB1.Auftragspositionen.Clear()
+            Hauptfenster.ArtikelPositionHinzufuegen("1000100001", "Spanplattenschraube 4x40 verzinkt", 4, "SPX-440", "4012345000011", "500", "ST", "", "", "", "", "L", "lager", "", "", "", "", "")
+            Hauptfenster.TextBoxKommission.Text = kommission
+            Hauptfenster.RadioButtonTour.Checked = True
+            Dim texte = Meldungen(Sub() Hauptfenster.ToolStripButton1.PerformClick())
+            Assert.Equal({languageModule.lang_messages_AuftragErfolgreichUebermittelt}, texte)
+            Assert.Equal(0, Hauptfenster.DsLorvinixDB1.Auftragspositionen.Count)
+        Next
 
         Using verfolgung As New Auftragsverfolgung
             verfolgung.Show()
             verfolgung.AuftraegeAbrufen("letzten100")
-            Dim auftrag = verfolgung.ListViewOverview.Items.Cast(Of System.Windows.Forms.ListViewItem)().Single()
-            Assert.Contains("Baustelle Nord", auftrag.SubItems.Cast(Of System.Windows.Forms.ListViewItem.ListViewSubItem)().Select(Function(s) s.Text))
+            Dim auftraege = verfolgung.ListViewOverview.Items.Cast(Of System.Windows.Forms.ListViewItem)().ToList()
+            Assert.Equal(2, auftraege.Count)
+            Assert.Contains("Baustelle Nord", auftraege.SelectMany(Function(a) a.SubItems.Cast(Of System.Windows.Forms.ListViewItem.ListViewSubItem)()).Select(Function(s) s.Text))
+            ' One order's positions after the other's, then all open ones: the grid is refilled each time.
+            For Each auftrag In auftraege
+                auftrag.Selected = True
+                Assert.Equal("1000100001", verfolgung.DataGridViewPositionen.Rows(0).Cells(0).Value)
+                auftrag.Selected = False
+            Next
+            verfolgung.AuftragspositionenAbrufen("offenePositionen")
+            Assert.Equal("1000100001", verfolgung.DataGridViewPositionen.Rows(0).Cells(0).Value)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub PicturesTheServerLacksAreReadAsPlaceholders()
+        ' The catalogue row and the promotion form take the bytes; an unreadable placeholder left them empty, and the catalogue could not be painted.
+        NeuerStammordner()
+        Anmelden()
+        For Each bytes In {ArtikelFunktionen.VorschaubildAlsByteArry("9999999999"), ArtikelFunktionen.ArtikelbildAlsByteArry(BelriLin.My.MySettings.Default.Belsaro24RootUrl & "/vbhpictures/PIC9999999999.jpg")}
+            Using bild As New System.Drawing.Bitmap(New MemoryStream(bytes))
+                Assert.Equal(52, bild.Width)
+            End Using
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub SentInventoryLeavesTheSavedBasketEmpty()
+        NeuerStammordner()
+        Anmelden()
+        Hauptfenster.DsLorvinixDB1.Auftragspositionen.Clear()
+        Hauptfenster.ArtikelPositionHinzufuegen("1000100001", "Spanplattenschraube 4x40 verzinkt", 40, "SPX-440", "4012345000011", "500", "ST", "", "", "", "", "L", "lager", "", "", "", "", "")
+        OrderFunktionen.letzteOffeneBestellungSpeichern()
+        Dim texte = Meldungen(Sub() Hauptfenster.SammelkorbAlsInventurÜbermittelnToolStripMenuItem.PerformClick())
+        Assert.Equal({"Inventurdaten wurden erfolgreich übermittelt."}, texte)
+        ' What the next start loads: the transmitted counts must not come back to be sent twice.
+        OrderFunktionen.letzteOffeneBestellungAufrufen()
+        Assert.Equal(0, Hauptfenster.DsLorvinixDB1.Auftragspositionen.Count)
     End Sub
 
 End Class

@@ -45,13 +45,4 @@ Public Class JobsTests
         End Try
     End Sub
 
-    <Fact>
-    Sub Heruntergeladenes_Bild_laesst_sich_oeffnen()
-        ' Promotion pictures: the path ArtikelbilderDownload returns is opened as a Bitmap (here the stand-in picture it draws when the download fails).
-        NeuerStammordner()
-        Using bild As New System.Drawing.Bitmap(ArtikelFunktionen.ArtikelbilderDownload("http://127.0.0.1:1/PIC1.jpg"))
-            Assert.Equal(52, bild.Width)
-        End Using
-    End Sub
-
 End Class

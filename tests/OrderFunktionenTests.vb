@@ -25,22 +25,27 @@ Public Class OrderFunktionenTests
     End Sub
 
     <Fact>
-    Public Sub SentOrderIsListedByTheHistoryScreen()
+    Public Sub SentOrdersAreListedAndShownByTheHistoryScreen()
         NeuerStammordner()
-        Dim positionen As New List(Of Artikel) From {New Artikel("1000100001", "Schraube 4x40", "4012345000011", "SPX-440", "ST", 500, 7)}
-        OrderFunktionen.BestelltenAuftragSpeichern("Baustelle Nord", "Tour", "Hauptstr. 1", True, "Bemerkung", positionen, "4500000001", "", "Bestellt", "")
+        OrderFunktionen.BestelltenAuftragSpeichern("Baustelle Nord", "Tour", "Hauptstr. 1", True, "Bemerkung", New List(Of Artikel) From {New Artikel("1000100001", "Schraube 4x40", "4012345000011", "SPX-440", "ST", 500, 7)}, "4500000001", "", "Bestellt", "")
+        OrderFunktionen.BestelltenAuftragSpeichern("Baustelle Süd", "Tour", "Hauptstr. 1", True, "", New List(Of Artikel) From {New Artikel("1000200001", "Montageschaum", "4012345000035", "PU-750", "ST", 12, 2)}, "4500000002", "", "Bestellt", "")
         Using verwalten As New BestellungenVerwalten
             verwalten.Show()
-            Assert.Equal(1, verwalten.ListViewBestellAuswahl.Items.Count)
-            Dim auftrag = CType(verwalten.ListViewBestellAuswahl.Items(0).Tag, AuftragAuflistung)
-            Assert.Equal("Baustelle Nord", auftrag.kommission)
-            Assert.Equal("4500000001", auftrag.Auftragsnummer)
-            Assert.Equal("1", auftrag.quantityPositions)
-            verwalten.ListViewBestellAuswahl.Items(0).Selected = True
-            Dim zeile = verwalten.DataGridViewPositionen.Rows(0)
-            Assert.Equal("7", CStr(zeile.Cells(0).Value))
-            Assert.Equal("Schraube 4x40", CStr(zeile.Cells(1).Value))
-            Assert.Equal("1000100001", CStr(zeile.Cells(2).Value))
+            Assert.Equal(2, verwalten.ListViewBestellAuswahl.Items.Count)
+            ' One order's positions after the other's: the grid is rebuilt on each selection.
+            For Each eintrag As ListViewItem In verwalten.ListViewBestellAuswahl.Items
+                Dim auftrag = CType(eintrag.Tag, AuftragAuflistung)
+                Assert.Equal("1", auftrag.quantityPositions)
+                eintrag.Selected = True
+                Dim zeile = verwalten.DataGridViewPositionen.Rows(0)
+                If auftrag.Auftragsnummer = "4500000001" Then
+                    Assert.Equal("Baustelle Nord", auftrag.kommission)
+                    Assert.Equal({"7", "Schraube 4x40", "1000100001"}, {CStr(zeile.Cells(0).Value), CStr(zeile.Cells(1).Value), CStr(zeile.Cells(2).Value)})
+                Else
+                    Assert.Equal({"2", "Montageschaum", "1000200001"}, {CStr(zeile.Cells(0).Value), CStr(zeile.Cells(1).Value), CStr(zeile.Cells(2).Value)})
+                End If
+                eintrag.Selected = False
+            Next
             verwalten.Close()
         End Using
     End Sub
