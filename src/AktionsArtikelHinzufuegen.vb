@@ -47,13 +47,13 @@ Public Class AktionsArtikelHinzufuegen
     Private Sub AktionsArtikelHinzufuegen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Cursor = Cursors.WaitCursor
         Try
-            PictureBoxArtikelbild.Image = New Bitmap(ArtikelFunktionen.ArtikelbilderDownload(_Artikel.Bildurl))
             LabelArtikelbeschreibung.Text = _Artikel.Beschreibung
             ' The order quantity is preset to one packaging unit.
             TextBoxMenge.Text = _Artikel.VPE
             LabelPreis.Text = FormatCurrency(_Artikel.Aktionspreis.ToString) 'Im Aktionsfall wird der Aktionspreis berücksichtigt
             LabelVPE.Text = _Artikel.VPE & " " & _Artikel.Mengeneinheit
             LabelArtNr.Text = _Artikel.BELSAROArtikelnummer
+            PictureBoxArtikelbild.Image = New Bitmap(ArtikelFunktionen.ArtikelbilderDownload(_Artikel.Bildurl))
         Catch ex As Exception
         End Try
         Me.Cursor = Cursors.Default

@@ -184,9 +184,11 @@ Partial Public Class Startform
 
                 'Bilder runterladen und in Liste speichern
                 Dim Picanlegen As New PictureBox
-                ' A failing download or bitmap leaves through the outer catch. Boxes built so far
-                ' stay, and the remaining articles get none.
-                Picanlegen.Image = New Bitmap(ArtikelFunktionen.ArtikelbilderDownload(AktionsArtikelListe(i2).Bildurl))
+                ' A failing download or bitmap leaves this box without a picture.
+                Try
+                    Picanlegen.Image = New Bitmap(ArtikelFunktionen.ArtikelbilderDownload(AktionsArtikelListe(i2).Bildurl))
+                Catch
+                End Try
                 Picanlegen.SizeMode = PictureBoxSizeMode.Zoom
                 Picanlegen.Height = 100
                 Picanlegen.Width = 100
@@ -245,9 +247,10 @@ Partial Public Class Startform
 
                 End If
             End If
-        Catch
+        Catch ex As Exception
             ' Restores the cursor if the dialog or the booking throws.
             Me.Cursor = Cursors.Default
+            MsgBox(ex.Message)
         End Try
     End Sub
 
