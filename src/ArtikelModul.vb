@@ -136,17 +136,18 @@ Module ArtikelModul
             NewArticle.PRODUCT_ORDER = art.Elements("PRODUCT_DETAILS").Elements("PRODUCT_ORDER").Value
             'Marketart
             NewArticle.SPECIAL_TREATMENT_CLASS = art.Elements("PRODUCT_DETAILS").Elements("SPECIAL_TREATMENT_CLASS").Value
-            ' One bad FORDER value drops the whole feature list, and FEATURE_List keeps its
-            ' previous value.
+            ' A FORDER value that is not numeric leaves that feature's FORDER unset. Any other error
+            ' drops the whole feature list, and FEATURE_List keeps its previous value.
             Try
                 Dim FEATUREList As New List(Of fssfeature)
                 For Each artf As XElement In art.Descendants("PRODUCT_FEATURES").Elements("FEATURE")
 
                     Dim tmpFeature As New fssfeature
                     tmpFeature.FNAME = artf.Elements("FNAME").Value
-                    ' CInt throws on a value that is not numeric, which ends the whole feature
-                    ' block.
-                    tmpFeature.FORDER = CInt(artf.Elements("FORDER").Value)
+                    ' FORDER is only set when the value is numeric.
+                    If IsNumeric(artf.Elements("FORDER").Value) Then
+                        tmpFeature.FORDER = CInt(artf.Elements("FORDER").Value)
+                    End If
                     tmpFeature.FVALUE = artf.Elements("FVALUE").Value
                     FEATUREList.Add(tmpFeature)
 
