@@ -76,8 +76,9 @@ Public Class ArtikelScan
                 End If
             End If
 
-        Catch
-
+        Catch ex As Exception
+            ToolStripProgressBar1.Visible = False
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -248,6 +249,7 @@ Public Class ArtikelScan
 
     Private Sub ListBoxArtikelauswahl_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBoxArtikelauswahl.SelectedValueChanged
         Dim Artikel As Artikel = ListBoxArtikelauswahl.SelectedItem
+        LabelArtikelkennzeichen.Text = ""
         ' The hidden LabelArtikelkennzeichen carries the article code to both add handlers. Z and
         ' P offer a cut-to-size dialog and close this form only if accepted. R and A always open
         ' their mixing dialog and close. K marks a kanban position. Any other code clears the mark
@@ -473,8 +475,9 @@ Public Class ArtikelScan
             ToolStripProgressBar1.Visible = True
             Call ArtikelAbrufen()
             ToolStripProgressBar1.Visible = False
-        Catch
-
+        Catch ex As Exception
+            ToolStripProgressBar1.Visible = False
+            MsgBox(ex.Message)
         End Try
 
     End Sub
