@@ -25,6 +25,8 @@ Public Class Auftragsverfolgung
         ' A fresh instance on every call means the loop below lists only what this call fetched,
         ' never results from an earlier query.
         avf = New AuftraegeAuftragsverfolgung
+        ' Any other query replaces the list, so paging stays off until Button1 loads a first page again.
+        If typ <> "20igerSchritt" Then ButtonVor.Enabled = False
         ' Every branch except the paging one rebuilds the same six columns and clears the items
         ' before the loop adds the new orders.
         Select Case typ
