@@ -274,6 +274,10 @@ Public Class BELSAROZugangsdaten
                     Next
                 Catch
                 End Try
+                If statuscode.Length = 0 Then
+                    MsgBox(lang_messages_BitteZugangsdatenPruefen)
+                    Exit Sub
+                End If
                 ' Kundennummer aus der Antwort wird übernommen
                 TextBoxKundennummer.Text = statuscode
                 '  belsaro Zugang der Liste hinzufügen
@@ -349,7 +353,8 @@ Public Class BELSAROZugangsdaten
                     TextBoxName.Text = ""
                     TextBoxPasswort.Text = ""
             End Select
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -403,7 +408,8 @@ Public Class BELSAROZugangsdaten
                     TextBoxName.Text = ""
                     TextBoxPasswort.Text = ""
             End Select
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub zugangHinzufuegenGriechenland()
@@ -456,7 +462,8 @@ Public Class BELSAROZugangsdaten
                     TextBoxName.Text = ""
                     TextBoxPasswort.Text = ""
             End Select
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -510,7 +517,8 @@ Public Class BELSAROZugangsdaten
                     TextBoxName.Text = ""
                     TextBoxPasswort.Text = ""
             End Select
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -564,7 +572,8 @@ Public Class BELSAROZugangsdaten
                     TextBoxName.Text = ""
                     TextBoxPasswort.Text = ""
             End Select
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub zugangHinzufuegenTschechien()
@@ -617,7 +626,8 @@ Public Class BELSAROZugangsdaten
                     TextBoxName.Text = ""
                     TextBoxPasswort.Text = ""
             End Select
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -625,7 +635,7 @@ Public Class BELSAROZugangsdaten
         Try
             If ListViewZugaenge.SelectedItems.Count > 0 Then
                 For Each z As belsaro24zugang In zl
-                    If z.Name = CType(ListViewZugaenge.SelectedItems.Item(0).Tag, belsaro24zugang).Name Then
+                    If z Is CType(ListViewZugaenge.SelectedItems.Item(0).Tag, belsaro24zugang) Then
                         zl.Remove(z)
                         Exit For
                     End If
@@ -671,7 +681,7 @@ Public Class BELSAROZugangsdaten
 
     Private Sub TextBoxPasswort_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBoxPasswort.KeyUp
         If e.KeyCode = Keys.Enter Then
-            Call zugangHinzufuegen()
+            Call ButtonHinzufuegen_Click(ButtonHinzufuegen, EventArgs.Empty)
         End If
     End Sub
 
