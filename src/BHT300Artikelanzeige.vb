@@ -186,7 +186,8 @@ Public Class BHT300Artikelanzeige
                 End If
             Next
 
-        Catch
+        Catch ex As Exception
+            If al Is Nothing Then al = New List(Of Artikel)
         End Try
 
         ' In version-1 mode the order is sent from the constructor, before the form is shown.
@@ -294,7 +295,12 @@ Public Class BHT300Artikelanzeige
 
         '##############################################################################################################
         If buffer.Length > 0 Then
-            Dim belegIdentRuecklaufID As String = ws_Version1order.BestellungImVersion1ModusUebermitteln_2013_06_13("YOUR_ORDER_SERVICE_PASSWORD", buffer, lang_startform_titel & My.Application.Info.Version.ToString, common.BELSAROKundennummer, common.KundennameAusKundenzugang, "Version1Modus")
+            Dim belegIdentRuecklaufID As String = String.Empty
+            Try
+                belegIdentRuecklaufID = ws_Version1order.BestellungImVersion1ModusUebermitteln_2013_06_13("YOUR_ORDER_SERVICE_PASSWORD", buffer, lang_startform_titel & My.Application.Info.Version.ToString, common.BELSAROKundennummer, common.KundennameAusKundenzugang, "Version1Modus")
+            Catch ex As Exception
+                belegIdentRuecklaufID = String.Empty
+            End Try
             ' Only the exact reply "true" counts as success. Any other reply leaves artLi Nothing.
             If belegIdentRuecklaufID = "true" Then
                 MsgBox(lang_messages_AuftragErfolgreichUebermittelt)
@@ -376,6 +382,7 @@ Public Class BHT300Artikelanzeige
     End Sub
 
     Private Sub Button_AddOrder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_AddOrder.Click
+        If artLi Is Nothing Then artLi = New List(Of Artikel)
         For x As Integer = 0 To ListViewArtikel.Items.Count - 1
             Try
                 Dim neuerArt As Artikel = ListViewArtikel.Items.Item(x).Tag
