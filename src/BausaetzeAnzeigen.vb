@@ -38,8 +38,9 @@ Public Class BausaetzeAnzeigen
 
         BausatzdateienLaden()
         ' The local list is built from file names and the online list from the service. If the
-        ' online query fails, its list is empty, so any local file makes this True.
-        If BausaetzePruefenObEsNeueGibt(AlleVorhandeneBausaetzeAuflisten, AlleVorhandeneOnlineBausaetzeAuflisten) Then
+        ' online query fails, its list is Nothing and no comparison is made.
+        Dim onlineBausaetze As List(Of Bausatzkontrolle) = AlleVorhandeneOnlineBausaetzeAuflisten()
+        If onlineBausaetze IsNot Nothing AndAlso BausaetzePruefenObEsNeueGibt(AlleVorhandeneBausaetzeAuflisten, onlineBausaetze) Then
             MsgBox(lang_bausaetze_msgbox_es_gibt_neue_Bausaetze)
             ToolStripButtonBausaetzeAktualisieren.Enabled = True
         End If
@@ -172,14 +173,15 @@ Public Class BausaetzeAnzeigen
             With Me.ListViewBausatzArtikel.SelectedItems
                 If .Count > 0 Then
                     ' A double-click adds the item only if its quantity column is numeric. All
-                    ' exceptions are swallowed.
+                    ' exceptions are shown in a message box.
                     If .Item(0).SubItems.Count > 2 AndAlso IsNumeric(.Item(0).SubItems(2).Text) Then
                         Startform.ArtikelPositionHinzufuegen(.Item(0).Text, .Item(0).SubItems(1).Text, .Item(0).SubItems(2).Text, .Item(0).SubItems(3).Text, "", "", "", "", "", "", "", "")
                         letzteOffeneBestellungSpeichern()
                     End If
                 End If
             End With
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -216,17 +218,6 @@ Public Class BausaetzeAnzeigen
             End If
 
             If BausatzDirectory.Exists Then
-                'Ordner leeren
-                Try
-                    ' The folder is emptied before any download, so a failed service call leaves
-                    ' it empty or partly filled. If one delete throws, the remaining files stay
-                    ' and are overwritten only by a download with the same name.
-                    For Each files As IO.FileInfo In BausatzDirectory.GetFiles()
-                        files.Delete()
-                    Next
-                Catch
-
-                End Try
 
 
                 'online laden
@@ -268,6 +259,19 @@ Public Class BausaetzeAnzeigen
                 ' fields nothing is downloaded.
                 Dim publichausatz() As String = Split(BausatzWebservice.GetPublicCustomerBausaetze("YOUR_SERVICE_KEY", BELSAROKundennummer), "|")
 
+                'Ordner leeren
+                Try
+                    ' The folder is emptied only after the service has returned the public list,
+                    ' so a failed service call leaves the local kits in place. If one delete
+                    ' throws, the remaining files stay and are overwritten only by a download with
+                    ' the same name.
+                    For Each files As IO.FileInfo In BausatzDirectory.GetFiles()
+                        files.Delete()
+                    Next
+                Catch
+
+                End Try
+
                 Dim basispub As String = String.Empty
                 Dim liste As New List(Of String)
 
@@ -278,20 +282,23 @@ Public Class BausaetzeAnzeigen
                     Next
                 End If
 
-                ' An exception from any kit ends this loop, and the kits after it are not written.
-                Try
-                    'Public Bausätze laden
-                    For Each bausatz As String In liste
+                ' An exception from one kit is reported after the public and private loops, and the
+                ' kits after it are still written.
+                Dim fehlerBausaetze As String = String.Empty
+                'Public Bausätze laden
+                For Each bausatz As String In liste
+                    Try
                         Dim zielPfad As String = BausatzPfadImOrdner(BausatzDirectory, bausatz)
                         If zielPfad Is Nothing Then Continue For
+                        Dim inhalt As String = BausatzWebservice.GetPublicBausatzLaden(bausatz)
                         ' False means overwrite, not append.
-                        Dim dateistream As New IO.StreamWriter(zielPfad, False)
-                        dateistream.Write(BausatzWebservice.GetPublicBausatzLaden(bausatz))
-                        dateistream.Dispose()
-                    Next
-                Catch
-
-                End Try
+                        Using dateistream As New IO.StreamWriter(zielPfad, False)
+                            dateistream.Write(inhalt)
+                        End Using
+                    Catch ex As Exception
+                        fehlerBausaetze &= bausatz & ": " & ex.Message & vbCrLf
+                    End Try
+                Next
 
 
                 ' Privatebausätze laden
@@ -307,17 +314,19 @@ Public Class BausaetzeAnzeigen
                     Next
                 End If
 
-                Try
-                    For Each bausatz As String In liste
+                For Each bausatz As String In liste
+                    Try
                         Dim zielPfad As String = BausatzPfadImOrdner(BausatzDirectory, bausatz)
                         If zielPfad Is Nothing Then Continue For
-                        Dim dateistream As New IO.StreamWriter(zielPfad, False)
-                        dateistream.Write(BausatzWebservice.GetPrivateBausatzLaden(bausatz))
-                        dateistream.Dispose()
-                    Next
-                Catch
-
-                End Try
+                        Dim inhalt As String = BausatzWebservice.GetPrivateBausatzLaden(bausatz)
+                        Using dateistream As New IO.StreamWriter(zielPfad, False)
+                            dateistream.Write(inhalt)
+                        End Using
+                    Catch ex As Exception
+                        fehlerBausaetze &= bausatz & ": " & ex.Message & vbCrLf
+                    End Try
+                Next
+                If fehlerBausaetze <> String.Empty Then MsgBox(fehlerBausaetze)
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -332,16 +341,6 @@ Public Class BausaetzeAnzeigen
             End If
 
             If BausatzDirectory.Exists Then
-                'Ordner leeren
-                Try
-                    For Each files As IO.FileInfo In BausatzDirectory.GetFiles()
-                        files.Delete()
-                    Next
-                Catch
-
-                End Try
-
-
                 'online laden
                 Dim BausatzWebservice As New ws_logs_Bausaetze.bausaetze
                 Try
@@ -378,6 +377,14 @@ Public Class BausaetzeAnzeigen
                 ' This variant splits on ";" instead of "|", and its first field is a base that is
                 ' prefixed to every kit name. Example: "B;a.xml" downloads B & "a.xml".
                 Dim publichausatzUrl() As String = Split(BausatzWebservice.GetAllPublicURLBausaetzeInternational("griechenland"), ";")
+                'Ordner leeren
+                Try
+                    For Each files As IO.FileInfo In BausatzDirectory.GetFiles()
+                        files.Delete()
+                    Next
+                Catch
+
+                End Try
                 Dim BasipublicUrl As String = String.Empty
                 Dim liste As New List(Of String)
 
@@ -484,7 +491,7 @@ Public Class BausaetzeAnzeigen
             Next
 
         Catch
-
+            Return Nothing
         End Try
 
         Return zurueZu
@@ -550,7 +557,8 @@ Public Class BausaetzeAnzeigen
             ' row qualified.
             letzteOffeneBestellungSpeichern()
             MsgBox(lang_bausatzfinder_msgbox_inhalt_erfolgsmeldung_Artikeluebernahme)
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
 
