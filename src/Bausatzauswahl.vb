@@ -4,6 +4,7 @@
 ''' </summary>
 Public Class Bausatzauswahl
     Private _aktualisieren As Boolean
+    Private _gespeichert As Boolean
     Public Sub New()
 
         ' Dieser Aufruf ist für den Designer erforderlich.
@@ -24,7 +25,7 @@ Public Class Bausatzauswahl
     End Sub
 
     Private Sub AlleVerfuegbarenBausaetzeLaden()
-        ' Any failure here leaves the list empty or partly filled, and no message is shown.
+        ' Any failure here leaves the list empty or partly filled; a message is shown and saving is disabled.
         Try
             Dim addlogosbausaetze As New ws_logs_Bausaetze.bausaetze
             Try
@@ -69,6 +70,9 @@ Public Class Bausatzauswahl
                 Next
             End If
         Catch ex As Exception
+            ButtonSpeichern.Enabled = False
+            ButtonSpeichernUndAktualisieren.Enabled = False
+            MsgBox("Fehler beim Laden der Bausätze! Bitte versuchen Sie es später noch einmal.")
         End Try
     End Sub
 
@@ -115,6 +119,9 @@ Public Class Bausatzauswahl
                 Next
             End If
         Catch ex As Exception
+            ButtonSpeichern.Enabled = False
+            ButtonSpeichernUndAktualisieren.Enabled = False
+            MsgBox("Fehler beim Laden der Bausätze! Bitte versuchen Sie es später noch einmal.")
         End Try
     End Sub
 
@@ -125,6 +132,7 @@ Public Class Bausatzauswahl
 
     Private Sub speichern()
         Me.Cursor = Cursors.WaitCursor
+        _gespeichert = False
         Try
             Dim addlogosbausaetze As New ws_logs_Bausaetze.bausaetze
             Try
@@ -160,20 +168,23 @@ Public Class Bausatzauswahl
                 ausgewaehlt += Me.CheckedListBoxBausaetze.CheckedItems(i) & ";"
             Next
             Dim antwort As String = addlogosbausaetze.SetPublicCustomerBausaetze("<WEBSERVICE_KEY>", common.BELSAROKundennummer, ausgewaehlt)
-            ' Only the exact reply "true" counts as success. If the call throws, no message is
-            ' shown and the dialog still closes.
+            ' Only the exact reply "true" counts as success. If the call throws, the same message
+            ' is shown and the dialog still closes.
             If antwort <> "true" Then
                 MsgBox("Fehler beim speichern! Bitte versuchen Sie es später noch einmal.")
+            Else
+                _gespeichert = True
             End If
         Catch ex As Exception
+            MsgBox("Fehler beim speichern! Bitte versuchen Sie es später noch einmal.")
         End Try
         Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub ButtonSpeichernUndAktualisieren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSpeichernUndAktualisieren.Click
         speichern()
-        ' This is set even when saving failed, because speichern reports no result.
-        _aktualisieren = True
+        ' This is set only when saving succeeded.
+        _aktualisieren = _gespeichert
         Me.Close()
     End Sub
 
