@@ -129,6 +129,7 @@ Public Class BestellungenAnzeigen
             If di.Exists Then
                 dis = di.GetFiles()
                 For Each File As IO.FileInfo In dis
+                    Try
                     'Temporaere Werte festlegen
                     Dim newKommission As String = String.Empty
                     Dim newDate As String = String.Empty
@@ -175,12 +176,14 @@ Public Class BestellungenAnzeigen
                         ' never listed. The status is always stored as "Bestellt".
                         ListBestellungen.Add(New AuftragAuflistung(newKommission, newDate, newLocation, newAdress, newPartialShipmentAllowed, newInfo1, newQuantityPositions, File.FullName, newOrderNumber, "Bestellt", ""))
                     End If
+                    Catch exDatei As Exception
+                    End Try
                 Next
             End If
             Return ListBestellungen
         Catch ex As Exception
-            ' One unreadable or malformed file ends the whole loop. Orders already read are
-            ' discarded as well, and the window shows an empty list.
+            ' An unreadable or malformed file is skipped. Any other error discards the orders
+            ' already read as well, and the window shows an empty list.
             ListBestellungen.Clear()
             Return ListBestellungen
         End Try

@@ -153,8 +153,8 @@ Public Class BestellungenVerwalten
     End Sub
     ''' <summary>
     ''' Returns one entry per order file whose header has a non-empty Kommission. A missing folder
-    ''' gives an empty list. An exception from any file ends the scan, and the caller gets only the
-    ''' orders read before that file.
+    ''' gives an empty list. A file that throws while being read is skipped, and the scan goes on
+    ''' with the next file.
     ''' </summary>
     Private Function BestellungenEinlesen() As List(Of AuftragAuflistung)
         Dim auftragsliste As New List(Of AuftragAuflistung)
@@ -166,6 +166,7 @@ Public Class BestellungenVerwalten
             Dim File As FileInfo
             If OrderDirectory.Exists = True Then
                 For Each File In OrderDirectory.GetFiles
+                    Try
                     Dim Kommission As String = String.Empty
                     Dim CreationDate As String = String.Empty
                     Dim LastChange As String = String.Empty
@@ -178,7 +179,7 @@ Public Class BestellungenVerwalten
                     Dim Auftragsstatus As String = String.Empty
 
                     ' Every file in the folder is parsed as XML. A file that is not valid XML
-                    ' throws here and stops the whole scan.
+                    ' throws here and is skipped.
                     Dim sProduct = From Product In XDocument.Load(File.FullName).Elements("root").Elements("headerInformation") _
                                    Let xe = Product _
                                    Select xe
@@ -247,6 +248,8 @@ Public Class BestellungenVerwalten
                     If Kommission <> String.Empty Then
                         auftragsliste.Add(New AuftragAuflistung(Kommission, CreationDate, Location, Adress, PartialShipmentAllowed, info1, quantityPositions, File.FullName, Auftragsnummer, Auftragsstatus, LastChange))
                     End If
+                    Catch exDatei As Exception
+                    End Try
                 Next
             End If
             Return auftragsliste
@@ -268,7 +271,7 @@ Public Class BestellungenVerwalten
                 Me._AuftragSpeichernAdress = Tmp_Auftrag.adress
                 Me._AuftragSpeichernInfo1 = Tmp_Auftrag.info1
                 Me._AuftragSpeichernKommission = Tmp_Auftrag.kommission
-                Me._AuftragSpeichernLocation = Tmp_Auftrag.kommission
+                Me._AuftragSpeichernLocation = Tmp_Auftrag.locationId
                 Me._AuftragSpeichernPartialShipmentAllowed = Tmp_Auftrag.partialShipmentAllowed
                 Me._AuftragSpeichernCreationDatum = Tmp_Auftrag.creationDate
                 ' The item grid is reloaded from the file on every selection, not taken from the
@@ -322,6 +325,7 @@ Public Class BestellungenVerwalten
                         ' The fields reset here show blank for an article that lacks the element,
                         ' instead of repeating the previous article's value.
                         Position_description = String.Empty
+                        Position_articleOrderInfo = String.Empty
                         Position_belsaroItemNumber = String.Empty
                         Position_orderQuantity = String.Empty
                         Position_quantitySupplied = String.Empty
