@@ -99,8 +99,8 @@ Public Class BestellvorschlagAuswaehlen
 
     Private Function BestellvorschlaegeAuflisten() As List(Of RowBestellvorschlag)
         Dim resultliste As New List(Of RowBestellvorschlag)()
-        ' Any exception, such as an unreadable file or a missing header element, ends the scan and
-        ' returns the rows gathered before it. A missing folder gives an empty list.
+        ' An unreadable file or a missing header element skips only that file, and the scan goes
+        ' on with the next one. A missing folder gives an empty list.
         Try
             ' The folder path is plain concatenation with a single "\" after OrdnerStamm, so the
             ' two subfolder settings must bring their own leading separators. Example: "C:\Daten",
@@ -108,6 +108,7 @@ Public Class BestellvorschlagAuswaehlen
             Dim verzAuftragsstamm As New DirectoryInfo(My.Settings.OrdnerStamm & "\" & BELSAROKundennummer & My.Settings.OrdnerBestellungenStamm & My.Settings.OrdnerBestellungenVorlage)
             If verzAuftragsstamm.Exists Then
                 For Each HeaderFile As System.IO.FileInfo In verzAuftragsstamm.GetFiles
+                    Try
                     ' The extension is compared in upper case, so ".xml" and ".Xml" match too. XML
                     ' files carry their header as child elements under root/headerInformation.
                     If HeaderFile.Extension.ToUpper = ".XML" Then
@@ -149,6 +150,8 @@ Public Class BestellvorschlagAuswaehlen
                             resultliste.Add(New RowBestellvorschlag(NameHeader, ErstellungsdatumHeader, AnzahlPositionenHeader, HeaderFile.FullName))
                         End If
                     End If
+                    Catch
+                    End Try
                 Next
 
             End If
@@ -180,7 +183,7 @@ Public Class BestellvorschlagAuswaehlen
 
         Try
             If ListView1.SelectedItems.Count > 0 Then
-                Dim bestellvorschlag As RowBestellvorschlag = CType(ListView1.FocusedItem.Tag, RowBestellvorschlag)
+                Dim bestellvorschlag As RowBestellvorschlag = CType(ListView1.SelectedItems(0).Tag, RowBestellvorschlag)
                 _ausgewaehlteDatei = bestellvorschlag.DateiPfad
                 result = True
             End If
@@ -215,7 +218,7 @@ Public Class BestellvorschlagAuswaehlen
 
         Try
             If ListView1.SelectedItems.Count > 0 Then
-                Dim bestellvorschlag As RowBestellvorschlag = CType(ListView1.FocusedItem.Tag, RowBestellvorschlag)
+                Dim bestellvorschlag As RowBestellvorschlag = CType(ListView1.SelectedItems(0).Tag, RowBestellvorschlag)
                 ' The list is rebuilt after deleting so the removed row disappears.
                 File.Delete(bestellvorschlag.DateiPfad)
                 AuflistungStarten()
@@ -482,8 +485,9 @@ Public Class BestellvorschlagAuswaehlen
             End If
             ' StreamWriter with a path replaces an existing file, so downloading a proposal again
             ' overwrites the local copy of the same name.
+            Dim inhalt As String = common.FromBase64(Scanwarenkoerbe)
             Dim outputstreamtemp As New StreamWriter(zielpfad)
-            outputstreamtemp.Write(common.FromBase64(Scanwarenkoerbe))
+            outputstreamtemp.Write(inhalt)
             outputstreamtemp.Close()
             outputstreamtemp.Dispose()
 
@@ -534,8 +538,9 @@ Public Class BestellvorschlagAuswaehlen
             If zielpfad Is Nothing Then
                 Return
             End If
+            Dim inhalt As String = common.FromBase64(Scanwarenkoerbe)
             Dim outputstreamtemp As New StreamWriter(zielpfad)
-            outputstreamtemp.Write(common.FromBase64(Scanwarenkoerbe))
+            outputstreamtemp.Write(inhalt)
             outputstreamtemp.Close()
             outputstreamtemp.Dispose()
 
