@@ -125,9 +125,9 @@ Public Class EinstellungenGrund
                 GroupBoxWeitereEinstellungen.Visible = False
             Case "Deutschland"
                 GroupBoxWeitereEinstellungen.Visible = True
-                ' This reads the stored setting, not the checkbox, because at load this runs
-                ' before the checkbox is filled.
-                If My.Settings.ExportfunktionAnAus = True Then
+                ' This reads the checkbox. At load it still holds its designer value here, and
+                ' its CheckedChanged handler sets the combo when the stored value is filled in.
+                If CheckBoxExportfunktion.Checked = True Then
                     ComboBoxExportEinstellung.Visible = True
                 Else
                     ComboBoxExportEinstellung.Visible = False
@@ -246,6 +246,7 @@ Public Class EinstellungenGrund
                     ' Image.FromFile keeps the logo file open until the bitmap is disposed, so bm
                     ' must be released before File.Copy overwrites that same file.
                     If bm IsNot Nothing Then
+                        PictureBoxLogo.Image = Nothing
                         bm.Dispose()
                     End If
                     ' An existing logo file is overwritten.
@@ -316,6 +317,7 @@ Public Class EinstellungenGrund
             Case False
                 GroupBoxProxyEinstellungen.Enabled = True
                 CheckBoxBenutzerAnAus.Enabled = True
+                GroupBoxBenutzerdaten.Enabled = CheckBoxBenutzerAnAus.Checked
         End Select
     End Sub
 
