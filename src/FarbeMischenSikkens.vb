@@ -43,7 +43,7 @@ Public Class FarbeMischenSikkens
         Try
             ' Typing allows only digits, but pasted text bypasses that, so the quantity is checked
             ' again here.
-            If IsNumeric(TextBoxAnzahl.Text) Then
+            If IsNumeric(TextBoxAnzahl.Text) AndAlso CDbl(TextBoxAnzahl.Text) > 0 Then
                 With _artikel
                     ' Menge must be set before the call below, which reads it from the article.
                     .Menge = CDbl(TextBoxAnzahl.Text)
@@ -57,7 +57,8 @@ Public Class FarbeMischenSikkens
                 MsgBox("Eingaben prüfen!")
             End If
 
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -81,6 +82,7 @@ Public Class FarbeMischenSikkens
     ''' 10.
     ''' </summary>
     Private Sub LabelplusFarbe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelplusFarbe.Click
+        If IsNumeric(TextBoxAnzahl.Text) Then _artikel.Menge = CDbl(TextBoxAnzahl.Text)
         With _artikel
             .Menge += _artikel.VPE
         End With
@@ -91,6 +93,7 @@ Public Class FarbeMischenSikkens
     ''' There is no lower bound, so Menge can reach zero or go negative.
     ''' </summary>
     Private Sub LabelminusFarbe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelminusFarbe.Click
+        If IsNumeric(TextBoxAnzahl.Text) Then _artikel.Menge = CDbl(TextBoxAnzahl.Text)
         With _artikel
             .Menge -= _artikel.VPE
         End With
