@@ -60,7 +60,7 @@ Public Class FarbeMischenZobel
 
             ' The check still matters because pasted text is not filtered. An empty box also fails
             ' here and shows the message.
-            If IsNumeric(TextBoxAnzahl.Text) Then
+            If IsNumeric(TextBoxAnzahl.Text) AndAlso CDbl(TextBoxAnzahl.Text) > 0 Then
 
 
                 With _artikel
@@ -79,7 +79,8 @@ Public Class FarbeMischenZobel
             Else
                 MsgBox("Eingaben prüfen!")
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -99,6 +100,7 @@ Public Class FarbeMischenZobel
     Private Sub LabelplusFarbe_Click(sender As Object, e As EventArgs) Handles LabelplusFarbe.Click
 
         ' Menge changes in whole packs, e.g. VPE 5: 10 becomes 15.
+        If IsNumeric(TextBoxAnzahl.Text) Then _artikel.Menge = TextBoxAnzahl.Text
         _artikel.Menge += _artikel.VPE
         TextBoxAnzahl.Text = _artikel.Menge
     End Sub
@@ -106,6 +108,7 @@ Public Class FarbeMischenZobel
     Private Sub LabelminusFarbe_Click(sender As Object, e As EventArgs) Handles LabelminusFarbe.Click
 
         ' There is no lower limit, e.g. VPE 5: 5 becomes 0, then -5.
+        If IsNumeric(TextBoxAnzahl.Text) Then _artikel.Menge = TextBoxAnzahl.Text
         _artikel.Menge -= _artikel.VPE
         TextBoxAnzahl.Text = _artikel.Menge
     End Sub
