@@ -261,7 +261,7 @@ Public Class FertigungAussenfensterbank
                     If Felder.Length >= 2 Then
                         Dim vorhanden As Boolean = False
                         For Each i As DataRow In ds.Tables("antidroehn").Rows
-                            If i("anzeigewert") = Felder(1) Then vorhanden = True
+                            If i("anzeigewert") = Felder(0) Then vorhanden = True
                         Next
 
                         ' Field 0 is shown and field 1 is passed on.
