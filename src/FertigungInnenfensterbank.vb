@@ -58,8 +58,8 @@ Public Class FertigungInnenfensterbank
             Else
                 MsgBox("Eingaben prüfen!")
             End If
-        Catch
-
+        Catch ex As Exception
+            MsgBox("Position konnte nicht hinzugefügt oder gespeichert werden: " & ex.Message)
         End Try
     End Sub
 End Class
