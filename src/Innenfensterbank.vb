@@ -125,7 +125,7 @@ Public Class Innenfensterbank
 
 
     'url für das Bild zu der Fensterbank
-    Private _bildUrl As New Uri("http://")
+    Private _bildUrl As New Uri(String.Empty, UriKind.Relative)
     ''' <summary>
     ''' The setter accepts Nothing, which replaces the initial Uri.
     ''' </summary>
