@@ -54,6 +54,7 @@ Public Class LieferanschriftWaehlen
     End Sub
 
     Private Sub ButtonAuswahl_Click(sender As Object, e As EventArgs) Handles ButtonAuswahl.Click
+        If ListBoxAdresse.SelectedItem Is Nothing Then Exit Sub
         Try
             AusgewaehlteLieferadresse = ListBoxAdresse.SelectedItem
             Lieferadresseausgewaehlt = True
@@ -64,6 +65,7 @@ Public Class LieferanschriftWaehlen
     End Sub
 
     Private Sub ButtonLieferadresseWaehlenUndStandardHinterlegen_Click(sender As Object, e As EventArgs) Handles ButtonLieferadresseWaehlenUndStandardHinterlegen.Click
+        If ListBoxAdresse.SelectedItem Is Nothing Then Exit Sub
         Try
             AusgewaehlteLieferadresse = ListBoxAdresse.SelectedItem
             ' If saving the default throws, the flag stays False and the dialog stays open.
