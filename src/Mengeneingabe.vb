@@ -78,13 +78,14 @@ Public Class Mengeneingabe
             ' Only the comma is accepted as decimal separator; a period is blocked.
             Case 8, 44 ' BACKSPACE, Komma
             Case 13 ' Enter 
-                ' Enter ends like OK but does not copy the note into Positionstext. Text that is
+                ' Enter ends like OK and copies the note into Positionstext. Text that is
                 ' not numeric, such as empty, yields 0, the same as cancelling.
                 If IsNumeric(TextBoxMenge.Text) Then
                     _Menge = Val(Replace(TextBoxMenge.Text, ",", "."))
                 Else
                     _Menge = 0
                 End If
+                _Positionstext = TextBox1.Text
                 Me.Close()
             Case Else 'nur Zahlnwerte, BACKSPACE, Komma und Enter akzeptieren
                 e.Handled = True
@@ -135,13 +136,15 @@ Public Class Mengeneingabe
     End Sub
 
     Private Sub Labelplus_Click(sender As System.Object, e As System.EventArgs) Handles Labelplus.Click
-        ' Steps from the last stored _Menge, not from typed text; with VPE 2.5, 5 becomes 7.5.
+        ' Steps from the typed quantity when numeric, else from the last stored _Menge; with VPE 2.5, 5 becomes 7.5.
+        If IsNumeric(TextBoxMenge.Text) Then _Menge = Val(Replace(TextBoxMenge.Text, ",", "."))
         _Menge += _VPE
         TextBoxMenge.Text = _Menge
     End Sub
 
     Private Sub Labelminus_Click(sender As System.Object, e As System.EventArgs) Handles Labelminus.Click
         ' There is no lower limit, so the quantity can turn negative.
+        If IsNumeric(TextBoxMenge.Text) Then _Menge = Val(Replace(TextBoxMenge.Text, ",", "."))
         _Menge -= _VPE
         TextBoxMenge.Text = _Menge
     End Sub
