@@ -37,7 +37,7 @@ Public Class PseudoArtikelErfassen
                     ' first. Example: "2,5" gives 2.5, not 2.
                     Startform.ArtikelPositionHinzufuegen(Trim(TextBoxArtikelnummer.Text), Trim(TextBoxBeschreibung.Text), Val(Replace(TextBoxMenge.Text, ",", ".")), "", "", "", "", "", "", "", "", "")
                     ' The order is saved only after the position is added. Any exception skips
-                    ' Close, and the dialog stays open with no message.
+                    ' Close, and the dialog stays open and shows the error.
                     letzteOffeneBestellungSpeichern()
                     Me.Close()
                 Else
@@ -47,7 +47,8 @@ Public Class PseudoArtikelErfassen
                 MsgBox(lang_messages_EineGueltigeMengeEingeben)
             End If
 
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
