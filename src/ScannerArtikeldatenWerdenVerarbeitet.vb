@@ -27,15 +27,20 @@ Public Class ScannerArtikeldatenWerdenVerarbeitet
     End Sub
 
     Private Sub BackgroundWorkerScannerdaten_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorkerScannerdaten.DoWork
-        ' This dialog is shown modally from the worker thread. Its list is read only after it
+        ' This dialog is shown modally on the UI thread. Its list is read only after it
         ' closes.
-        Dim BHT300 As New BHT300Artikelanzeige(datenfromBHT, _DatenXMLPfad)
-        BHT300.ShowDialog()
-        artlist = BHT300.Artikelliste
+        Me.Invoke(New MethodInvoker(Sub()
+                                        Dim BHT300 As New BHT300Artikelanzeige(datenfromBHT, _DatenXMLPfad)
+                                        BHT300.ShowDialog(Me)
+                                        artlist = BHT300.Artikelliste
+                                    End Sub))
     End Sub
 
     Private Sub BackgroundWorkerScannerdaten_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorkerScannerdaten.RunWorkerCompleted
         ' This handler runs on the UI thread and closes the form after success, error or cancel.
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message)
+        End If
         Me.Close()
     End Sub
 
