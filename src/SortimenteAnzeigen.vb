@@ -416,9 +416,10 @@ Public Class SortimenteAnzeigen
     Private Sub ButtonArtikelInSammelkorb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonArtikelInSammelkorb.Click
         Try
 
-            ' The empty Catch stops the loop at the first error without a message. Later articles
-            ' are not added.
+            ' An error for one article shows its message, and the loop goes on with the next
+            ' article.
             For Each elm As ListViewItem In Me.ListViewArtikelanzeige.Items
+                Try
 
                 If elm.SubItems.Count > 4 Then
                     Dim Mengeneinheit As String = elm.SubItems(3).Text 'Kein Text wird hinzugefügt!
@@ -434,6 +435,9 @@ Public Class SortimenteAnzeigen
                     ' stay saved.
                     letzteOffeneBestellungSpeichern()
                 End If
+                Catch ex As Exception
+                    MsgBox(ex.Message)
+                End Try
 
             Next
         Catch
