@@ -90,7 +90,7 @@ Partial Public Class Startform
 
                             'Kommission auf 12 Stellen füllen
                             Dim myKomission As String
-                            myKomission = TextBoxKommission.Text
+                            myKomission = TrennzeichenEntfernen(TextBoxKommission.Text)
                             ' The Kommission is cut to its first 12 characters and then
                             ' zero-padded on the left, so "Bau7" becomes "00000000Bau7" and an
                             ' empty field becomes twelve zeros.

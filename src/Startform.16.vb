@@ -334,7 +334,7 @@ Partial Public Class Startform
                     ' "A1;2.5;Name|". Lines with zero or negative quantity are left out.
                     For i = 0 To (DsLorvinixDB1.Auftragspositionen.Rows.Count - 1)
                         If DsLorvinixDB1.Auftragspositionen.Item(i).Bestellmenge > 0 Then
-                            Artikelstringname += DsLorvinixDB1.Auftragspositionen.Item(i).BELSAROArtikelnummer & ";" & Replace((DsLorvinixDB1.Auftragspositionen.Item(i).Bestellmenge), ",", ".") & ";" & DsLorvinixDB1.Auftragspositionen.Item(i).Bezeichnungkurz & "|"
+                            Artikelstringname += DsLorvinixDB1.Auftragspositionen.Item(i).BELSAROArtikelnummer & ";" & Replace((DsLorvinixDB1.Auftragspositionen.Item(i).Bestellmenge), ",", ".") & ";" & TrennzeichenEntfernen(DsLorvinixDB1.Auftragspositionen.Item(i).Bezeichnungkurz) & "|"
                         End If
                     Next
                     ' Only the exact reply "true" counts as success. Any other reply keeps the

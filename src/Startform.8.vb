@@ -66,6 +66,12 @@ Partial Public Class Startform
                     ' "A1;2.5;Text;KUNDEN_POSITIONSTEXT;Note|".
                     Dim LagerAuftragPositionen As String = String.Empty
                     Dim FertigungsAuftragPositionen As String = String.Empty
+                    ' Each order is saved with its own positions, and its rows leave the basket
+                    ' once it is accepted.
+                    Dim LagerArtikel As New List(Of Artikel)()
+                    Dim FertigungsArtikel As New List(Of Artikel)()
+                    Dim LagerZeilen As New List(Of System.Data.DataRow)()
+                    Dim FertigungsZeilen As New List(Of System.Data.DataRow)()
                     ' Set when any row throws while being read. Then nothing at all is sent, not
                     ' even the rows read before the error.
                     Dim Fehler As Boolean = False
@@ -91,6 +97,7 @@ Partial Public Class Startform
                                     ' production types go into FertigungsAuftragPositionen;
                                     ' "lager" and every unknown type go into
                                     ' LagerAuftragPositionen.
+                                    Dim LagerLaengeVorher As Integer = LagerAuftragPositionen.Length
                                     Select Case .Artikelauftragsart
                                         Case "fuellung" ' ##### Positionen für den Füllungsauftrag auslesen ####
                                             ' Only width and height are trimmed. All other text
@@ -103,23 +110,23 @@ Partial Public Class Startform
                                             ' culture, and the comma is then replaced by a dot.
                                             ' For example 2.5 becomes "2,5" on a German system and
                                             ' is sent as "2.5".
-                                            FertigungsAuftragPositionen = FertigungsAuftragPositionen + "9999500011;" & Replace(.Bestellmenge, ",", ".") & ";HT-Fuellung Zuschnitt;PL_MATNR;" & .BELSAROArtikelnummer & ";BREITE_MM;" & Breite & ";HOEHE_MM;" & Hoehe & ";FB_POSITIONSTEXT;" & .Artikelzusatzbemerkung & ";KUNDEN_POSITIONSTEXT;" & .ArtikelPositionstext & "|"
+                                            FertigungsAuftragPositionen = FertigungsAuftragPositionen + "9999500011;" & Replace(.Bestellmenge, ",", ".") & ";HT-Fuellung Zuschnitt;PL_MATNR;" & .BELSAROArtikelnummer & ";BREITE_MM;" & Breite & ";HOEHE_MM;" & Hoehe & ";FB_POSITIONSTEXT;" & TrennzeichenEntfernen(.Artikelzusatzbemerkung) & ";KUNDEN_POSITIONSTEXT;" & TrennzeichenEntfernen(.ArtikelPositionstext) & "|"
                                             tmpArtikelAuftragsart.ArtikelpositionBestellinfo = "Zuschnitt " & vbNewLine & "Breite: " & Breite & vbNewLine & "Höhe: " & Hoehe & vbNewLine & "Bemerkung: " & .Artikelzusatzbemerkung & vbNewLine & "Kundenpositionstext: " & .ArtikelPositionstext
                                         Case "platten" ' ##### Positionen für den Fertigungsauftrag Platten Zuschnitt ####
                                             Dim Breite As String = .Breite
                                             Breite = Trim(Breite)
                                             Dim Hoehe As String = .Hoehe
                                             Hoehe = Trim(Hoehe)
-                                            FertigungsAuftragPositionen = FertigungsAuftragPositionen + "9999500010;" & Replace(.Bestellmenge, ",", ".") & ";Platten Zuschnitt;PL_MATNR;" & .BELSAROArtikelnummer & ";BREITE_MM;" & Breite & ";HOEHE_MM;" & Hoehe & ";PL_STRUKTURVERLAUF;" & .Strukturverlauf & ";FB_POSITIONSTEXT;" & .Artikelzusatzbemerkung & ";KUNDEN_POSITIONSTEXT;" & .ArtikelPositionstext & "|"
+                                            FertigungsAuftragPositionen = FertigungsAuftragPositionen + "9999500010;" & Replace(.Bestellmenge, ",", ".") & ";Platten Zuschnitt;PL_MATNR;" & .BELSAROArtikelnummer & ";BREITE_MM;" & Breite & ";HOEHE_MM;" & Hoehe & ";PL_STRUKTURVERLAUF;" & .Strukturverlauf & ";FB_POSITIONSTEXT;" & TrennzeichenEntfernen(.Artikelzusatzbemerkung) & ";KUNDEN_POSITIONSTEXT;" & TrennzeichenEntfernen(.ArtikelPositionstext) & "|"
                                             tmpArtikelAuftragsart.ArtikelpositionBestellinfo = "Zuschnitt " & vbNewLine & "Breite: " & Breite & vbNewLine & "Höhe: " & Hoehe & vbNewLine & "Strukturverlauf: " & .Strukturverlauf & vbNewLine & "Bemerkung: " & .Artikelzusatzbemerkung & vbNewLine & "Kundenpositionstext: " & .ArtikelPositionstext
                                         Case "ralfarben"
-                                            FertigungsAuftragPositionen = FertigungsAuftragPositionen + "9999500050;" & Replace(.Bestellmenge, ",", ".") & ";Farbmischungen nach RAL;BELSARO_MATNR;" & .BELSAROArtikelnummer & ";BELSARO_FARBE_RALX;" & .RALWert & ";KUNDEN_POSITIONSTEXT;" & .ArtikelPositionstext & "|"
+                                            FertigungsAuftragPositionen = FertigungsAuftragPositionen + "9999500050;" & Replace(.Bestellmenge, ",", ".") & ";Farbmischungen nach RAL;BELSARO_MATNR;" & .BELSAROArtikelnummer & ";BELSARO_FARBE_RALX;" & TrennzeichenEntfernen(.RALWert) & ";KUNDEN_POSITIONSTEXT;" & TrennzeichenEntfernen(.ArtikelPositionstext) & "|"
                                             tmpArtikelAuftragsart.ArtikelpositionBestellinfo = "Farbmischungen nach RAL " & vbNewLine & "RAL Wert: " & .RALWert & vbNewLine & "Kundenpositionstext: " & .ArtikelPositionstext
                                         Case "ralfarbenZobel"
-                                            FertigungsAuftragPositionen = FertigungsAuftragPositionen + "9999500051;" & Replace(.Bestellmenge, ",", ".") & ";Farbmischungen nach RAL;BELSARO_MATNR;" & .BELSAROArtikelnummer & ";BELSARO_FARBE_RALX;" & .RALWert & ";KUNDEN_POSITIONSTEXT;" & .ArtikelPositionstext & "|"
+                                            FertigungsAuftragPositionen = FertigungsAuftragPositionen + "9999500051;" & Replace(.Bestellmenge, ",", ".") & ";Farbmischungen nach RAL;BELSARO_MATNR;" & .BELSAROArtikelnummer & ";BELSARO_FARBE_RALX;" & TrennzeichenEntfernen(.RALWert) & ";KUNDEN_POSITIONSTEXT;" & TrennzeichenEntfernen(.ArtikelPositionstext) & "|"
                                             tmpArtikelAuftragsart.ArtikelpositionBestellinfo = "Farbmischungen nach RAL " & vbNewLine & "RAL Wert: " & .RALWert & vbNewLine & "Kundenpositionstext: " & .ArtikelPositionstext
                                         Case "werzalit"
-                                            FertigungsAuftragPositionen = FertigungsAuftragPositionen + "9999500001;" & Replace(.Bestellmenge, ",", ".") & ";Werzalit Innenfensterbank im Zuschnitt;BELSARO_MATNR;" & .BELSAROArtikelnummer & ";IFB_W_TYP;" & .IFB_W_TYP & ";IFB_W_FARBE;" & .IFB_W_FARBE & ";IFB_W_AUSLADUNG;" & .IFB_W_AUSLADUNG & ";FB_FORM;" & .FB_FORM & ";FB_ANSCHRAUBSTEG;" & .FB_ANSCHRAUBSTEG & ";IFB_W_ABSCHLUSS_L;" & .IFB_W_ABSCHLUSS_L & ";IFB_W_ABSCHLUSS_R;" & .IFB_W_ABSCHLUSS_R & ";IFB_W_FARBE_SK;" & .IFB_W_FARBE_SK & ";FB_POSITIONSTEXT;" & .FB_POSITIONSTEXT & ";KUNDEN_POSITIONSTEXT;" & .ArtikelPositionstext & "|"
+                                            FertigungsAuftragPositionen = FertigungsAuftragPositionen + "9999500001;" & Replace(.Bestellmenge, ",", ".") & ";Werzalit Innenfensterbank im Zuschnitt;BELSARO_MATNR;" & .BELSAROArtikelnummer & ";IFB_W_TYP;" & .IFB_W_TYP & ";IFB_W_FARBE;" & .IFB_W_FARBE & ";IFB_W_AUSLADUNG;" & .IFB_W_AUSLADUNG & ";FB_FORM;" & .FB_FORM & ";FB_ANSCHRAUBSTEG;" & .FB_ANSCHRAUBSTEG & ";IFB_W_ABSCHLUSS_L;" & .IFB_W_ABSCHLUSS_L & ";IFB_W_ABSCHLUSS_R;" & .IFB_W_ABSCHLUSS_R & ";IFB_W_FARBE_SK;" & .IFB_W_FARBE_SK & ";FB_POSITIONSTEXT;" & TrennzeichenEntfernen(.FB_POSITIONSTEXT) & ";KUNDEN_POSITIONSTEXT;" & TrennzeichenEntfernen(.ArtikelPositionstext) & "|"
                                             ' Text for the saved or printed order only. It is not
                                             ' part of the string sent to the service.
                                             tmpArtikelAuftragsart.ArtikelpositionBestellinfo = "Zuschnöitt Werzalit IB " & vbNewLine & "Art.Nr.: " & .BELSAROArtikelnummer & vbNewLine & "Typ: " & .IFB_W_TYP & vbNewLine & "Farbe: " & .IFB_W_FARBE & vbNewLine & "Ausladung: " & .IFB_W_AUSLADUNG & vbNewLine & "Form: " & .FB_FORM & vbNewLine & "Abschraubsteg: " & .FB_ANSCHRAUBSTEG & vbNewLine & "Abschluss links: " & .IFB_W_ABSCHLUSS_L & vbNewLine & "Abschluss rechts: " & .IFB_W_ABSCHLUSS_R & vbNewLine & "Farbe SK: " & .IFB_W_FARBE_SK & vbNewLine & "Bemerkung: " & .FB_POSITIONSTEXT & vbNewLine & "Kundenpositionstext: " & .ArtikelPositionstext
@@ -128,36 +135,43 @@ Partial Public Class Startform
                                             ' IFB_W_ABSCHLUSS_L is sent as IFB_GTEQ_ENDKAPPE, and
                                             ' IFB_W_ABSCHLUSS_R and IFB_W_FARBE_SK are not sent
                                             ' for this type.
-                                            FertigungsAuftragPositionen = FertigungsAuftragPositionen + "9999500002;" & Replace(.Bestellmenge, ",", ".") & ";GreenteQ Innenfensterbank im Zuschnitt;BELSARO_MATNR;" & .BELSAROArtikelnummer & ";IFB_GTEQ_TYP;" & .IFB_W_TYP & ";IFB_GTEQ_FARBE;" & .IFB_W_FARBE & ";IFB_GTEQ_AUSLADUNG;" & .IFB_W_AUSLADUNG & ";FB_FORM;" & .FB_FORM & ";FB_ANSCHRAUBSTEG;" & .FB_ANSCHRAUBSTEG & ";IFB_GTEQ_ENDKAPPE;" & .IFB_W_ABSCHLUSS_L & ";FB_POSITIONSTEXT;" & .FB_POSITIONSTEXT & ";KUNDEN_POSITIONSTEXT;" & .ArtikelPositionstext & "|"
+                                            FertigungsAuftragPositionen = FertigungsAuftragPositionen + "9999500002;" & Replace(.Bestellmenge, ",", ".") & ";GreenteQ Innenfensterbank im Zuschnitt;BELSARO_MATNR;" & .BELSAROArtikelnummer & ";IFB_GTEQ_TYP;" & .IFB_W_TYP & ";IFB_GTEQ_FARBE;" & .IFB_W_FARBE & ";IFB_GTEQ_AUSLADUNG;" & .IFB_W_AUSLADUNG & ";FB_FORM;" & .FB_FORM & ";FB_ANSCHRAUBSTEG;" & .FB_ANSCHRAUBSTEG & ";IFB_GTEQ_ENDKAPPE;" & .IFB_W_ABSCHLUSS_L & ";FB_POSITIONSTEXT;" & TrennzeichenEntfernen(.FB_POSITIONSTEXT) & ";KUNDEN_POSITIONSTEXT;" & TrennzeichenEntfernen(.ArtikelPositionstext) & "|"
                                             tmpArtikelAuftragsart.ArtikelpositionBestellinfo = "Zuschnitt greenteQ IB " & vbNewLine & "Art.Nr.: " & .BELSAROArtikelnummer & vbNewLine & "Typ: " & .IFB_W_TYP & vbNewLine & "Farbe: " & .IFB_W_FARBE & vbNewLine & "Ausladung: " & .IFB_W_AUSLADUNG & vbNewLine & "Form: " & .FB_FORM & vbNewLine & "Abschraubsteg: " & .FB_ANSCHRAUBSTEG & vbNewLine & "Endkappe: " & .IFB_W_ABSCHLUSS_L & vbNewLine & "Bemerkung: " & .FB_POSITIONSTEXT & vbNewLine & "Kundenpositionstext: " & .ArtikelPositionstext
                                         Case "sprela" ' ##### Positionen für den Fertigungsauftrag Platten Zuschnitt Sprela ####
                                             ' IFB_W_ABSCHLUSS_L is sent as IFB_SPRELA_EKTYP and
                                             ' IFB_W_FARBE_SK as IFB_SPRELA_EKFARBE.
-                                            FertigungsAuftragPositionen = FertigungsAuftragPositionen + "9999500003;" & Replace(.Bestellmenge, ",", ".") & ";Sprela Innenfensterbank im Zuschnitt;BELSARO_MATNR;" & .BELSAROArtikelnummer & ";IFB_SPRELA_TYP;" & .IFB_W_TYP & ";IFB_SPRELA_FARBE;" & .IFB_W_FARBE & ";IFB_SPRELA_AUSLADUNG;" & .IFB_W_AUSLADUNG & ";FB_FORM;" & .FB_FORM & ";FB_ANSCHRAUBSTEG;" & .FB_ANSCHRAUBSTEG & ";IFB_SPRELA_EKTYP;" & .IFB_W_ABSCHLUSS_L & ";IFB_SPRELA_EKFARBE;" & .IFB_W_FARBE_SK & ";FB_POSITIONSTEXT;" & .FB_POSITIONSTEXT & ";KUNDEN_POSITIONSTEXT;" & .ArtikelPositionstext & "|"
+                                            FertigungsAuftragPositionen = FertigungsAuftragPositionen + "9999500003;" & Replace(.Bestellmenge, ",", ".") & ";Sprela Innenfensterbank im Zuschnitt;BELSARO_MATNR;" & .BELSAROArtikelnummer & ";IFB_SPRELA_TYP;" & .IFB_W_TYP & ";IFB_SPRELA_FARBE;" & .IFB_W_FARBE & ";IFB_SPRELA_AUSLADUNG;" & .IFB_W_AUSLADUNG & ";FB_FORM;" & .FB_FORM & ";FB_ANSCHRAUBSTEG;" & .FB_ANSCHRAUBSTEG & ";IFB_SPRELA_EKTYP;" & .IFB_W_ABSCHLUSS_L & ";IFB_SPRELA_EKFARBE;" & .IFB_W_FARBE_SK & ";FB_POSITIONSTEXT;" & TrennzeichenEntfernen(.FB_POSITIONSTEXT) & ";KUNDEN_POSITIONSTEXT;" & TrennzeichenEntfernen(.ArtikelPositionstext) & "|"
                                             tmpArtikelAuftragsart.ArtikelpositionBestellinfo = "Zuschnitt Sprela IB " & vbNewLine & "Art.Nr.: " & .BELSAROArtikelnummer & vbNewLine & "Typ: " & .IFB_W_TYP & vbNewLine & "Farbe: " & .IFB_W_FARBE & vbNewLine & "Ausladung: " & .IFB_W_AUSLADUNG & vbNewLine & "Form: " & .FB_FORM & vbNewLine & "Abschraubsteg: " & .FB_ANSCHRAUBSTEG & vbNewLine & "Endkappe: " & .IFB_W_ABSCHLUSS_L & vbNewLine & "Endkappenfarbe: " & .IFB_W_FARBE_SK & vbNewLine & "Bemerkung: " & .FB_POSITIONSTEXT & vbNewLine & "Kundenpositionstext: " & .ArtikelPositionstext
                                         Case "aussen_fb" ' ##### Positionen für den Fertigungsauftrag Platten Zuschnitt Alu FB ####
                                             ' Only this type sends FB_ANTIDROEHN. It takes both
                                             ' end pieces from IFB_W_ABSCHLUSS_L and
                                             ' IFB_W_ABSCHLUSS_R.
-                                            FertigungsAuftragPositionen = FertigungsAuftragPositionen + "9999500000;" & Replace(.Bestellmenge, ",", ".") & ";Alu Fensterbank im Zuschnitt;BELSARO_MATNR;" & .BELSAROArtikelnummer & ";FB_TYP;" & .IFB_W_TYP & ";FB_FARBE;" & .IFB_W_FARBE & ";FB_AUSLADUNG;" & .IFB_W_AUSLADUNG & ";FB_FORM;" & .FB_FORM & ";FB_ANSCHRAUBSTEG;" & .FB_ANSCHRAUBSTEG & ";FB_ABSCHLUSS_L;" & .IFB_W_ABSCHLUSS_L & ";FB_ABSCHLUSS_R;" & .IFB_W_ABSCHLUSS_R & ";FB_ANTIDROEHN;" & .FB_ANTIDROEHN & ";FB_POSITIONSTEXT;" & .FB_POSITIONSTEXT & ";KUNDEN_POSITIONSTEXT;" & .ArtikelPositionstext & "|"
+                                            FertigungsAuftragPositionen = FertigungsAuftragPositionen + "9999500000;" & Replace(.Bestellmenge, ",", ".") & ";Alu Fensterbank im Zuschnitt;BELSARO_MATNR;" & .BELSAROArtikelnummer & ";FB_TYP;" & .IFB_W_TYP & ";FB_FARBE;" & .IFB_W_FARBE & ";FB_AUSLADUNG;" & .IFB_W_AUSLADUNG & ";FB_FORM;" & .FB_FORM & ";FB_ANSCHRAUBSTEG;" & .FB_ANSCHRAUBSTEG & ";FB_ABSCHLUSS_L;" & .IFB_W_ABSCHLUSS_L & ";FB_ABSCHLUSS_R;" & .IFB_W_ABSCHLUSS_R & ";FB_ANTIDROEHN;" & .FB_ANTIDROEHN & ";FB_POSITIONSTEXT;" & TrennzeichenEntfernen(.FB_POSITIONSTEXT) & ";KUNDEN_POSITIONSTEXT;" & TrennzeichenEntfernen(.ArtikelPositionstext) & "|"
                                             tmpArtikelAuftragsart.ArtikelpositionBestellinfo = "Zuschnitt Alu Fensterbank " & vbNewLine & "Art.Nr.: " & .BELSAROArtikelnummer & vbNewLine & "Typ: " & .IFB_W_TYP & vbNewLine & "Farbe: " & .IFB_W_FARBE & vbNewLine & "Ausladung: " & .IFB_W_AUSLADUNG & vbNewLine & "Form: " & .FB_FORM & vbNewLine & "Anschraubsteg: " & .FB_ANSCHRAUBSTEG & vbNewLine & "Abschluss links: " & .IFB_W_ABSCHLUSS_L & vbNewLine & "Abschluss rechts: " & .IFB_W_ABSCHLUSS_R & vbNewLine & "Antidröhn: " & .FB_ANTIDROEHN & vbNewLine & "Bemerkung: " & .FB_POSITIONSTEXT & vbNewLine & "Kundenpositionstext: " & .ArtikelPositionstext
                                         ' Uses the plain stock layout with the row's own article
                                         ' number, but is sent with the production order.
                                         Case "kanban"
-                                            FertigungsAuftragPositionen = FertigungsAuftragPositionen + .BELSAROArtikelnummer & ";" & Replace(.Bestellmenge, ",", ".") & ";" & .Bezeichnungkurz & ";KUNDEN_POSITIONSTEXT;" & .ArtikelPositionstext & "|"
+                                            FertigungsAuftragPositionen = FertigungsAuftragPositionen + .BELSAROArtikelnummer & ";" & Replace(.Bestellmenge, ",", ".") & ";" & TrennzeichenEntfernen(.Bezeichnungkurz) & ";KUNDEN_POSITIONSTEXT;" & TrennzeichenEntfernen(.ArtikelPositionstext) & "|"
                                             tmpArtikelAuftragsart.ArtikelpositionBestellinfo = "Kundenpositionstext: " & .ArtikelPositionstext
                                         Case "lager" ' ##### Positionen für den Lagerauftrag auslesen ####
-                                            LagerAuftragPositionen = LagerAuftragPositionen + .BELSAROArtikelnummer & ";" & Replace(.Bestellmenge, ",", ".") & ";" & .Bezeichnungkurz & ";KUNDEN_POSITIONSTEXT;" & .ArtikelPositionstext & "|"
+                                            LagerAuftragPositionen = LagerAuftragPositionen + .BELSAROArtikelnummer & ";" & Replace(.Bestellmenge, ",", ".") & ";" & TrennzeichenEntfernen(.Bezeichnungkurz) & ";KUNDEN_POSITIONSTEXT;" & TrennzeichenEntfernen(.ArtikelPositionstext) & "|"
                                             tmpArtikelAuftragsart.ArtikelpositionBestellinfo = "Kundenpositionstext: " & .ArtikelPositionstext
                                         ' Any type not listed here, including an empty one, is
                                         ' ordered as a stock position.
                                         Case Else
-                                            LagerAuftragPositionen = LagerAuftragPositionen + .BELSAROArtikelnummer & ";" & Replace(.Bestellmenge, ",", ".") & ";" & .Bezeichnungkurz & ";KUNDEN_POSITIONSTEXT;" & .ArtikelPositionstext & "|"
+                                            LagerAuftragPositionen = LagerAuftragPositionen + .BELSAROArtikelnummer & ";" & Replace(.Bestellmenge, ",", ".") & ";" & TrennzeichenEntfernen(.Bezeichnungkurz) & ";KUNDEN_POSITIONSTEXT;" & TrennzeichenEntfernen(.ArtikelPositionstext) & "|"
                                             tmpArtikelAuftragsart.ArtikelpositionBestellinfo = "Kundenpositionstext: " & .ArtikelPositionstext
                                     End Select
 
                                     ' neu in die liste hinzufügen'
                                     ListeArtikel.Add(tmpArtikelAuftragsart)
+                                    If LagerAuftragPositionen.Length > LagerLaengeVorher Then
+                                        LagerArtikel.Add(tmpArtikelAuftragsart)
+                                        LagerZeilen.Add(DsLorvinixDB1.Auftragspositionen(j))
+                                    Else
+                                        FertigungsArtikel.Add(tmpArtikelAuftragsart)
+                                        FertigungsZeilen.Add(DsLorvinixDB1.Auftragspositionen(j))
+                                    End If
                                 End With
                             End If
                         Next
@@ -190,10 +204,8 @@ Partial Public Class Startform
                                     ' exception from the call is not caught here. It leaves the
                                     ' sub before anything is saved, cleared or reported.
                                     If client_easyScan_Lagerauftrag.openTransOrderVersion_2013_06_14("LAGERAUFTRAG", "easyScan " & My.Application.Info.Version.ToString, "YOUR_SERVICE_KEY", LaenderModul.LaenderKuerzel, BELSAROKundennummer, KundennameAusKundenzugang, KommissionstextErstellung, LabelKostenstelle.Text, LagerAuftragPositionen, TextBoxAuftragsbemerkung.Text, "", "", "", "", "", "", "", "", "", "", "", "", "tour", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString) = "true" Then
-                                        ' The full ListeArtikel is saved after each successful
-                                        ' send. When both the stock and the production order
-                                        ' succeed, the same list is saved twice.
-                                        BestelltenAuftragSpeichern(KommissionstextErstellung, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, ListeArtikel, "", "", "Bestellt", "")
+                                        ' Each accepted order is saved with its own positions.
+                                        BestelltenAuftragSpeichern(KommissionstextErstellung, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, LagerArtikel, "", "", "Bestellt", "")
                                     Else
                                         ' On failure the raw position string is collected, so the
                                         ' message shows the unformatted positions.
@@ -204,7 +216,7 @@ Partial Public Class Startform
                                     ' Only the parcel option sends the free delivery address. Tour
                                     ' and fixed-address parcel send empty address fields.
                                     If client_easyScan_Lagerauftrag.openTransOrderVersion_2013_06_14("LAGERAUFTRAG", "easyScan " & My.Application.Info.Version.ToString, "YOUR_SERVICE_KEY", LaenderModul.LaenderKuerzel, BELSAROKundennummer, KundennameAusKundenzugang, KommissionstextErstellung, LabelKostenstelle.Text, LagerAuftragPositionen, TextBoxAuftragsbemerkung.Text, "", "", TextBoxLiefName1.Text, TextBoxLiefName2.Text, "", TextBoxLiefStr.Text, TextBoxHausnummer.Text, TextBoxLiefPLZ.Text, TextBoxLiefOrt.Text, TextBoxLiefLand.Text, TextBoxKontaktName.Text, TextBoxLiefTel.Text, "paketdienst", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString) = "true" Then
-                                        BestelltenAuftragSpeichern(KommissionstextErstellung, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, ListeArtikel, "", "", "Bestellt", "")
+                                        BestelltenAuftragSpeichern(KommissionstextErstellung, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, LagerArtikel, "", "", "Bestellt", "")
                                     Else
                                         FehlgeschlageneArtikel = FehlgeschlageneArtikel + LagerAuftragPositionen
                                         AuftragFehlgeschlagen = False
@@ -213,7 +225,7 @@ Partial Public Class Startform
                                     ' The requested date is sent as a short date in the current
                                     ' culture's format.
                                     If client_easyScan_Lagerauftrag.openTransOrderVersion_2013_06_14("LAGERAUFTRAG", "easyScan " & My.Application.Info.Version.ToString, "YOUR_SERVICE_KEY", LaenderModul.LaenderKuerzel, BELSAROKundennummer, KundennameAusKundenzugang, KommissionstextErstellung, LabelKostenstelle.Text, LagerAuftragPositionen, TextBoxAuftragsbemerkung.Text, "", "", "", "", "", "", "", "", "", "", "", "", "paketdienstFesteAdresse", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString) = "true" Then
-                                        BestelltenAuftragSpeichern(KommissionstextErstellung, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, ListeArtikel, "", "", "Bestellt", "")
+                                        BestelltenAuftragSpeichern(KommissionstextErstellung, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, LagerArtikel, "", "", "Bestellt", "")
                                     Else
                                         FehlgeschlageneArtikel = FehlgeschlageneArtikel + LagerAuftragPositionen
                                         AuftragFehlgeschlagen = False
@@ -221,30 +233,32 @@ Partial Public Class Startform
                             End Select
                             ' #### Ende Ablauf der Bestellvorgänge Lager auftrag ####
                         End If
+                        Dim LagerAuftragGesendet As Boolean = AuftragFehlgeschlagen AndAlso LagerAuftragPositionen.Length > 0
+                        Dim FehlerlaengeVorFertigung As Integer = FehlgeschlageneArtikel.Length
 
                         ' The production order is sent even when the stock order has failed. If
-                        ' only one part fails, the other is already sent and saved, but the basket
-                        ' is kept. Sending again then re-sends the part that went through.
+                        ' only one part fails, the other is already sent and saved, and its positions
+                        ' are taken out of the basket below.
                         If FertigungsAuftragPositionen.Length > 0 Then
                             ' #### Ablauf der Bestellvorgänge Fertigungsauftrag ####
                             Select Case True
                                 Case RadioButtonTour.Checked 'Tour wird bestellt'
                                     If client_easyScan_Fertigung.openTransOrderVersion_2013_06_14("FERTIGUNG", "easyScan " & My.Application.Info.Version.ToString, "YOUR_SERVICE_KEY", LaenderModul.LaenderKuerzel, BELSAROKundennummer, KundennameAusKundenzugang, KommissionstextErstellung, LabelKostenstelle.Text, FertigungsAuftragPositionen, TextBoxAuftragsbemerkung.Text, "", "", "", "", "", "", "", "", "", "", "", "", "tour", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString) = "true" Then
-                                        BestelltenAuftragSpeichern(KommissionstextErstellung, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, ListeArtikel, "", "", "Bestellt", "")
+                                        BestelltenAuftragSpeichern(KommissionstextErstellung, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, FertigungsArtikel, "", "", "Bestellt", "")
                                     Else
                                         FehlgeschlageneArtikel = FehlgeschlageneArtikel + FertigungsAuftragPositionen
                                         AuftragFehlgeschlagen = False
                                     End If
                                 Case RadioButtonPaketdienst.Checked 'Paketdienst wird bestellt'
                                     If client_easyScan_Fertigung.openTransOrderVersion_2013_06_14("FERTIGUNG", "easyScan " & My.Application.Info.Version.ToString, "YOUR_SERVICE_KEY", LaenderModul.LaenderKuerzel, BELSAROKundennummer, KundennameAusKundenzugang, KommissionstextErstellung, LabelKostenstelle.Text, FertigungsAuftragPositionen, TextBoxAuftragsbemerkung.Text, "", "", TextBoxLiefName1.Text, TextBoxLiefName2.Text, "", TextBoxLiefStr.Text, TextBoxHausnummer.Text, TextBoxLiefPLZ.Text, TextBoxLiefOrt.Text, TextBoxLiefLand.Text, TextBoxKontaktName.Text, TextBoxLiefTel.Text, "paketdienst", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString) = "true" Then
-                                        BestelltenAuftragSpeichern(KommissionstextErstellung, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, ListeArtikel, "", "", "Bestellt", "")
+                                        BestelltenAuftragSpeichern(KommissionstextErstellung, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, FertigungsArtikel, "", "", "Bestellt", "")
                                     Else
                                         FehlgeschlageneArtikel = FehlgeschlageneArtikel + FertigungsAuftragPositionen
                                         AuftragFehlgeschlagen = False
                                     End If
                                 Case RadioButtonPaketdienstKeineFreieAdresse.Checked 'Paketdienst (feste Adresse) wird bestellt'
                                     If client_easyScan_Fertigung.openTransOrderVersion_2013_06_14("FERTIGUNG", "easyScan " & My.Application.Info.Version.ToString, "YOUR_SERVICE_KEY", LaenderModul.LaenderKuerzel, BELSAROKundennummer, KundennameAusKundenzugang, KommissionstextErstellung, LabelKostenstelle.Text, FertigungsAuftragPositionen, TextBoxAuftragsbemerkung.Text, "", "", "", "", "", "", "", "", "", "", "", "", "paketdienstFesteAdresse", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString) = "true" Then
-                                        BestelltenAuftragSpeichern(KommissionstextErstellung, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, ListeArtikel, "", "", "Bestellt", "")
+                                        BestelltenAuftragSpeichern(KommissionstextErstellung, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, FertigungsArtikel, "", "", "Bestellt", "")
                                     Else
                                         FehlgeschlageneArtikel = FehlgeschlageneArtikel + FertigungsAuftragPositionen
                                         AuftragFehlgeschlagen = False
@@ -252,6 +266,8 @@ Partial Public Class Startform
                             End Select
                             ' #### Ende Ablauf der Bestellvorgänge Fertigungsauftrag ####
                         End If
+
+                        Dim FertigungGesendet As Boolean = FertigungsAuftragPositionen.Length > 0 AndAlso FehlgeschlageneArtikel.Length = FehlerlaengeVorFertigung
 
                         ' #### Abschlussablauf ####
                         If AuftragFehlgeschlagen = True Then
@@ -276,6 +292,14 @@ Partial Public Class Startform
                         Else
                             ' Stock and production strings are simply put one after the other,
                             ' each position ending with "|".
+                            ' At most one order was accepted here. Its rows leave the basket, so
+                            ' sending again transmits only the rejected order.
+                            If LagerAuftragGesendet OrElse FertigungGesendet Then
+                                For Each Zeile As System.Data.DataRow In If(LagerAuftragGesendet, LagerZeilen, FertigungsZeilen)
+                                    DsLorvinixDB1.Auftragspositionen.Rows.Remove(Zeile)
+                                Next
+                                letzteOffeneBestellungSpeichern()
+                            End If
                             MsgBox(lang_messages_FolgendeArtikelKonntenNicht & vbCrLf & vbCrLf & FehlgeschlageneArtikel)
                         End If
                     Else
@@ -292,4 +316,8 @@ Partial Public Class Startform
             MsgBox(lang_messages_LieferadressePruefen)
         End If
     End Sub
+
+    Private Function TrennzeichenEntfernen(ByVal Wert As String) As String
+        Return If(Wert, "").Replace(";", " ").Replace("|", " ")
+    End Function
 End Class
