@@ -132,6 +132,8 @@ Partial Public Class Startform
                     End If
                 Next
             Catch
+                Auftrag = String.Empty
+                MsgBox(lang_messages_SammelkorbPruefen)
             End Try
 
             'Der Auftrag wird als Kompletter String übertragen:
@@ -209,6 +211,9 @@ Partial Public Class Startform
                     ' This collects every position with a positive quantity, whichever group it is
                     ' sent in. The customer article number is empty and VK_Brutto is 0.
                     Dim alleArtikel As New List(Of Artikel)
+                    Dim lagerArtikel As New List(Of Artikel)
+                    Dim fertigungArtikel As New List(Of Artikel)
+                    Dim lagerGesendet As Boolean = False
 
                     Dim Auftrag As String = String.Empty
                     Dim Auftrag_2 As String = String.Empty
@@ -288,6 +293,11 @@ Partial Public Class Startform
                                     'zum senden vorbereiten
                                     '                     Artikelnummer,     Bezeichnungkurz,  EAN, ProduzentenArtikelnummer, Kundenartikelnummer, VK_Brutto, Bestellmenge
                                     alleArtikel.Add(New Artikel(.BELSAROArtikelnummer, .Bezeichnungkurz, .EAN, .ProduzentenArtikelnummer, "", 0.0, .Bestellmenge))
+                                    If .Artikelauftragsart = "fuellung" OrElse .Artikelauftragsart = "platten" OrElse .Artikelauftragsart = "kanban" Then
+                                        fertigungArtikel.Add(alleArtikel(alleArtikel.Count - 1))
+                                    Else
+                                        lagerArtikel.Add(alleArtikel(alleArtikel.Count - 1))
+                                    End If
 
                                 End With
                             End If
@@ -310,8 +320,7 @@ Partial Public Class Startform
                         End If
 
 
-                        ' Both sends save alleArtikel, which holds every position of both groups.
-                        ' When both succeed, the full list is saved twice.
+                        ' Each send saves only the positions of its own group.
                         If Auftrag.Length > 0 Then
                             ' Only parcel service orders carry the delivery address fields. Tour
                             ' orders send them empty along with the mode "tour".
@@ -320,7 +329,8 @@ Partial Public Class Startform
                                 ' current culture.
                                 If myWebService.openTransOrderVersionEasyOrder("LAGERAUFTRAG", "easyorder " & My.Application.Info.Version.ToString, "YOUR_APP_KEY", LaenderModul.LaenderKuerzel, common.BELSAROKundennummer, common.KundennameAusKundenzugang, Firma, LabelKostenstelle.Text, Auftrag, TextBoxAuftragsbemerkung.Text, "", "", TextBoxLiefName1.Text, TextBoxLiefName2.Text, "", TextBoxLiefStr.Text, TextBoxLiefPLZ.Text, TextBoxLiefOrt.Text, TextBoxLiefLand.Text, TextBoxKontaktName.Text, TextBoxLiefTel.Text, "paketdienst", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString, "") = "true" Then
                                     'Bestellung Speichern
-                                    BestelltenAuftragSpeichern(Firma, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, alleArtikel, "", "", "Bestellt", "")
+                                    BestelltenAuftragSpeichern(Firma, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, lagerArtikel, "", "", "Bestellt", "")
+                                    lagerGesendet = True
                                 Else
                                     'Fehler beim Senden
                                     myErfolglos += Auftrag
@@ -331,7 +341,8 @@ Partial Public Class Startform
                                 ' delivery mode differs.
                                 If myWebService.openTransOrderVersionEasyOrder("LAGERAUFTRAG", "easyorder " & My.Application.Info.Version.ToString, "YOUR_APP_KEY", LaenderModul.LaenderKuerzel, common.BELSAROKundennummer, common.KundennameAusKundenzugang, Firma, LabelKostenstelle.Text, Auftrag, TextBoxAuftragsbemerkung.Text, "", "", "", "", "", "", "", "", "", "", "", "tour", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString, "") = "true" Then
                                     'Bestellung Speichern
-                                    BestelltenAuftragSpeichern(Firma, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, alleArtikel, "", "", "Bestellt", "")
+                                    BestelltenAuftragSpeichern(Firma, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, lagerArtikel, "", "", "Bestellt", "")
+                                    lagerGesendet = True
                                 Else
                                     'Fehler beim Senden
                                     myErfolglos += Auftrag
@@ -342,14 +353,14 @@ Partial Public Class Startform
 
                         ' The production order is sent on its own after the stock order. If the
                         ' stock order went through and this one fails, the stock order has already
-                        ' been sent and saved, but the basket is kept.
+                        ' been sent and saved, and its positions leave the basket.
                         If Auftrag_2.Length > 0 Then
                             If RadioButtonPaketdienst.Checked = True Then
                                 ' The production order uses the same parameters as the stock order
                                 ' except the order type and the position string.
                                 If myDelmiWebService.openTransOrderVersionEasyOrder("FERTIGUNG", "easyorder " & My.Application.Info.Version.ToString, "YOUR_APP_KEY", LaenderModul.LaenderKuerzel, common.BELSAROKundennummer, common.KundennameAusKundenzugang, Firma, LabelKostenstelle.Text, Auftrag_2, TextBoxAuftragsbemerkung.Text, "", "", TextBoxLiefName1.Text, TextBoxLiefName2.Text, "", TextBoxLiefStr.Text, TextBoxLiefPLZ.Text, TextBoxLiefOrt.Text, TextBoxLiefLand.Text, TextBoxKontaktName.Text, TextBoxLiefTel.Text, "paketdienst", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString, "") = "true" Then
                                     'Bestellung Speichern
-                                    BestelltenAuftragSpeichern(Firma, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, alleArtikel, "", "", "Bestellt", "")
+                                    BestelltenAuftragSpeichern(Firma, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, fertigungArtikel, "", "", "Bestellt", "")
                                 Else
                                     'Fehler beim Senden
                                     myErfolglos += Auftrag_2
@@ -358,7 +369,7 @@ Partial Public Class Startform
                             Else
                                 If myDelmiWebService.openTransOrderVersionEasyOrder("FERTIGUNG", "easyorder " & My.Application.Info.Version.ToString, "YOUR_APP_KEY", LaenderModul.LaenderKuerzel, common.BELSAROKundennummer, common.KundennameAusKundenzugang, Firma, LabelKostenstelle.Text, Auftrag_2, TextBoxAuftragsbemerkung.Text, "", "", "", "", "", "", "", "", "", "", "", "tour", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString, "") = "true" Then
                                     'Bestellung Speichern
-                                    BestelltenAuftragSpeichern(Firma, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, alleArtikel, "", "", "Bestellt", "")
+                                    BestelltenAuftragSpeichern(Firma, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, fertigungArtikel, "", "", "Bestellt", "")
                                 Else
                                     'Fehler beim Senden
                                     myErfolglos += Auftrag_2
@@ -367,6 +378,19 @@ Partial Public Class Startform
                             End If
                         End If
 
+
+                        ' Stock positions that were already sent leave the basket when a later
+                        ' send fails, so a new attempt does not send them again.
+                        If myErfolgreich = False AndAlso lagerGesendet = True Then
+                            For i = DsLorvinixDB1.Auftragspositionen.Rows.Count - 1 To 0 Step -1
+                                With DsLorvinixDB1.Auftragspositionen(i)
+                                    If .Bestellmenge > 0 AndAlso .Artikelauftragsart <> "fuellung" AndAlso .Artikelauftragsart <> "platten" AndAlso .Artikelauftragsart <> "kanban" Then
+                                        DsLorvinixDB1.Auftragspositionen.Rows.RemoveAt(i)
+                                    End If
+                                End With
+                            Next
+                            letzteOffeneBestellungSpeichern()
+                        End If
 
                         ' Printing runs before the basket is cleared. After Clear the Count check
                         ' would always skip it.
