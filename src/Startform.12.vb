@@ -277,7 +277,7 @@ Partial Public Class Startform
     End Sub
     Private Sub DataGridViewArtikel_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles DataGridViewArtikel.DataError
         ' Shows the grid's data error in a message box instead of the default error dialog.
-        MsgBox(e.Exception)
+        MsgBox(e.Exception.Message)
     End Sub
 
 
