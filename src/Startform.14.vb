@@ -360,6 +360,13 @@ Partial Public Class Startform
                 DruckerStandardEtikettPositionszaehler += 1
             End If
         Next
+        ItemCodeFont2.Dispose()
+        ItemDescFont.Dispose()
+        ItemDescFontSmall.Dispose()
+        printFontSmall.Dispose()
+        StringDisplayFormat.Dispose()
+        linePen.Dispose()
+        dottedLinePen.Dispose()
         ' Printing stops as soon as the counter reaches the total from BeginPrint. Otherwise the
         ' next page continues at the current counter.
         If DruckerStandardEtikettPositionGesamtAnzahl <= DruckerStandardEtikettPositionszaehler Then

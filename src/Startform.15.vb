@@ -195,6 +195,13 @@ Partial Public Class Startform
             End If
             DruckerKatalogPositionszaehler += 1
         Next
+        FonteinsD10.Dispose()
+        FonteinsD7.Dispose()
+        FonteinsD6.Dispose()
+        FonteinsD5.Dispose()
+        Fontformat.Dispose()
+        Stift.Dispose()
+        StiftRand.Dispose()
 
         ' Printing stops once the counter has reached the total. Example: 19 positions leave the
         ' counter at 8, 16 and 24 after each page, so three pages print and the last one holds

@@ -100,6 +100,13 @@ Partial Public Class Startform
                 DruckerStandardEtikettPositionszaehler += 1
             End If
         Next
+        schriftartArtikelnummerBarcode.Dispose()
+        schriftartArtikelbezeichnung.Dispose()
+        schriftartArtikelbezeichnungkurz.Dispose()
+        schriftartMingeneffect.Dispose()
+        Arial3Zentrum.Dispose()
+        linieifab.Dispose()
+        lininealt.Dispose()
         ' Printing stops on the page where the counter reaches the total. Any other result asks
         ' the print system for another page.
         If DruckerStandardEtikettPositionGesamtAnzahl <= DruckerStandardEtikettPositionszaehler Then
@@ -244,6 +251,13 @@ Partial Public Class Startform
                 DruckerStandardEtikettPositionszaehler += 1 ' Um sicher zu sein das diese Schleife bei einer fast vollen Seite bei der Ist Position welche biem rechten Blatt zum ersten mal hinter der Sollposition ist nicht einen Error hat. SIE dient nur dem hochzählen des Artikelzählers.
             End If
         Next
+        Schriftartueberschrift.Dispose()
+        Schriftartmittel.Dispose()
+        schriftartKleinVBHQUBE.Dispose()
+        schriftartMingeneffect.Dispose()
+        Arial3Zentrum.Dispose()
+        linieifab.Dispose()
+        lininealt.Dispose()
         ' Same end-of-job rule as the label with price: no further page once the counter has
         ' reached the total.
         If DruckerStandardEtikettPositionGesamtAnzahl <= DruckerStandardEtikettPositionszaehler Then
