@@ -85,7 +85,7 @@ Partial Public Class Startform
 
             ' The name is 17 digits: year, month, day, hour, minute, second and milliseconds, plus
             ' ".xml".
-            If XMLDateiexportVamosVersionOpenTrans(ArtikelListe, My.Settings.ExportEingestellterPfad & "\" & Now.ToString("yyyyMMddhhmmssfff") & ".xml") = "true" Then
+            If XMLDateiexportVamosVersionOpenTrans(ArtikelListe, My.Settings.ExportEingestellterPfad & "\" & Now.ToString("yyyyMMddHHmmssfff") & ".xml") = "true" Then
                 If MsgBox("Sammelkorb erfolgreich exportiert! Jetzt Sammelkorb löschen?", MsgBoxStyle.YesNo, "Frage") = MsgBoxResult.Yes Then
                     SammelkorbLoeschen()
                 End If
@@ -230,7 +230,7 @@ Partial Public Class Startform
 
             ' The file name is "BK_", the Kommission text, "_", and the timestamp, for example
             ' "BK_Halle2_<timestamp>.csv". An empty Kommission leaves "BK__".
-            If CSVDateiexportBDSVersionEins(ArtikelListe, My.Settings.ExportEingestellterPfad & "\BK_" & Me.TextBoxKommission.Text & "_" & Now.ToString("yyyyMMddhhmmssfff") & ".csv") = "true" Then
+            If CSVDateiexportBDSVersionEins(ArtikelListe, My.Settings.ExportEingestellterPfad & "\BK_" & String.Join("_", Me.TextBoxKommission.Text.Split(System.IO.Path.GetInvalidFileNameChars().Union("\/:*?""<>|").ToArray())) & "_" & Now.ToString("yyyyMMddHHmmssfff") & ".csv") = "true" Then
                 ' Only when AutomatischerExport holds exactly this text is the basket cleared
                 ' without asking. Any other value falls back to the confirmation prompt.
                 If My.Settings.AutomatischerExport = "Automatischer Scannerdaten BDS Export" Then
@@ -265,7 +265,7 @@ Partial Public Class Startform
                 .Filter = "CSV Datei|*.csv"
                 ' The suggested name follows the same pattern as the automatic export, so both
                 ' produce "easyscan_<Kommission>_<timestamp>.csv".
-                .FileName = "easyscan_" & Me.TextBoxKommission.Text & "_" & Now.ToString("yyyyMMddhhmmssfff") & ".csv"
+                .FileName = "easyscan_" & Me.TextBoxKommission.Text & "_" & Now.ToString("yyyyMMddHHmmssfff") & ".csv"
                 Try
                     .InitialDirectory = My.Settings.ExportEingestellterPfad
                 Catch ex As Exception
@@ -328,7 +328,7 @@ Partial Public Class Startform
             Next
 
 
-            If CSVDateiexportBELSARO(ArtikelListe, My.Settings.ExportEingestellterPfad & "\easyscan_" & Me.TextBoxKommission.Text & "_" & Now.ToString("yyyyMMddhhmmssfff") & ".csv") = "true" Then
+            If CSVDateiexportBELSARO(ArtikelListe, My.Settings.ExportEingestellterPfad & "\easyscan_" & String.Join("_", Me.TextBoxKommission.Text.Split(System.IO.Path.GetInvalidFileNameChars().Union("\/:*?""<>|").ToArray())) & "_" & Now.ToString("yyyyMMddHHmmssfff") & ".csv") = "true" Then
                 If MsgBox("Sammelkorb erfolgreich exportiert! Jetzt Sammelkorb löschen?", MsgBoxStyle.YesNo, "Frage") = MsgBoxResult.Yes Then
                     SammelkorbLoeschen()
                 End If
@@ -525,8 +525,15 @@ Partial Public Class Startform
             ' The article table is cleared and reloaded only if the file still exists. If it does
             ' not, the currently loaded articles stay.
             If fi.Exists Then
-                Me.DsLorvinixDB1.Artikel.Clear()
-                Me.DsLorvinixDB1.Artikel.ReadXml(Sortimentsauflistung.KatalogPfad)
+                Dim Sicherung As System.Data.DataTable = Me.DsLorvinixDB1.Artikel.Copy()
+                Try
+                    Me.DsLorvinixDB1.Artikel.Clear()
+                    Me.DsLorvinixDB1.Artikel.ReadXml(Sortimentsauflistung.KatalogPfad)
+                Catch ex As Exception
+                    Me.DsLorvinixDB1.Artikel.Clear()
+                    Me.DsLorvinixDB1.Artikel.Merge(Sicherung)
+                    MsgBox(ex.Message)
+                End Try
             End If
             Return
         End If
