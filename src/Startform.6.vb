@@ -80,8 +80,8 @@ Partial Public Class Startform
                 End If
             End If
 
-        Catch
-
+        Catch ex As Exception
+            MsgBox(ex.Message)
         Finally
             ' The timer restarts only while the scanner system is still switched on, so turning it
             ' off in settings ends polling after the current tick.
@@ -152,6 +152,7 @@ Partial Public Class Startform
     Private Function PreisUndLieferfaehigkeitPruefen() As String
         Dim ausgabeLieferfaehigkeit As String = String.Empty
 
+        Me.Invoke(New MethodInvoker(Sub()
         Try
             For i = 0 To DataGridViewBestellpositionen.RowCount - 1
 
@@ -163,6 +164,7 @@ Partial Public Class Startform
         Catch
 
         End Try
+        End Sub))
 
         Try
 
@@ -172,6 +174,7 @@ Partial Public Class Startform
             Dim artikelListeMitPreis As New List(Of Artikel)
             ' Only rows with a non-empty article number are queried. Any other row gets a fixed
             ' message in Preis instead, which also makes that cell longer than 10 characters.
+            Me.Invoke(New MethodInvoker(Sub()
             For i = 0 To DsLorvinixDB1.Auftragspositionen.Rows.Count - 1
 
                 With DsLorvinixDB1
@@ -199,6 +202,7 @@ Partial Public Class Startform
                     End If
                 End With
             Next
+            End Sub))
             If artikelliste.Count > 0 Then
                 Dim TeillieferungFlag As String = String.Empty
                 Dim ZiellagerortFlag As String = String.Empty
@@ -229,11 +233,12 @@ Partial Public Class Startform
 
 
                 Dim wertArtikel As Double = 0.0
+                Me.Invoke(New MethodInvoker(Sub()
                 For i2 = 0 To artikelListeMitPreis.Count - 1
                     ' Every order row with the same article number gets the result, so duplicate
                     ' positions of one article are all updated from a single answer.
                     For i3 = 0 To DsLorvinixDB1.Auftragspositionen.Rows.Count - 1
-                        If DsLorvinixDB1.Auftragspositionen(i3).BELSAROArtikelnummer = artikelListeMitPreis.Item(i2).BELSAROArtikelnummer Then
+                        If DsLorvinixDB1.Auftragspositionen(i3).IsBELSAROArtikelnummerNull = False AndAlso DsLorvinixDB1.Auftragspositionen(i3).BELSAROArtikelnummer = artikelListeMitPreis.Item(i2).BELSAROArtikelnummer Then
                             DsLorvinixDB1.Auftragspositionen(i3).Preis = artikelListeMitPreis(i2).Preis
                             DsLorvinixDB1.Auftragspositionen(i3).Preisdimension = artikelListeMitPreis.Item(i2).Preisdimension
                             'Liefermenge eintragen(Teillieferung)
@@ -265,6 +270,7 @@ Partial Public Class Startform
                     Next
 
                 Next
+                End Sub))
 
                 ' Stays empty when no row had an article number, so the completion message box
                 ' then shows no text.
