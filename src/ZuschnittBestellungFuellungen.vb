@@ -85,8 +85,9 @@ Public Class ZuschnittBestellungFuellungen
             Else
                 MsgBox("Eingaben prüfen!")
             End If
-        Catch
+        Catch ex As Exception
             ' Errorhandler
+            MsgBox(ex.Message)
         End Try
     End Sub
 
