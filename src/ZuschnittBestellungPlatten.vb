@@ -101,6 +101,7 @@ Public Class ZuschnittBestellungPlatten
                 MsgBox("Eingaben prüfen!")
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
