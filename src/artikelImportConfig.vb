@@ -65,7 +65,7 @@ Public Class ArtikelImportConfig
 
                 ' The lookup is by name because sorting changes the indices. The loop runs to the
                 ' end, so the last match is selected. With no match nothing is selected.
-                If DirectCast(ComboBoxZeichencode.Items(i), System.Text.Encoding).EncodingName = "Unicode (UTF-7)" Then
+                If DirectCast(ComboBoxZeichencode.Items(i), System.Text.Encoding).EncodingName = enc.EncodingName Then
                     ComboBoxZeichencode.SelectedIndex = i
                 End If
 
@@ -83,7 +83,7 @@ Public Class ArtikelImportConfig
                 EinstellungLaden(_einstellungName)
                 wurdeEinstellungMitgegeben = False
                 dateiLaden()
-                datenEinlesenStarten()
+                If dateiInhalt.Length > 0 Then datenEinlesenStarten()
                 Me.Close()
             End If
         Catch
@@ -133,13 +133,20 @@ Public Class ArtikelImportConfig
                         encoding = System.Text.Encoding.Default
                     End Try
 
-                    dateiInhalt = (New StreamReader(myDateiInfo.FullName, encoding)).ReadToEnd()
+                    If encoding Is Nothing Then
+                        encoding = System.Text.Encoding.Default
+                    End If
+
+                    Using reader As New StreamReader(myDateiInfo.FullName, encoding)
+                        dateiInhalt = reader.ReadToEnd()
+                    End Using
                     TextBoxDateiInhalt.Text = dateiInhalt
                     DateieinstellungenLaden()
                 End If
 
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
