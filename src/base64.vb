@@ -29,7 +29,9 @@ Module base64
     Public Function Base64InBitmap(ByVal base64 As String) As Bitmap
 
         Dim ms As New System.IO.MemoryStream(System.Convert.FromBase64String(base64))
-        Dim bmp As New Bitmap(ms)
+        Dim tmp As New Bitmap(ms)
+        Dim bmp As New Bitmap(tmp)
+        tmp.Dispose()
         ms.Close()
         ms.Dispose()
         Return bmp
