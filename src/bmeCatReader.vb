@@ -94,7 +94,10 @@ Public Class bmeCatReader
                 For Each artf In artikelfeatures
                     Dim newFeature As New fssfeature
                     newFeature.FNAME = artf.Elements("FNAME").Value
-                    newFeature.FORDER = CInt(artf.Elements("FORDER").Value)
+                    Try
+                        newFeature.FORDER = CInt(artf.Elements("FORDER").Value)
+                    Catch
+                    End Try
                     newFeature.FVALUE = artf.Elements("FVALUE").Value
                     FeatureList.Add(newFeature)
                 Next
