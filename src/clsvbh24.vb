@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Security
 Imports System.Xml
 
 ''' <summary>
@@ -102,9 +103,9 @@ Public Class belsaro24Order
 
     'Methoden
     Public Function getRequestXMLOrderString(ByVal modus As String) As String
-        ' Values are inserted unescaped between double quotes, so they must not contain quotes,
-        ' "<" or "&". Empty fields are still sent as empty attributes.
-        Dim tmpXMLHead As String = "<head user=" & Chr(34) & _user & Chr(34) & " password=" & Chr(34) & _pass & Chr(34) & " mode=" & Chr(34) & modus & Chr(34) & " headerText=" & Chr(34) & _komm & Chr(34) & " deliveryDate=" & Chr(34) & _LiefWoche & Chr(34) & " typeOfDispatch=" & Chr(34) & _Versandart & Chr(34) & " partialShipmentProhibition=" & Chr(34) & _TeilliefVerbot & Chr(34) & " deliveryAddressId=" & Chr(34) & _liefadr & Chr(34) & " />"
+        ' Values are XML-escaped and inserted between double quotes.
+        ' Empty fields are still sent as empty attributes.
+        Dim tmpXMLHead As String = "<head user=" & Chr(34) & SecurityElement.Escape(_user) & Chr(34) & " password=" & Chr(34) & SecurityElement.Escape(_pass) & Chr(34) & " mode=" & Chr(34) & SecurityElement.Escape(modus) & Chr(34) & " headerText=" & Chr(34) & SecurityElement.Escape(_komm) & Chr(34) & " deliveryDate=" & Chr(34) & SecurityElement.Escape(_LiefWoche) & Chr(34) & " typeOfDispatch=" & Chr(34) & SecurityElement.Escape(_Versandart) & Chr(34) & " partialShipmentProhibition=" & Chr(34) & SecurityElement.Escape(_TeilliefVerbot) & Chr(34) & " deliveryAddressId=" & Chr(34) & SecurityElement.Escape(_liefadr) & Chr(34) & " />"
         Dim tmpXMLArtikel As String = String.Empty
         ' Articles are written in list order. With an empty list the request holds only the head.
         For i = 0 To _articles.Count() - 1
@@ -146,7 +147,7 @@ Public Class belsaro24Order
         Do While (reader.Read())
             Select Case reader.NodeType
                 Case XmlNodeType.Element
-                    If reader.Name = "result" Then
+                    Do While reader.NodeType = XmlNodeType.Element AndAlso reader.Name = "result"
 
                         ' Copies this result element with all its children, so the second reader
                         ' sees only this one result.
@@ -182,7 +183,7 @@ Public Class belsaro24Order
                             Next
                         Loop
 
-                    End If
+                    Loop
             End Select
         Loop
         resultDataXMLImport = tmpreturn
