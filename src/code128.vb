@@ -263,6 +263,9 @@ Public Class code128
                 XvonBOTTOM += 1
             Next
 
+            stift.Dispose()
+            stift2.Dispose()
+            grafToBM.Dispose()
             Return returnBarcodeBitmap
         Catch
             ' This bitmap is never cleared, so only the text is opaque and the rest stays
@@ -351,6 +354,9 @@ Public Class code128
                 XvonBOTTOM += 1
             Next
 
+            stift.Dispose()
+            stift2.Dispose()
+            grafToBM.Dispose()
             Return returnBarcodeBitmap
         Catch
             ' As in subset B, this bitmap is never cleared, so everything except the text stays
