@@ -78,7 +78,7 @@ Module ArtikelFunktionen
                 ' The search value and the credentials go into the attributes as they are. They
                 ' must contain no quote, ampersand or angle bracket, or the request stops being
                 ' well-formed XML.
-                Dim Anfragexmldokument As String = "<root><HEAD " & Typ & "=""" & Artikelnummer & """ company=""01"" user=""" & BELSARO24Username & """ password=""" & BELSARO24Userpass & """/></root>"
+                Dim Anfragexmldokument As String = "<root><HEAD " & Typ & "=""" & Artikelnummer & """ company=""01"" user=""" & System.Security.SecurityElement.Escape(BELSARO24Username) & """ password=""" & System.Security.SecurityElement.Escape(BELSARO24Userpass) & """/></root>"
                 Dim Antwort As String = String.Empty
                 Antwort = Auftragswebservice.getArticleinfo(Anfragexmldokument)
                 Dim Antwortleser As New StringReader(Antwort)
@@ -170,7 +170,7 @@ Module ArtikelFunktionen
                     ' This fallback always searches by supplier number, whatever type the first
                     ' pass used. It runs only when the first pass added no row, so a 13-character
                     ' EAN with no match is retried once as a supplier number.
-                    Anfragexmldokument = "<root><HEAD delivery_article=""" & Artikelnummer & """ company=""01"" user=""" & BELSARO24Username & """ password=""" & BELSARO24Userpass & """/></root>"
+                    Anfragexmldokument = "<root><HEAD delivery_article=""" & Artikelnummer & """ company=""01"" user=""" & System.Security.SecurityElement.Escape(BELSARO24Username) & """ password=""" & System.Security.SecurityElement.Escape(BELSARO24Userpass) & """/></root>"
                     Antwort = Auftragswebservice.getArticleinfo(Anfragexmldokument)
                     Antwortleser = New StringReader(Antwort)
                     XmlLeser = New XmlTextReader(Antwortleser)
@@ -268,7 +268,7 @@ Module ArtikelFunktionen
                 End Try
 
                 Auftragswebservice.Timeout = 16000
-                Dim Anfragexmldokument As String = "<root><HEAD  company=""BELSARO"" countrycode=""DE"" webuser=""" & BELSARO24Username & """ webuserPassword=""" & BELSARO24Userpass & """ articleId=""" & ArtikelAnfrage.BELSAROArtikelnummer & """/></root>"
+                Dim Anfragexmldokument As String = "<root><HEAD  company=""BELSARO"" countrycode=""DE"" webuser=""" & System.Security.SecurityElement.Escape(BELSARO24Username) & """ webuserPassword=""" & System.Security.SecurityElement.Escape(BELSARO24Userpass) & """ articleId=""" & ArtikelAnfrage.BELSAROArtikelnummer & """/></root>"
                 Dim Antwort As String = String.Empty
                 Antwort = Auftragswebservice.getCustomerArticleStockInfo(Anfragexmldokument)
 
@@ -353,7 +353,7 @@ Module ArtikelFunktionen
                 Auftragswebservice.Timeout = 16000
                 ' The amount is fixed at 1 because only the article's status is wanted here, not a
                 ' quantity.
-                Dim Anfragexmldokument As String = "<root><HEAD company=""BELSARO"" countrycode=""DE"" webuser=""" & BELSARO24Username & """ webuserPassword=""" & BELSARO24Userpass & """/><row articleId=""" & Artikelnummer & """ amount=""1""/></root>"
+                Dim Anfragexmldokument As String = "<root><HEAD company=""BELSARO"" countrycode=""DE"" webuser=""" & System.Security.SecurityElement.Escape(BELSARO24Username) & """ webuserPassword=""" & System.Security.SecurityElement.Escape(BELSARO24Userpass) & """/><row articleId=""" & Artikelnummer & """ amount=""1""/></root>"
                 Dim Antwort As String = String.Empty
                 Antwort = Auftragswebservice.getCustomerArticleInfo(Anfragexmldokument)
 
@@ -454,7 +454,7 @@ Module ArtikelFunktionen
                 End Try
 
                 Auftragswebservice.Timeout = 16000
-                Dim Anfragexmldokument As String = "<root><HEAD company=""BELSARO"" countrycode=""DE"" webuser=""" & BELSARO24Username & """ webuserPassword=""" & BELSARO24Userpass & """/><row articleId=""" & Artikelnummer & """ amount=""1""/></root>"
+                Dim Anfragexmldokument As String = "<root><HEAD company=""BELSARO"" countrycode=""DE"" webuser=""" & System.Security.SecurityElement.Escape(BELSARO24Username) & """ webuserPassword=""" & System.Security.SecurityElement.Escape(BELSARO24Userpass) & """/><row articleId=""" & Artikelnummer & """ amount=""1""/></root>"
                 Dim Antwort As String = String.Empty
                 Antwort = Auftragswebservice.getCustomerArticleInfo(Anfragexmldokument)
 

@@ -69,7 +69,7 @@ Module common
 
             End Try
             Dim result_assortmentstructure As String = String.Empty
-            result_assortmentstructure = myService.loginSuccessful("<root><head user=" & Chr(34) & username & Chr(34) & " password=" & Chr(34) & userpass & Chr(34) & " /></root>")
+            result_assortmentstructure = myService.loginSuccessful("<root><head user=" & Chr(34) & System.Security.SecurityElement.Escape(username) & Chr(34) & " password=" & Chr(34) & System.Security.SecurityElement.Escape(userpass) & Chr(34) & " /></root>")
 
             Dim stringreader1 As New System.IO.StringReader(result_assortmentstructure)
             Dim reader1 As New Xml.XmlTextReader(stringreader1)
@@ -93,25 +93,13 @@ Module common
     End Function
 
     ''' <summary>
-    ''' Full reload for the current customer. It empties the assortment folder, fetches the
-    ''' assortment list, then writes one "&lt;number&gt;.xml" per assortment. Catalogs are not
+    ''' Full reload for the current customer. It fetches the assortment list, empties the
+    ''' assortment folder, then writes one "&lt;number&gt;.xml" per assortment. Catalogs are not
     ''' rebuilt here.
     ''' </summary>
     Public Sub sortimenteLadenvbh24()
 
         Try
-            ' Every file in the customer's assortment folder is deleted first. A missing folder
-            ' makes GetFiles throw, and this step is skipped.
-            Dim AssortmentDir As New DirectoryInfo(My.Settings.OrdnerStamm & "\" & BELSAROKundennummer & My.Settings.OrdnerSortimente)
-            Try
-                Dim AssortmentFiles() As FileInfo = AssortmentDir.GetFiles()
-                For Each file As FileInfo In AssortmentFiles
-
-                    file.Delete()
-                Next
-            Catch
-
-            End Try
 
 
             'Get assortment list for assortmentoverview
@@ -170,7 +158,7 @@ Module common
 
                             Case "result"
                                 ' ToString on a missing attribute throws, and the outer Catch then
-                                ' ends the whole method with the folder already emptied.
+                                ' ends the whole method before the folder is emptied.
                                 sortimentliste.Add(New Sortimentenauflistung(reader1.GetAttribute("assortmentid").ToString, _
                                                                              reader1.GetAttribute("assortmentname").ToString, _
                                                                              ""))
@@ -178,6 +166,19 @@ Module common
                 End Select
 
             End While
+
+            ' Every file in the customer's assortment folder is deleted once the assortment list
+            ' has been read. A missing folder makes GetFiles throw, and this step is skipped.
+            Dim AssortmentDir As New DirectoryInfo(My.Settings.OrdnerStamm & "\" & BELSAROKundennummer & My.Settings.OrdnerSortimente)
+            Try
+                Dim AssortmentFiles() As FileInfo = AssortmentDir.GetFiles()
+                For Each file As FileInfo In AssortmentFiles
+
+                    file.Delete()
+                Next
+            Catch
+
+            End Try
 
             For i = 0 To sortimentliste.Count - 1
                 ' This Try covers one assortment only, so a failure skips just that number.
@@ -194,6 +195,7 @@ Module common
                                     "password=" & Chr(34) & BELSARO24Userpass & Chr(34) & " " & _
                                     "type=" & Chr(34) & "" & Chr(34) & " " & _
                                     "assortmentid=" & Chr(34) & sortimentliste(i).Sortimentsnummer & Chr(34) & "/></root>"
+                    Dim Sortimentsinhalt As String = myService.assortmentRequestXml(strinput)
                     Dim sw_Sortimentsdatei As New System.IO.StreamWriter(Sortimentsdatei.FullName, False, System.Text.Encoding.UTF8)
                     ' The header is written as raw text. "&" in the name becomes "u." because the
                     ' name goes into the XML unescaped, and a bare "&" would stop XDocument.Load
@@ -204,7 +206,7 @@ Module common
                                              "<lastUpdate>" & Now.ToShortDateString & "</lastUpdate>")
                     ' The service response is written verbatim between header and closing tag, so
                     ' the file parses only if the response is a single well-formed element.
-                    sw_Sortimentsdatei.Write(New System.IO.StringReader(myService.assortmentRequestXml(strinput)).ReadToEnd)
+                    sw_Sortimentsdatei.Write(New System.IO.StringReader(Sortimentsinhalt).ReadToEnd)
                     sw_Sortimentsdatei.Write("</assortment>")
                     sw_Sortimentsdatei.Dispose()
 
@@ -267,8 +269,8 @@ Module common
         End Try
         Dim strinput As String = String.Empty
         strinput = "<root>" & _
-                        "<head user=" & Chr(34) & BELSARO24Username & Chr(34) & " " & _
-                        "password=" & Chr(34) & BELSARO24Userpass & Chr(34) & " " & _
+                        "<head user=" & Chr(34) & System.Security.SecurityElement.Escape(BELSARO24Username) & Chr(34) & " " & _
+                        "password=" & Chr(34) & System.Security.SecurityElement.Escape(BELSARO24Userpass) & Chr(34) & " " & _
                         "type=" & Chr(34) & "" & Chr(34) & " " & _
                         "assortmentid=" & Chr(34) & "" & Chr(34) & "/></root>"
 
@@ -338,12 +340,11 @@ Module common
                                 End If
                             End If
                             ' Both dates go through IsDate and CDate under the current culture.
-                            ' Example: local "01.03.2020" against server "05.03.2020" deletes and
-                            ' reloads the file; equal dates keep it.
+                            ' Example: local "01.03.2020" against server "05.03.2020" reloads the
+                            ' file, which is overwritten only once the download has arrived; equal
+                            ' dates keep it.
                             If IsDate(datum_lokal) AndAlso IsDate(sortimentliste(i).LetzteAktualisierung) Then
-                                If CDate(datum_lokal) < CDate(sortimentliste(i).LetzteAktualisierung) Then
-                                    Sortimentsdatei.Delete()
-                                Else
+                                If CDate(datum_lokal) >= CDate(sortimentliste(i).LetzteAktualisierung) Then
                                     Aktualisieren = False
                                 End If
                             End If
@@ -354,16 +355,17 @@ Module common
 
                     If Aktualisieren = True Then
                         strinput = "<root>" & _
-                                        "<head user=" & Chr(34) & BELSARO24Username & Chr(34) & " " & _
-                                        "password=" & Chr(34) & BELSARO24Userpass & Chr(34) & " " & _
+                                        "<head user=" & Chr(34) & System.Security.SecurityElement.Escape(BELSARO24Username) & Chr(34) & " " & _
+                                        "password=" & Chr(34) & System.Security.SecurityElement.Escape(BELSARO24Userpass) & Chr(34) & " " & _
                                         "type=" & Chr(34) & "" & Chr(34) & " " & _
                                         "assortmentid=" & Chr(34) & sortimentliste(i).Sortimentsnummer & Chr(34) & "/></root>"
+                        Dim Sortimentsinhalt As String = myService.assortmentRequestXml(strinput)
                         Dim sw_Sortimentsdatei As New System.IO.StreamWriter(Sortimentsdatei.FullName, False, System.Text.Encoding.UTF8)
                         sw_Sortimentsdatei.Write("<assortment>" & _
                                                  "<assortmentNumber>" & sortimentliste(i).Sortimentsnummer & "</assortmentNumber>" & _
                                                  "<assortmentName>" & Replace(sortimentliste(i).Name, "&", "u.") & "</assortmentName>" & _
                                                  "<lastUpdate>" & sortimentliste(i).LetzteAktualisierung & "</lastUpdate>")
-                        sw_Sortimentsdatei.Write(New System.IO.StringReader(myService.assortmentRequestXml(strinput)).ReadToEnd)
+                        sw_Sortimentsdatei.Write(New System.IO.StringReader(Sortimentsinhalt).ReadToEnd)
                         sw_Sortimentsdatei.Write("</assortment>")
                         sw_Sortimentsdatei.Dispose()
 
@@ -535,12 +537,13 @@ Module common
                                     "password=" & Chr(34) & BELSARO24Userpass & Chr(34) & " " & _
                                     "type=" & Chr(34) & "" & Chr(34) & " " & _
                                     "assortmentid=" & Chr(34) & sortimentliste(i).Sortimentsnummer & Chr(34) & "/></root>"
+                    Dim Sortimentsinhalt As String = myService.assortmentRequestXml(strinput)
                     Dim sw_Sortimentsdatei As New System.IO.StreamWriter(Sortimentsdatei.FullName, False, System.Text.Encoding.UTF8)
                     sw_Sortimentsdatei.Write("<assortment>" & _
                                              "<assortmentNumber>" & sortimentliste(i).Sortimentsnummer & "</assortmentNumber>" & _
                                              "<assortmentName>" & Replace(sortimentliste(i).Name, "&", "u.") & "</assortmentName>" & _
                                              "<lastUpdate>" & Now.ToShortDateString & "</lastUpdate>")
-                    sw_Sortimentsdatei.Write(New System.IO.StringReader(myService.assortmentRequestXml(strinput)).ReadToEnd)
+                    sw_Sortimentsdatei.Write(New System.IO.StringReader(Sortimentsinhalt).ReadToEnd)
                     sw_Sortimentsdatei.Write("</assortment>")
                     sw_Sortimentsdatei.Dispose()
 
@@ -834,8 +837,8 @@ Module common
 
             Dim Kostenstellenliste As String
             Kostenstellenliste = "<root>" & _
-                                    "<head user=" & Chr(34) & BELSARO24Username & Chr(34) & " " & _
-                                    "password=" & Chr(34) & BELSARO24Userpass & Chr(34) & "/></root>"
+                                    "<head user=" & Chr(34) & System.Security.SecurityElement.Escape(BELSARO24Username) & Chr(34) & " " & _
+                                    "password=" & Chr(34) & System.Security.SecurityElement.Escape(BELSARO24Userpass) & Chr(34) & "/></root>"
 
             Dim myService As ws_belsaro24_order.OrderService = New ws_belsaro24_order.OrderService
             ' Same proxy setup as in belsaro24UserdatenPruefen.
@@ -873,8 +876,9 @@ Module common
             ' The 10-second timeout set above covers this call. Without an explicit encoding
             ' StreamWriter writes UTF-8 without byte order mark, and the file is replaced on each
             ' call.
+            Dim Lieferadressen As String = myService.getDeliveryAddress(Kostenstellenliste)
             Dim sw_datei As New System.IO.StreamWriter(Kostenstellendatei.FullName, False)
-            sw_datei.Write(New System.IO.StringReader(myService.getDeliveryAddress(Kostenstellenliste)).ReadToEnd)
+            sw_datei.Write(New System.IO.StringReader(Lieferadressen).ReadToEnd)
             sw_datei.Dispose()
         Catch Ex As Exception
 
@@ -983,8 +987,9 @@ Module common
 
             'timeout sec * 1000
             myService.Timeout = 10000
+            Dim Mengeneinheiten As String = myService.getAmountUnitDescription()
             Dim sw_datei As New System.IO.StreamWriter(Mengeneinheitdatei.FullName, False)
-            sw_datei.Write(New System.IO.StringReader(myService.getAmountUnitDescription()).ReadToEnd)
+            sw_datei.Write(New System.IO.StringReader(Mengeneinheiten).ReadToEnd)
             sw_datei.Dispose()
         Catch Ex As Exception
 
@@ -1285,6 +1290,8 @@ Module common
             Dim graphic As Graphics = Graphics.FromImage(bmp)
             Dim schrift1 As New Font("arial", 12)
             graphic.DrawString("kein Bild", schrift1, Brushes.Black, 85, 120)
+            schrift1.Dispose()
+            graphic.Dispose()
             Return bmp
         End Try
     End Function
