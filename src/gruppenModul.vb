@@ -201,8 +201,15 @@ Module gruppenModul
         ' The URL must give an HTTP request, because the result is assigned to HttpWebRequest.
         Dim request As System.Net.HttpWebRequest = System.Net.WebRequest.Create(url)
         Dim response As System.Net.HttpWebResponse = request.GetResponse()
-        Dim webImage As Image = Image.FromStream(response.GetResponseStream())
-        response.Close()
+        Dim webImage As Image = Nothing
+        Try
+            ' The picture is copied, because closing the response closes the stream behind it.
+            Using bild As Image = Image.FromStream(response.GetResponseStream())
+                webImage = New Bitmap(bild)
+            End Using
+        Finally
+            response.Close()
+        End Try
         Return webImage
     End Function
 
