@@ -18,7 +18,7 @@ Module importFunktionen
                 Dim datei_info As New FileInfo(datei.FileName)
                 If datei_info.Exists Then
                     ' wenn die Datei existiert, wird sie eingelesen.
-                    Dim r As New StreamReader(datei.FileName)
+                    Using r As New StreamReader(datei.FileName)
                     While r.EndOfStream = False
                         Dim zeile() As String = Split(r.ReadLine, ";")
                         If zeile.Length >= 8 Then
@@ -37,7 +37,7 @@ Module importFunktionen
                             Startform.ArtikelInDatenbankHinzufuegenMengeneinheitAlsKlartext(kundenArtikel)
                         End If
                     End While
-                    r.Dispose()
+                    End Using
                 End If
             End If
         Catch ex As Exception
@@ -61,7 +61,7 @@ Module importFunktionen
                 Dim datei_info As New FileInfo(datei.FileName)
                 If datei_info.Exists Then
                     ' wenn die Datei existiert, wird sie eingelesen.
-                    Dim r As New StreamReader(datei.FileName)
+                    Using r As New StreamReader(datei.FileName)
                     Dim auftragsbeschreibung As String = String.Empty
                     Dim kommission As String = String.Empty
                     Dim datensaetze As New List(Of Artikel)
@@ -88,7 +88,7 @@ Module importFunktionen
                         End Select
 
                     End While
-                    r.Dispose()
+                    End Using
 
                 End If
             End If
