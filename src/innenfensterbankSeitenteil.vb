@@ -57,9 +57,9 @@ Public Class innenfensterbankSeitenteil
         End Set
     End Property
 
-    Private _bildUrl As New Uri("http://")
+    Private _bildUrl As Uri
     ''' <summary>
-    ''' The initial Uri is replaced by whatever is assigned, Nothing included.
+    ''' The initial value, Nothing, is replaced by whatever is assigned, Nothing included.
     ''' </summary>
     Public Property bildUrl() As Uri
         Get
