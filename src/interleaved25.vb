@@ -152,6 +152,11 @@ Public Class interleaved25
                 End Select
             Next
 
+            pSW_VS.Dispose()
+            pSW_BS.Dispose()
+            pWS_VS.Dispose()
+            pWS_BS.Dispose()
+            g.Dispose()
             Return img
         Catch ex As Exception
             Return New Bitmap(10, strichHoehe)
