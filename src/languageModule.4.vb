@@ -57,7 +57,7 @@ Partial Module languageModule
         lang_messages_MochtenSieDenArtikelZuschneidenLassen = "Vous voulez le faire découper?"
 
         'Vor Artikelimport
-        lang_messages_keineArtikelHinzufuegenDatenWerdenVerarbeitet = "Vous pouvez ajouter des articles! Les données sont en traitement."
+        lang_messages_keineArtikelHinzufuegenDatenWerdenVerarbeitet = "Vous ne pouvez pas ajouter d'articles! Les données sont en traitement."
 
         '_____________forms
         'artikelMehrfachauswahlForm
