@@ -74,7 +74,7 @@ Partial Module languageModule
         lang_PseudoartikelEingabeForm_button_name_abbrechen = "Ακύρωση" ' Abbrechen
 
         ' ScannerArtikeldatenWerdenVerarbeitetForm
-        lang_ScannerArtikeldatenWerdenVerarbeitetForm_label_name_ScannerdatenWerdenVerarbeitet = "Μονάδα μετρήσεις Δεδομένα του σκάνερ επεξεργάζονται. Παρακαλώ περιμένετε!" ' Scannerdaten werden verarbeitet. Bitte warten ...
+        lang_ScannerArtikeldatenWerdenVerarbeitetForm_label_name_ScannerdatenWerdenVerarbeitet = "Δεδομένα του σκάνερ επεξεργάζονται. Παρακαλώ περιμένετε!" ' Scannerdaten werden verarbeitet. Bitte warten ...
         lang_ScannerArtikeldatenWerdenVerarbeitetForm_button_name_Abbrechen = "Ακύρωση" ' Abbrechen
 
 
