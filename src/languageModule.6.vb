@@ -18,7 +18,7 @@ Partial Module languageModule
         lang_messages_AlleArtikelInDBKopieren = "Alle artikelen worden vanuit het assortiment in de databank gekopieert. De voortgang kan afhankelijk van het aantal artikelen lang duren."
         lang_messages_BitteZugangsdatenPruefen = "Inlogdata bevestigen!"
         lang_messages_BitteLogoWaehlen = "Logo kiezen aub"
-        lang_messages_BitteDenStammordnerWaehlen = "AUB "
+        lang_messages_BitteDenStammordnerWaehlen = "AUB de hoofdmap kiezen"
         lang_messages_ErstEinenNamenEingeben = "eerst een naam ingeven!"
         lang_messages_BestellvorschlagKonnteNichtGeladenWerden = "Bestelling kan niet geladen worden!"
         lang_messages_EineGueltigeMengeEingeben = "Een geldige hoeveelheid ingeven!"
@@ -31,7 +31,7 @@ Partial Module languageModule
         lang_messages_ArtikelnummerNichtGefunden = "Artikelnummer niet gevonden"
         lang_messages_ArtikelnummerInbekanntMoechtenSieDenArtikelDennochHinzufuegen = "Artikelnummer onbekend. Wilt u het artikel alsnog toevoegen?"
         lang_messages_AuftragErfolgreichAlsOfflineWarenkorbGespeichert = "Opdracht succesvol als offline-bestelmandje opgeslagen!"
-        lang_messages_BestellvorschlagKonnteNichtGeloeschtWerden = "Het volgende artikel kan niet overdragen worden!"
+        lang_messages_BestellvorschlagKonnteNichtGeloeschtWerden = "Bestelling kan niet verwijderd worden!"
         ' The closing colon and space belong to the text, so anything placed directly after it
         ' stays separated. Trimming the space would run the next word into the colon.
         lang_messages_FolgendeArtikelKonntenNicht = "Het volgende artikel kan niet overdragen worden: "
