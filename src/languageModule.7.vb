@@ -117,7 +117,7 @@ Partial Module languageModule
         lang_UebermittelteAuftraegeAnzeigenForm_datagrid_column_name_bezeichnung = "Descrizione"
         lang_UebermittelteAuftraegeAnzeigenForm_datagrid_column_name_artikelnummer = "Numero articolo"
         lang_UebermittelteAuftraegeAnzeigenForm_datagrid_column_name_menge = "Quantità"
-        lang_UebermittelteAuftraegeAnzeigenForm_datagrid_column_name_GelieferteMenge = "Gelieferte Menge"
+        lang_UebermittelteAuftraegeAnzeigenForm_datagrid_column_name_GelieferteMenge = "Quantità consegnata"
 
         'bestellvorschlagForm
         lang_bestellvorschlagForm_button_name_onlineScanBestellvorschlaegeLaden = "Caricare online proposte d'ordine"
