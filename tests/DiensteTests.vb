@@ -108,4 +108,90 @@ Public Class DiensteTests
         Assert.Equal(0, Hauptfenster.DsLorvinixDB1.Auftragspositionen.Count)
     End Sub
 
+    Private Shared Sub Position(ByVal nummer As String, ByVal menge As Double, ByVal art As String, Optional ByVal text As String = "")
+        Hauptfenster.ArtikelPositionHinzufuegen(nummer, "Spanplattenschraube 4x40 verzinkt", menge, "SPX-440", "4012345000011", "500", "ST", "", "", "", "", "L", art, "", "", "", "", text)
+    End Sub
+
+    Private Shared Function Senden() As List(Of String)
+        Hauptfenster.TextBoxKommission.Text = "Baustelle Nord"
+        Hauptfenster.RadioButtonTour.Checked = True
+        Return Meldungen(Sub() Hauptfenster.ToolStripButton1.PerformClick())
+    End Function
+
+    <Fact>
+    Public Sub SeparatorsTypedIntoAPositionTextDoNotSplitThePosition()
+        NeuerStammordner()
+        Anmelden()
+        Hauptfenster.DsLorvinixDB1.Auftragspositionen.Clear()
+        Position("1000100001", 4, "lager", "Tor 3; Halle|B")
+        Assert.Equal({languageModule.lang_messages_AuftragErfolgreichUebermittelt}, Senden())
+        Dim auftrag = Directory.GetFiles(Path.Combine(_dienste.Zustand, "auftraege"), "*.xml").Select(Function(f) XElement.Load(f)).OrderBy(Function(a) CStr(a.@nummer)).Last()
+        Dim text = auftrag.Elements("position").Single().Elements("merkmal").Single(Function(m) CStr(m.@name) = "KUNDEN_POSITIONSTEXT")
+        Assert.Equal("Tor 3  Halle B", CStr(text.@wert))
+    End Sub
+
+    <Fact>
+    Public Sub OnlyTheRejectedOrderOfABasketStaysToBeSentAgain()
+        ' The stand-in rejects an order none of whose positions it can read: here the one of the empty article number.
+        For Each abgelehnt In {"kanban", "lager"}
+            Dim stamm = NeuerStammordner()
+            Anmelden()
+            Hauptfenster.DsLorvinixDB1.Auftragspositionen.Clear()
+            Position(If(abgelehnt = "lager", "", "1000100001"), 4, "lager")
+            Position(If(abgelehnt = "kanban", "", "1000100001"), 1, "kanban")
+            Assert.StartsWith(languageModule.lang_messages_FolgendeArtikelKonntenNicht, Senden().Single())
+            Assert.Equal(abgelehnt, Hauptfenster.DsLorvinixDB1.Auftragspositionen.Single().Artikelauftragsart)
+            ' The history holds the accepted order alone, with its own position.
+            Dim s = BelriLin.My.MySettings.Default
+            Dim historie = New DirectoryInfo(stamm & "\100234" & s.OrdnerBestellungenStamm & s.OrdnerBestellungenHistory).GetFiles("*.xml").Single()
+            Assert.Equal("1", CStr(XElement.Load(historie.FullName).Element("headerInformation").Element("quantityPositions")))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub InventoryWithAnUnreadablePositionSendsNothing()
+        NeuerStammordner()
+        Anmelden()
+        Hauptfenster.DsLorvinixDB1.Auftragspositionen.Clear()
+        Position("1000100001", 40, "lager")
+        Position(Nothing, 5, "lager")
+        Dim texte = Meldungen(Sub() Hauptfenster.SammelkorbAlsInventurÜbermittelnToolStripMenuItem.PerformClick())
+        Assert.Equal({languageModule.lang_messages_SammelkorbPruefen}, texte)
+        Assert.Equal(2, Hauptfenster.DsLorvinixDB1.Auftragspositionen.Count)
+    End Sub
+
+    <Fact>
+    Public Sub NextPageIsOffAfterAFilteredOrderQuery()
+        NeuerStammordner()
+        Anmelden()
+        Using verfolgung As New Auftragsverfolgung
+            verfolgung.Show()
+            verfolgung.Button1.PerformClick()
+            Assert.True(verfolgung.ButtonVor.Enabled)
+            verfolgung.TextBoxKommission.Text = "Baustelle Nord"
+            verfolgung.ButtonKommission.PerformClick()
+            Assert.False(verfolgung.ButtonVor.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DeliveryAddressesStayWhenTheServiceCannotBeReached()
+        Dim stamm = NeuerStammordner()
+        Anmelden()
+        common.KostenstellenLaden()
+        Dim datei = Directory.GetFiles(stamm, "DeliveryAddress.xml", SearchOption.AllDirectories).Single()
+        Dim vorher = File.ReadAllText(datei)
+        Assert.Contains("result", vorher)
+        Dim url = CStr(BelriLin.My.MySettings.Default("BelriLin_ws_belsaro24_order_OrderService"))
+        Try
+            BelriLin.My.MySettings.Default("BelriLin_ws_belsaro24_order_OrderService") = "http://127.0.0.1:1/none"
+            common.KostenstellenLaden()
+        Finally
+            BelriLin.My.MySettings.Default("BelriLin_ws_belsaro24_order_OrderService") = url
+        End Try
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+        Assert.Equal(vorher, File.ReadAllText(datei))
+    End Sub
+
 End Class

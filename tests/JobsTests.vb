@@ -45,4 +45,167 @@ Public Class JobsTests
         End Try
     End Sub
 
+    Private Shared Sub Aufrufen(ByVal form As Object, ByVal name As String, ByVal ParamArray argumente() As Object)
+        form.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, argumente)
+    End Sub
+
+    Private Shared Function Umleiten(ByVal name As String, ByVal url As String) As String
+        Dim alt = CStr(BelriLin.My.MySettings.Default(name))
+        BelriLin.My.MySettings.Default(name) = url
+        Return alt
+    End Function
+
+    <Fact>
+    Sub Bausaetze_ohne_Dienst_bleiben_erhalten()
+        ' Offline, the refresh emptied the kit folder before its first call failed; the choice of kits then saved an empty selection.
+        NeuerStammordner()
+        Dim kits As New DirectoryInfo(BelriLin.My.MySettings.Default.OrdnerStamm & "\" & common.BELSAROKundennummer & BelriLin.My.MySettings.Default.OrdnerBausaetze)
+        kits.Create()
+        File.WriteAllText(Path.Combine(kits.FullName, "fenster.xml"), "<root/>")
+        Dim alt = Umleiten("lorvinixVer_2_0_ws_logs_Bausaetze_bausaetze", "http://127.0.0.1:1/bausaetze.asmx")
+        Try
+            Using fenster As New BausaetzeAnzeigen
+                Assert.Single(Meldungen(Sub() Aufrufen(fenster, "BausaetzeOnlineLaden")))
+            End Using
+            Assert.True(File.Exists(Path.Combine(kits.FullName, "fenster.xml")))
+            Using auswahl As New Bausatzauswahl
+                Meldungen(Sub() auswahl.Show())
+                Assert.False(auswahl.ButtonSpeichern.Enabled)
+            End Using
+        Finally
+            Umleiten("lorvinixVer_2_0_ws_logs_Bausaetze_bausaetze", alt)
+        End Try
+    End Sub
+
+    <Fact>
+    Sub Zuschnitt_nach_Kanbanartikel_abgelehnt_ist_kein_Kanban()
+        NeuerStammordner()
+        Using suche As New ArtikelScan
+            suche.Show()
+            suche.ListBoxArtikelauswahl.Items.Add(New Artikel("1000100001", "Schraube") With {.Artikelkennzeichen = "K"})
+            suche.ListBoxArtikelauswahl.Items.Add(New Artikel("1000300001", "Platte") With {.Artikelkennzeichen = "Z"})
+            suche.ListBoxArtikelauswahl.SelectedIndex = 0
+            Assert.Equal("K", suche.LabelArtikelkennzeichen.Text)
+            ' The closed question counts as "No" to the cut.
+            Assert.Single(Meldungen(Sub() suche.ListBoxArtikelauswahl.SelectedIndex = 1))
+            Assert.Equal("", suche.LabelArtikelkennzeichen.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Sub Zugang_gleichen_Namens_loescht_den_gewaehlten()
+        NeuerStammordner()
+        common.belsaro24ZugangsdatenlisteSpeichern(New List(Of belsaro24zugang) From {
+            New belsaro24zugang("mueller", "a", "100234", "Werkstatt", ""),
+            New belsaro24zugang("schmidt", "b", "100235", "Werkstatt", "")})
+        Using zugaenge As New BELSAROZugangsdaten
+            zugaenge.Show()
+            zugaenge.ListViewZugaenge.Items(1).Selected = True
+            Aufrufen(zugaenge, "LinkLabelDelete_LinkClicked", zugaenge.LinkLabelDelete, Nothing)
+        End Using
+        Assert.Equal("mueller", common.belsaro24ZugangsdatenLadenAlsListe().Single().Username)
+    End Sub
+
+    <Fact>
+    Sub Scannerauftrag_ohne_Dienst_bleibt_fuer_den_Sammelkorb()
+        NeuerStammordner()
+        Dim s = BelriLin.My.MySettings.Default
+        Dim v1 = s.Version1Modus
+        Dim alt = Umleiten("BelriLin_ws_lorvinix_OrderV1_belsaroTransOrder", "http://127.0.0.1:1/x.asmx")
+        Dim alt2 = Umleiten("BelriLin_ws_belsaro24_order_OrderService", "http://127.0.0.1:1/y.asmx")
+        s.Version1Modus = True
+        Try
+            Dim anzeige As BHT300Artikelanzeige = Nothing
+            Assert.Equal({"Scannerdaten konnten nicht automatisch übermittelt werden."}, Meldungen(Sub() anzeige = New BHT300Artikelanzeige("x;y;07;4711;100.100;2" & vbCrLf, "/nonexistent/db.xml")))
+            anzeige.Show()
+            anzeige.Button_AddOrder.PerformClick()
+            Assert.Single(anzeige.Artikelliste)
+        Finally
+            s.Version1Modus = v1
+            Umleiten("BelriLin_ws_lorvinix_OrderV1_belsaroTransOrder", alt)
+            Umleiten("BelriLin_ws_belsaro24_order_OrderService", alt2)
+        End Try
+    End Sub
+
+    <Fact>
+    Sub Mengen_zaehlen_vom_getippten_Wert_und_Enter_behaelt_den_Text()
+        NeuerStammordner()
+        Using eingabe As New Mengeneingabe("5", "ST", "lager")
+            eingabe.Show()
+            eingabe.TextBoxMenge.Text = "12"
+            Aufrufen(eingabe, "Labelplus_Click", eingabe, EventArgs.Empty)
+            Assert.Equal("17", eingabe.TextBoxMenge.Text)
+            eingabe.TextBox1.Text = "Bitte Kante schleifen"
+            Aufrufen(eingabe, "TextBoxMenge_KeyPress", eingabe.TextBoxMenge, New Windows.Forms.KeyPressEventArgs(ChrW(13)))
+            Assert.Equal(17.0, eingabe.Menge)
+            Assert.Equal("Bitte Kante schleifen", eingabe.Positionstext)
+        End Using
+        Using farbe As New FarbeMischenZobel(New Artikel("1", "Lack", "", "", "L", 5))
+            farbe.Show()
+            farbe.TextBoxAnzahl.Text = "20"
+            Aufrufen(farbe, "LabelplusFarbe_Click", farbe, EventArgs.Empty)
+            Assert.Equal("25", farbe.TextBoxAnzahl.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Sub Lieferanschrift_ohne_Adressen_waehlt_nichts()
+        ' The caller reads the chosen address as soon as the flag is set.
+        NeuerStammordner()
+        Using wahl As New LieferanschriftWaehlen()
+            wahl.Show()
+            Assert.Equal(0, wahl.ListBoxAdresse.Items.Count)
+            wahl.ButtonAuswahl.PerformClick()
+            wahl.ButtonLieferadresseWaehlenUndStandardHinterlegen.PerformClick()
+            Assert.False(wahl.Lieferadresseausgewaehlt)
+        End Using
+    End Sub
+
+    <Fact>
+    Sub Aktionsartikel_mit_unlesbarem_Bild_zeigt_seine_Daten()
+        NeuerStammordner()
+        Dim bild = Path.Combine(Path.GetTempPath(), "belrilin-kein-bild-" & Guid.NewGuid().ToString("N") & ".jpg")
+        File.WriteAllText(bild, "<html>kein Bild</html>")
+        Using aktion As New AktionsArtikelHinzufuegen(New Artikel("1000100001", "Schraube") With {.Bildurl = New Uri(bild).AbsoluteUri, .Beschreibung = "Schraube 4x40", .Aktionspreis = "9,95"})
+            aktion.Show()
+            Assert.Equal("1000100001", aktion.LabelArtNr.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Sub Tabellenfehler_zeigt_seine_Meldung()
+        Using form As New Startform
+            Dim fehler As New Windows.Forms.DataGridViewDataErrorEventArgs(New FormatException("Bild unlesbar"), 0, 0, Windows.Forms.DataGridViewDataErrorContexts.Display)
+            Assert.Equal({"Bild unlesbar"}, Meldungen(Sub() Aufrufen(form, "DataGridViewArtikel_DataError", form.DataGridViewArtikel, fehler)))
+        End Using
+    End Sub
+
+    <Fact>
+    Sub BDS_Export_mit_Schraegstrich_in_der_Kommission()
+        Dim stamm = NeuerStammordner()
+        Dim s = BelriLin.My.MySettings.Default
+        Dim vorher = s.ExportEingestellterPfad
+        Dim ziel = Directory.CreateDirectory(Path.Combine(stamm, "export")).FullName
+        Try
+            s.ExportEingestellterPfad = ziel
+            Hauptfenster.DsLorvinixDB1.Auftragspositionen.Clear()
+            Hauptfenster.ArtikelPositionHinzufuegen("1000100001", "Spanplattenschraube 4x40 verzinkt", 4, "SPX-440", "4012345000011", "500", "ST", "", "", "", "", "L", "lager", "", "", "", "", "")
+            Hauptfenster.TextBoxKommission.Text = "Halle 2/3"
+            Assert.Equal({"Sammelkorb erfolgreich exportiert! Jetzt Sammelkorb löschen?"}, Meldungen(Sub() Aufrufen(Hauptfenster, "bdsExportAutomatisch")))
+            Assert.Single(Directory.GetFiles(ziel, "BK_*.csv"))
+        Finally
+            s.ExportEingestellterPfad = vorher
+        End Try
+    End Sub
+
+    <Fact>
+    Sub Dateiimport_liest_nicht_als_UTF7()
+        ' UTF-7 turns umlauts into two characters and drops the text after a "+".
+        NeuerStammordner()
+        Using import As New ArtikelImportConfig
+            import.Show()
+            Assert.NotEqual(65000, CType(import.ComboBoxZeichencode.SelectedItem, System.Text.Encoding).CodePage)
+        End Using
+    End Sub
+
 End Class
