@@ -180,9 +180,8 @@ Partial Public Class Startform
                     End Try
                     ' ##### Nun die Auftragsart um die Kopfdaten ergänzen #####
                     If Fehler = False Then
-                        ' The name reads the other way round. True means no send has failed so
-                        ' far, and a failed send sets it to False.
-                        Dim AuftragFehlgeschlagen As Boolean = True
+                        ' True while no send has failed; a failed send sets it to False.
+                        Dim AuftragErfolgreich As Boolean = True
                         Dim FehlgeschlageneArtikel As String = String.Empty
                         Dim KommissionstextErstellung As String = String.Empty
                         ' #### Festen Kommissionstext aus dem Config hinzufügen ####
@@ -210,7 +209,7 @@ Partial Public Class Startform
                                         ' On failure the raw position string is collected, so the
                                         ' message shows the unformatted positions.
                                         FehlgeschlageneArtikel = FehlgeschlageneArtikel + LagerAuftragPositionen
-                                        AuftragFehlgeschlagen = False
+                                        AuftragErfolgreich = False
                                     End If
                                 Case RadioButtonPaketdienst.Checked 'Paketdienst wird bestellt'
                                     ' Only the parcel option sends the free delivery address. Tour
@@ -219,7 +218,7 @@ Partial Public Class Startform
                                         BestelltenAuftragSpeichern(KommissionstextErstellung, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, LagerArtikel, "", "", "Bestellt", "")
                                     Else
                                         FehlgeschlageneArtikel = FehlgeschlageneArtikel + LagerAuftragPositionen
-                                        AuftragFehlgeschlagen = False
+                                        AuftragErfolgreich = False
                                     End If
                                 Case RadioButtonPaketdienstKeineFreieAdresse.Checked 'Paketdienst (feste Adresse) wird bestellt'
                                     ' The requested date is sent as a short date in the current
@@ -228,12 +227,12 @@ Partial Public Class Startform
                                         BestelltenAuftragSpeichern(KommissionstextErstellung, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, LagerArtikel, "", "", "Bestellt", "")
                                     Else
                                         FehlgeschlageneArtikel = FehlgeschlageneArtikel + LagerAuftragPositionen
-                                        AuftragFehlgeschlagen = False
+                                        AuftragErfolgreich = False
                                     End If
                             End Select
                             ' #### Ende Ablauf der Bestellvorgänge Lager auftrag ####
                         End If
-                        Dim LagerAuftragGesendet As Boolean = AuftragFehlgeschlagen AndAlso LagerAuftragPositionen.Length > 0
+                        Dim LagerAuftragGesendet As Boolean = AuftragErfolgreich AndAlso LagerAuftragPositionen.Length > 0
                         Dim FehlerlaengeVorFertigung As Integer = FehlgeschlageneArtikel.Length
 
                         ' The production order is sent even when the stock order has failed. If
@@ -247,21 +246,21 @@ Partial Public Class Startform
                                         BestelltenAuftragSpeichern(KommissionstextErstellung, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, FertigungsArtikel, "", "", "Bestellt", "")
                                     Else
                                         FehlgeschlageneArtikel = FehlgeschlageneArtikel + FertigungsAuftragPositionen
-                                        AuftragFehlgeschlagen = False
+                                        AuftragErfolgreich = False
                                     End If
                                 Case RadioButtonPaketdienst.Checked 'Paketdienst wird bestellt'
                                     If client_easyScan_Fertigung.openTransOrderVersion_2013_06_14("FERTIGUNG", "easyScan " & My.Application.Info.Version.ToString, "YOUR_SERVICE_KEY", LaenderModul.LaenderKuerzel, BELSAROKundennummer, KundennameAusKundenzugang, KommissionstextErstellung, LabelKostenstelle.Text, FertigungsAuftragPositionen, TextBoxAuftragsbemerkung.Text, "", "", TextBoxLiefName1.Text, TextBoxLiefName2.Text, "", TextBoxLiefStr.Text, TextBoxHausnummer.Text, TextBoxLiefPLZ.Text, TextBoxLiefOrt.Text, TextBoxLiefLand.Text, TextBoxKontaktName.Text, TextBoxLiefTel.Text, "paketdienst", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString) = "true" Then
                                         BestelltenAuftragSpeichern(KommissionstextErstellung, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, FertigungsArtikel, "", "", "Bestellt", "")
                                     Else
                                         FehlgeschlageneArtikel = FehlgeschlageneArtikel + FertigungsAuftragPositionen
-                                        AuftragFehlgeschlagen = False
+                                        AuftragErfolgreich = False
                                     End If
                                 Case RadioButtonPaketdienstKeineFreieAdresse.Checked 'Paketdienst (feste Adresse) wird bestellt'
                                     If client_easyScan_Fertigung.openTransOrderVersion_2013_06_14("FERTIGUNG", "easyScan " & My.Application.Info.Version.ToString, "YOUR_SERVICE_KEY", LaenderModul.LaenderKuerzel, BELSAROKundennummer, KundennameAusKundenzugang, KommissionstextErstellung, LabelKostenstelle.Text, FertigungsAuftragPositionen, TextBoxAuftragsbemerkung.Text, "", "", "", "", "", "", "", "", "", "", "", "", "paketdienstFesteAdresse", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString) = "true" Then
                                         BestelltenAuftragSpeichern(KommissionstextErstellung, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, FertigungsArtikel, "", "", "Bestellt", "")
                                     Else
                                         FehlgeschlageneArtikel = FehlgeschlageneArtikel + FertigungsAuftragPositionen
-                                        AuftragFehlgeschlagen = False
+                                        AuftragErfolgreich = False
                                     End If
                             End Select
                             ' #### Ende Ablauf der Bestellvorgänge Fertigungsauftrag ####
@@ -270,7 +269,7 @@ Partial Public Class Startform
                         Dim FertigungGesendet As Boolean = FertigungsAuftragPositionen.Length > 0 AndAlso FehlgeschlageneArtikel.Length = FehlerlaengeVorFertigung
 
                         ' #### Abschlussablauf ####
-                        If AuftragFehlgeschlagen = True Then
+                        If AuftragErfolgreich = True Then
                             If Modus = "VBHandPrint" Then
                                 ' Print is synchronous and runs before Clear, so the positions are
                                 ' still in the table while the document prints.
