@@ -230,7 +230,7 @@ Partial Public Class Startform
 
             ' The file name is "BK_", the Kommission text, "_", and the timestamp, for example
             ' "BK_Halle2_<timestamp>.csv". An empty Kommission leaves "BK__".
-            If CSVDateiexportBDSVersionEins(ArtikelListe, My.Settings.ExportEingestellterPfad & "\BK_" & String.Join("_", Me.TextBoxKommission.Text.Split(System.IO.Path.GetInvalidFileNameChars().Union("\/:*?""<>|").ToArray())) & "_" & Now.ToString("yyyyMMddHHmmssfff") & ".csv") = "true" Then
+            If CSVDateiexportBDSVersionEins(ArtikelListe, My.Settings.ExportEingestellterPfad & "\BK_" & KommissionAlsDateiname() & "_" & Now.ToString("yyyyMMddHHmmssfff") & ".csv") = "true" Then
                 ' Only when AutomatischerExport holds exactly this text is the basket cleared
                 ' without asking. Any other value falls back to the confirmation prompt.
                 If My.Settings.AutomatischerExport = "Automatischer Scannerdaten BDS Export" Then
@@ -328,7 +328,7 @@ Partial Public Class Startform
             Next
 
 
-            If CSVDateiexportBELSARO(ArtikelListe, My.Settings.ExportEingestellterPfad & "\easyscan_" & String.Join("_", Me.TextBoxKommission.Text.Split(System.IO.Path.GetInvalidFileNameChars().Union("\/:*?""<>|").ToArray())) & "_" & Now.ToString("yyyyMMddHHmmssfff") & ".csv") = "true" Then
+            If CSVDateiexportBELSARO(ArtikelListe, My.Settings.ExportEingestellterPfad & "\easyscan_" & KommissionAlsDateiname() & "_" & Now.ToString("yyyyMMddHHmmssfff") & ".csv") = "true" Then
                 If MsgBox("Sammelkorb erfolgreich exportiert! Jetzt Sammelkorb löschen?", MsgBoxStyle.YesNo, "Frage") = MsgBoxResult.Yes Then
                     SammelkorbLoeschen()
                 End If
@@ -587,4 +587,10 @@ Partial Public Class Startform
 
 
     End Sub
+
+    ' The Kommission with every character that a file name cannot hold replaced by "_". Mono's
+    ' list lacks the Windows separators, so they are added.
+    Private Function KommissionAlsDateiname() As String
+        Return String.Join("_", Me.TextBoxKommission.Text.Split(System.IO.Path.GetInvalidFileNameChars().Union("\/:*?""<>|").ToArray()))
+    End Function
 End Class
