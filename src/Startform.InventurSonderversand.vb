@@ -213,6 +213,7 @@ Partial Public Class Startform
                     Dim alleArtikel As New List(Of Artikel)
                     Dim lagerArtikel As New List(Of Artikel)
                     Dim fertigungArtikel As New List(Of Artikel)
+                    Dim lagerZeilen As New List(Of System.Data.DataRow)
                     Dim lagerGesendet As Boolean = False
 
                     Dim Auftrag As String = String.Empty
@@ -297,6 +298,7 @@ Partial Public Class Startform
                                         fertigungArtikel.Add(alleArtikel(alleArtikel.Count - 1))
                                     Else
                                         lagerArtikel.Add(alleArtikel(alleArtikel.Count - 1))
+                                        lagerZeilen.Add(DsLorvinixDB1.Auftragspositionen(i))
                                     End If
 
                                 End With
@@ -382,12 +384,8 @@ Partial Public Class Startform
                         ' Stock positions that were already sent leave the basket when a later
                         ' send fails, so a new attempt does not send them again.
                         If myErfolgreich = False AndAlso lagerGesendet = True Then
-                            For i = DsLorvinixDB1.Auftragspositionen.Rows.Count - 1 To 0 Step -1
-                                With DsLorvinixDB1.Auftragspositionen(i)
-                                    If .Bestellmenge > 0 AndAlso .Artikelauftragsart <> "fuellung" AndAlso .Artikelauftragsart <> "platten" AndAlso .Artikelauftragsart <> "kanban" Then
-                                        DsLorvinixDB1.Auftragspositionen.Rows.RemoveAt(i)
-                                    End If
-                                End With
+                            For Each Zeile As System.Data.DataRow In lagerZeilen
+                                DsLorvinixDB1.Auftragspositionen.Rows.Remove(Zeile)
                             Next
                             letzteOffeneBestellungSpeichern()
                         End If
