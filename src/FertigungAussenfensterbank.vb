@@ -363,16 +363,20 @@ Public Class FertigungAussenfensterbank
     End Sub
 
     Private Sub ComboBoxAusladung_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxAusladung.SelectionChangeCommitted
-        Dim TypZeile As DataRowView = CType(ComboBoxTyp.SelectedItem, DataRowView)
-        Dim FarbeZeile As DataRowView = CType(ComboBoxFarbe.SelectedItem, DataRowView)
-        Dim AusladungZeile As DataRowView = CType(ComboBoxAusladung.SelectedItem, DataRowView)
-        ' Left and right read the same rows, so both lists get the same caps. The right reader
-        ' runs second and sets the length limits last.
-        SeitenkantenEinlesenLinks(TypZeile.Item("ausgabewert"), FarbeZeile.Item("ausgabewert"), AusladungZeile.Item("ausgabewert"))
-        SeitenkantenEinlesenRechts(TypZeile.Item("ausgabewert"), FarbeZeile.Item("ausgabewert"), AusladungZeile.Item("ausgabewert"))
-        ComboBoxSeitenkantentypLinks.SelectedIndex = -1
-        ComboBoxSeitenkantentypRechts.SelectedIndex = -1
-        ComboBoxAntidröhn.SelectedIndex = -1
+        Try
+            Dim TypZeile As DataRowView = CType(ComboBoxTyp.SelectedItem, DataRowView)
+            Dim FarbeZeile As DataRowView = CType(ComboBoxFarbe.SelectedItem, DataRowView)
+            Dim AusladungZeile As DataRowView = CType(ComboBoxAusladung.SelectedItem, DataRowView)
+            ' Left and right read the same rows, so both lists get the same caps. The right reader
+            ' runs second and sets the length limits last.
+            SeitenkantenEinlesenLinks(TypZeile.Item("ausgabewert"), FarbeZeile.Item("ausgabewert"), AusladungZeile.Item("ausgabewert"))
+            SeitenkantenEinlesenRechts(TypZeile.Item("ausgabewert"), FarbeZeile.Item("ausgabewert"), AusladungZeile.Item("ausgabewert"))
+            ComboBoxSeitenkantentypLinks.SelectedIndex = -1
+            ComboBoxSeitenkantentypRechts.SelectedIndex = -1
+            ComboBoxAntidröhn.SelectedIndex = -1
+        Catch
+
+        End Try
     End Sub
 
     ''' <summary>

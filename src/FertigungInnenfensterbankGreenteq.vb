@@ -345,18 +345,17 @@ Public Class FertigungInnenfensterbankGreenteq
         End Try
     End Sub
     Private Sub ComboBoxAusladung_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxAusladung.SelectionChangeCommitted
-
-        ' Unlike the other handlers, this one has no Try, so an exception here is not caught in
-        ' this method.
-        Dim rowTyp As DataRowView = ComboBoxTyp.SelectedItem
-        Dim rowFarbe As DataRowView = ComboBoxFarbe.SelectedItem
-        Dim rowAusladung As DataRowView = ComboBoxAusladung.SelectedItem
+        Try
+            Dim rowTyp As DataRowView = ComboBoxTyp.SelectedItem
+            Dim rowFarbe As DataRowView = ComboBoxFarbe.SelectedItem
+            Dim rowAusladung As DataRowView = ComboBoxAusladung.SelectedItem
 
 
-        Call SeitenkantenEinlesenLinks(rowTyp("ausgabewert"), rowFarbe("ausgabewert"), rowAusladung("ausgabewert"))
+            Call SeitenkantenEinlesenLinks(rowTyp("ausgabewert"), rowFarbe("ausgabewert"), rowAusladung("ausgabewert"))
 
-        ComboBoxSeitenkantentypLinks.SelectedIndex = -1
-
+            ComboBoxSeitenkantentypLinks.SelectedIndex = -1
+        Catch
+        End Try
     End Sub
 
     Private Sub PictureBoxLinks_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxLinks.Click

@@ -421,15 +421,18 @@ Public Class FertigungInnenfensterbankSprela
     End Sub
 
     Private Sub ComboBoxAusladung_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxAusladung.SelectionChangeCommitted
-        Dim typ As DataRowView = CType(ComboBoxTyp.SelectedItem, DataRowView)
-        Dim farbe As DataRowView = CType(ComboBoxFarbe.SelectedItem, DataRowView)
-        Dim ausladung As DataRowView = CType(ComboBoxAusladung.SelectedItem, DataRowView)
-        ' Both edge lists and the length limits depend on type, colour and Ausladung together.
-        SeitenkantenEinlesenLinks(typ.Item("ausgabewert"), farbe.Item("ausgabewert"), ausladung.Item("ausgabewert"))
-        SeitenkantenEinlesenRechts(typ.Item("ausgabewert"), farbe.Item("ausgabewert"), ausladung.Item("ausgabewert"))
-        ComboBoxSeitenkantentypLinks.SelectedIndex = -1
-        ComboBoxSeitenkantentypRechts.SelectedIndex = -1
-        ComboBoxSeitenkantenfarben.SelectedIndex = -1
+        Try
+            Dim typ As DataRowView = CType(ComboBoxTyp.SelectedItem, DataRowView)
+            Dim farbe As DataRowView = CType(ComboBoxFarbe.SelectedItem, DataRowView)
+            Dim ausladung As DataRowView = CType(ComboBoxAusladung.SelectedItem, DataRowView)
+            ' Both edge lists and the length limits depend on type, colour and Ausladung together.
+            SeitenkantenEinlesenLinks(typ.Item("ausgabewert"), farbe.Item("ausgabewert"), ausladung.Item("ausgabewert"))
+            SeitenkantenEinlesenRechts(typ.Item("ausgabewert"), farbe.Item("ausgabewert"), ausladung.Item("ausgabewert"))
+            ComboBoxSeitenkantentypLinks.SelectedIndex = -1
+            ComboBoxSeitenkantentypRechts.SelectedIndex = -1
+            ComboBoxSeitenkantenfarben.SelectedIndex = -1
+        Catch ex As Exception
+        End Try
     End Sub
 
     ''' <summary>

@@ -332,12 +332,15 @@ Public Class FertigungInnenfensterbankWerzalit
     End Sub
 
     Private Sub ComboBoxAusladung_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxAusladung.SelectionChangeCommitted
-        Dim Typ As DataRowView = ComboBoxTyp.SelectedItem
-        Dim Farbe As DataRowView = ComboBoxFarbe.SelectedItem
-        Dim Ausladung As DataRowView = ComboBoxAusladung.SelectedItem
-        SeitenkantenEinlesenLinks(Typ("ausgabewert"), Farbe("ausgabewert"), Ausladung("ausgabewert"))
-        ComboBoxSeitenkantentypLinks.SelectedIndex = -1
-        ComboBoxSeitenkantenfarben.SelectedIndex = -1
+        Try
+            Dim Typ As DataRowView = ComboBoxTyp.SelectedItem
+            Dim Farbe As DataRowView = ComboBoxFarbe.SelectedItem
+            Dim Ausladung As DataRowView = ComboBoxAusladung.SelectedItem
+            SeitenkantenEinlesenLinks(Typ("ausgabewert"), Farbe("ausgabewert"), Ausladung("ausgabewert"))
+            ComboBoxSeitenkantentypLinks.SelectedIndex = -1
+            ComboBoxSeitenkantenfarben.SelectedIndex = -1
+        Catch
+        End Try
     End Sub
 
     ''' <summary>

@@ -17,6 +17,27 @@ Public Class JobsTests
     End Sub
 
     <Fact>
+    Sub Fensterbank_alte_Ausladung_nach_Typwechsel()
+        ' A new type empties the colour, but the Ausladung list still holds the old type's rows: choosing one of them ended the program.
+        Dim ordner = NeuerStammordner()
+        Dim fertigung = Path.Combine(ordner, "100234", BelriLin.My.MySettings.Default.OrdnerFertigung.TrimStart("\"c))
+        Directory.CreateDirectory(fertigung)
+        File.WriteAllText(Path.Combine(fertigung, "werzalit.csv"), "IFB_W;1;Werzalit Exclusiv;EXCL;Weiß;01;200;200;4000;ohne Seitenabschluss;0;;" & vbCrLf & "IFB_W;2;Werzalit Compact;COMP;Grau;07;300;200;4000;ohne Seitenabschluss;0;;" & vbCrLf)
+        Using fenster As New FertigungInnenfensterbankSprela()
+            fenster.Show()
+            For Each wahl In {fenster.ComboBoxTyp, fenster.ComboBoxFarbe, fenster.ComboBoxAusladung}
+                wahl.SelectedIndex = 0
+                Aufrufen(fenster, wahl.Name & "_SelectionChangeCommitted", wahl, EventArgs.Empty)
+            Next
+            fenster.ComboBoxTyp.SelectedIndex = 1
+            Aufrufen(fenster, "ComboBoxTyp_SelectionChangeCommitted", fenster.ComboBoxTyp, EventArgs.Empty)
+            fenster.ComboBoxAusladung.SelectedIndex = 0
+            Aufrufen(fenster, "ComboBoxAusladung_SelectionChangeCommitted", fenster.ComboBoxAusladung, EventArgs.Empty)
+            Assert.Equal("", fenster.ComboBoxFarbe.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Sub Sortimente_Mailfelder_haben_Breite()
         ' The mail fields appear on a right double-click on the lower toolbar; empty, they still need a width to type in.
         Using fenster As New SortimenteAnzeigen()
