@@ -197,39 +197,44 @@ Partial Public Class Startform
                         ' stock string.
                         If LagerAuftragPositionen.Length > 0 Then
                             ' #### Ablauf der Bestellvorgänge Lager auftrag ####
-                            Select Case True
-                                Case RadioButtonTour.Checked 'Tour wird bestellt'
-                                    ' Only the exact return value "true" counts as success. An
-                                    ' exception from the call is not caught here. It leaves the
-                                    ' sub before anything is saved, cleared or reported.
-                                    If client_easyScan_Lagerauftrag.openTransOrderVersion_2013_06_14("LAGERAUFTRAG", "easyScan " & My.Application.Info.Version.ToString, "YOUR_SERVICE_KEY", LaenderModul.LaenderKuerzel, BELSAROKundennummer, KundennameAusKundenzugang, KommissionstextErstellung, LabelKostenstelle.Text, LagerAuftragPositionen, TextBoxAuftragsbemerkung.Text, "", "", "", "", "", "", "", "", "", "", "", "", "tour", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString) = "true" Then
-                                        ' Each accepted order is saved with its own positions.
-                                        BestelltenAuftragSpeichern(KommissionstextErstellung, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, LagerArtikel, "", "", "Bestellt", "")
-                                    Else
-                                        ' On failure the raw position string is collected, so the
-                                        ' message shows the unformatted positions.
-                                        FehlgeschlageneArtikel = FehlgeschlageneArtikel + LagerAuftragPositionen
-                                        AuftragErfolgreich = False
-                                    End If
-                                Case RadioButtonPaketdienst.Checked 'Paketdienst wird bestellt'
-                                    ' Only the parcel option sends the free delivery address. Tour
-                                    ' and fixed-address parcel send empty address fields.
-                                    If client_easyScan_Lagerauftrag.openTransOrderVersion_2013_06_14("LAGERAUFTRAG", "easyScan " & My.Application.Info.Version.ToString, "YOUR_SERVICE_KEY", LaenderModul.LaenderKuerzel, BELSAROKundennummer, KundennameAusKundenzugang, KommissionstextErstellung, LabelKostenstelle.Text, LagerAuftragPositionen, TextBoxAuftragsbemerkung.Text, "", "", TextBoxLiefName1.Text, TextBoxLiefName2.Text, "", TextBoxLiefStr.Text, TextBoxHausnummer.Text, TextBoxLiefPLZ.Text, TextBoxLiefOrt.Text, TextBoxLiefLand.Text, TextBoxKontaktName.Text, TextBoxLiefTel.Text, "paketdienst", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString) = "true" Then
-                                        BestelltenAuftragSpeichern(KommissionstextErstellung, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, LagerArtikel, "", "", "Bestellt", "")
-                                    Else
-                                        FehlgeschlageneArtikel = FehlgeschlageneArtikel + LagerAuftragPositionen
-                                        AuftragErfolgreich = False
-                                    End If
-                                Case RadioButtonPaketdienstKeineFreieAdresse.Checked 'Paketdienst (feste Adresse) wird bestellt'
-                                    ' The requested date is sent as a short date in the current
-                                    ' culture's format.
-                                    If client_easyScan_Lagerauftrag.openTransOrderVersion_2013_06_14("LAGERAUFTRAG", "easyScan " & My.Application.Info.Version.ToString, "YOUR_SERVICE_KEY", LaenderModul.LaenderKuerzel, BELSAROKundennummer, KundennameAusKundenzugang, KommissionstextErstellung, LabelKostenstelle.Text, LagerAuftragPositionen, TextBoxAuftragsbemerkung.Text, "", "", "", "", "", "", "", "", "", "", "", "", "paketdienstFesteAdresse", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString) = "true" Then
-                                        BestelltenAuftragSpeichern(KommissionstextErstellung, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, LagerArtikel, "", "", "Bestellt", "")
-                                    Else
-                                        FehlgeschlageneArtikel = FehlgeschlageneArtikel + LagerAuftragPositionen
-                                        AuftragErfolgreich = False
-                                    End If
-                            End Select
+                            Try
+                                Select Case True
+                                    Case RadioButtonTour.Checked 'Tour wird bestellt'
+                                        ' Only the exact return value "true" counts as success. An
+                                        ' exception from the call counts as a refusal (Catch below).
+                                        If client_easyScan_Lagerauftrag.openTransOrderVersion_2013_06_14("LAGERAUFTRAG", "easyScan " & My.Application.Info.Version.ToString, "YOUR_SERVICE_KEY", LaenderModul.LaenderKuerzel, BELSAROKundennummer, KundennameAusKundenzugang, KommissionstextErstellung, LabelKostenstelle.Text, LagerAuftragPositionen, TextBoxAuftragsbemerkung.Text, "", "", "", "", "", "", "", "", "", "", "", "", "tour", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString) = "true" Then
+                                            ' Each accepted order is saved with its own positions.
+                                            BestelltenAuftragSpeichern(KommissionstextErstellung, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, LagerArtikel, "", "", "Bestellt", "")
+                                        Else
+                                            ' On failure the raw position string is collected, so the
+                                            ' message shows the unformatted positions.
+                                            FehlgeschlageneArtikel = FehlgeschlageneArtikel + LagerAuftragPositionen
+                                            AuftragErfolgreich = False
+                                        End If
+                                    Case RadioButtonPaketdienst.Checked 'Paketdienst wird bestellt'
+                                        ' Only the parcel option sends the free delivery address. Tour
+                                        ' and fixed-address parcel send empty address fields.
+                                        If client_easyScan_Lagerauftrag.openTransOrderVersion_2013_06_14("LAGERAUFTRAG", "easyScan " & My.Application.Info.Version.ToString, "YOUR_SERVICE_KEY", LaenderModul.LaenderKuerzel, BELSAROKundennummer, KundennameAusKundenzugang, KommissionstextErstellung, LabelKostenstelle.Text, LagerAuftragPositionen, TextBoxAuftragsbemerkung.Text, "", "", TextBoxLiefName1.Text, TextBoxLiefName2.Text, "", TextBoxLiefStr.Text, TextBoxHausnummer.Text, TextBoxLiefPLZ.Text, TextBoxLiefOrt.Text, TextBoxLiefLand.Text, TextBoxKontaktName.Text, TextBoxLiefTel.Text, "paketdienst", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString) = "true" Then
+                                            BestelltenAuftragSpeichern(KommissionstextErstellung, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, LagerArtikel, "", "", "Bestellt", "")
+                                        Else
+                                            FehlgeschlageneArtikel = FehlgeschlageneArtikel + LagerAuftragPositionen
+                                            AuftragErfolgreich = False
+                                        End If
+                                    Case RadioButtonPaketdienstKeineFreieAdresse.Checked 'Paketdienst (feste Adresse) wird bestellt'
+                                        ' The requested date is sent as a short date in the current
+                                        ' culture's format.
+                                        If client_easyScan_Lagerauftrag.openTransOrderVersion_2013_06_14("LAGERAUFTRAG", "easyScan " & My.Application.Info.Version.ToString, "YOUR_SERVICE_KEY", LaenderModul.LaenderKuerzel, BELSAROKundennummer, KundennameAusKundenzugang, KommissionstextErstellung, LabelKostenstelle.Text, LagerAuftragPositionen, TextBoxAuftragsbemerkung.Text, "", "", "", "", "", "", "", "", "", "", "", "", "paketdienstFesteAdresse", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString) = "true" Then
+                                            BestelltenAuftragSpeichern(KommissionstextErstellung, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, LagerArtikel, "", "", "Bestellt", "")
+                                        Else
+                                            FehlgeschlageneArtikel = FehlgeschlageneArtikel + LagerAuftragPositionen
+                                            AuftragErfolgreich = False
+                                        End If
+                                End Select
+                            Catch ex As Exception
+                                ' An order the service could not be asked for counts as refused.
+                                FehlgeschlageneArtikel = FehlgeschlageneArtikel + LagerAuftragPositionen
+                                AuftragErfolgreich = False
+                            End Try
                             ' #### Ende Ablauf der Bestellvorgänge Lager auftrag ####
                         End If
                         Dim LagerAuftragGesendet As Boolean = AuftragErfolgreich AndAlso LagerAuftragPositionen.Length > 0
@@ -240,29 +245,34 @@ Partial Public Class Startform
                         ' are taken out of the basket below.
                         If FertigungsAuftragPositionen.Length > 0 Then
                             ' #### Ablauf der Bestellvorgänge Fertigungsauftrag ####
-                            Select Case True
-                                Case RadioButtonTour.Checked 'Tour wird bestellt'
-                                    If client_easyScan_Fertigung.openTransOrderVersion_2013_06_14("FERTIGUNG", "easyScan " & My.Application.Info.Version.ToString, "YOUR_SERVICE_KEY", LaenderModul.LaenderKuerzel, BELSAROKundennummer, KundennameAusKundenzugang, KommissionstextErstellung, LabelKostenstelle.Text, FertigungsAuftragPositionen, TextBoxAuftragsbemerkung.Text, "", "", "", "", "", "", "", "", "", "", "", "", "tour", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString) = "true" Then
-                                        BestelltenAuftragSpeichern(KommissionstextErstellung, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, FertigungsArtikel, "", "", "Bestellt", "")
-                                    Else
-                                        FehlgeschlageneArtikel = FehlgeschlageneArtikel + FertigungsAuftragPositionen
-                                        AuftragErfolgreich = False
-                                    End If
-                                Case RadioButtonPaketdienst.Checked 'Paketdienst wird bestellt'
-                                    If client_easyScan_Fertigung.openTransOrderVersion_2013_06_14("FERTIGUNG", "easyScan " & My.Application.Info.Version.ToString, "YOUR_SERVICE_KEY", LaenderModul.LaenderKuerzel, BELSAROKundennummer, KundennameAusKundenzugang, KommissionstextErstellung, LabelKostenstelle.Text, FertigungsAuftragPositionen, TextBoxAuftragsbemerkung.Text, "", "", TextBoxLiefName1.Text, TextBoxLiefName2.Text, "", TextBoxLiefStr.Text, TextBoxHausnummer.Text, TextBoxLiefPLZ.Text, TextBoxLiefOrt.Text, TextBoxLiefLand.Text, TextBoxKontaktName.Text, TextBoxLiefTel.Text, "paketdienst", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString) = "true" Then
-                                        BestelltenAuftragSpeichern(KommissionstextErstellung, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, FertigungsArtikel, "", "", "Bestellt", "")
-                                    Else
-                                        FehlgeschlageneArtikel = FehlgeschlageneArtikel + FertigungsAuftragPositionen
-                                        AuftragErfolgreich = False
-                                    End If
-                                Case RadioButtonPaketdienstKeineFreieAdresse.Checked 'Paketdienst (feste Adresse) wird bestellt'
-                                    If client_easyScan_Fertigung.openTransOrderVersion_2013_06_14("FERTIGUNG", "easyScan " & My.Application.Info.Version.ToString, "YOUR_SERVICE_KEY", LaenderModul.LaenderKuerzel, BELSAROKundennummer, KundennameAusKundenzugang, KommissionstextErstellung, LabelKostenstelle.Text, FertigungsAuftragPositionen, TextBoxAuftragsbemerkung.Text, "", "", "", "", "", "", "", "", "", "", "", "", "paketdienstFesteAdresse", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString) = "true" Then
-                                        BestelltenAuftragSpeichern(KommissionstextErstellung, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, FertigungsArtikel, "", "", "Bestellt", "")
-                                    Else
-                                        FehlgeschlageneArtikel = FehlgeschlageneArtikel + FertigungsAuftragPositionen
-                                        AuftragErfolgreich = False
-                                    End If
-                            End Select
+                            Try
+                                Select Case True
+                                    Case RadioButtonTour.Checked 'Tour wird bestellt'
+                                        If client_easyScan_Fertigung.openTransOrderVersion_2013_06_14("FERTIGUNG", "easyScan " & My.Application.Info.Version.ToString, "YOUR_SERVICE_KEY", LaenderModul.LaenderKuerzel, BELSAROKundennummer, KundennameAusKundenzugang, KommissionstextErstellung, LabelKostenstelle.Text, FertigungsAuftragPositionen, TextBoxAuftragsbemerkung.Text, "", "", "", "", "", "", "", "", "", "", "", "", "tour", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString) = "true" Then
+                                            BestelltenAuftragSpeichern(KommissionstextErstellung, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, FertigungsArtikel, "", "", "Bestellt", "")
+                                        Else
+                                            FehlgeschlageneArtikel = FehlgeschlageneArtikel + FertigungsAuftragPositionen
+                                            AuftragErfolgreich = False
+                                        End If
+                                    Case RadioButtonPaketdienst.Checked 'Paketdienst wird bestellt'
+                                        If client_easyScan_Fertigung.openTransOrderVersion_2013_06_14("FERTIGUNG", "easyScan " & My.Application.Info.Version.ToString, "YOUR_SERVICE_KEY", LaenderModul.LaenderKuerzel, BELSAROKundennummer, KundennameAusKundenzugang, KommissionstextErstellung, LabelKostenstelle.Text, FertigungsAuftragPositionen, TextBoxAuftragsbemerkung.Text, "", "", TextBoxLiefName1.Text, TextBoxLiefName2.Text, "", TextBoxLiefStr.Text, TextBoxHausnummer.Text, TextBoxLiefPLZ.Text, TextBoxLiefOrt.Text, TextBoxLiefLand.Text, TextBoxKontaktName.Text, TextBoxLiefTel.Text, "paketdienst", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString) = "true" Then
+                                            BestelltenAuftragSpeichern(KommissionstextErstellung, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, FertigungsArtikel, "", "", "Bestellt", "")
+                                        Else
+                                            FehlgeschlageneArtikel = FehlgeschlageneArtikel + FertigungsAuftragPositionen
+                                            AuftragErfolgreich = False
+                                        End If
+                                    Case RadioButtonPaketdienstKeineFreieAdresse.Checked 'Paketdienst (feste Adresse) wird bestellt'
+                                        If client_easyScan_Fertigung.openTransOrderVersion_2013_06_14("FERTIGUNG", "easyScan " & My.Application.Info.Version.ToString, "YOUR_SERVICE_KEY", LaenderModul.LaenderKuerzel, BELSAROKundennummer, KundennameAusKundenzugang, KommissionstextErstellung, LabelKostenstelle.Text, FertigungsAuftragPositionen, TextBoxAuftragsbemerkung.Text, "", "", "", "", "", "", "", "", "", "", "", "", "paketdienstFesteAdresse", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString) = "true" Then
+                                            BestelltenAuftragSpeichern(KommissionstextErstellung, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, FertigungsArtikel, "", "", "Bestellt", "")
+                                        Else
+                                            FehlgeschlageneArtikel = FehlgeschlageneArtikel + FertigungsAuftragPositionen
+                                            AuftragErfolgreich = False
+                                        End If
+                                End Select
+                            Catch ex As Exception
+                                FehlgeschlageneArtikel = FehlgeschlageneArtikel + FertigungsAuftragPositionen
+                                AuftragErfolgreich = False
+                            End Try
                             ' #### Ende Ablauf der Bestellvorgänge Fertigungsauftrag ####
                         End If
 

@@ -64,6 +64,12 @@ Partial Public Class Startform
                         ' Quantities of zero or less are skipped. They are neither sent nor kept
                         ' in this list.
                         Dim eigeneBestellungGesamt As New Collections.Generic.List(Of Artikel)
+                        ' Each order is saved with its own positions, and its rows leave the
+                        ' basket once it is accepted.
+                        Dim eigeneBestellungStandard As New Collections.Generic.List(Of Artikel)
+                        Dim eigeneBestellungIfb As New Collections.Generic.List(Of Artikel)
+                        Dim zeilenStandard As New Collections.Generic.List(Of Data.DataRow)
+                        Dim zeilenIfb As New Collections.Generic.List(Of Data.DataRow)
                         Dim artikelDatensatzStandard As String = String.Empty
                         Dim artikelDatensatzIfb As String = String.Empty
                         Dim abbrechenWegenFehlerhaftenEingaben As Boolean = False
@@ -73,6 +79,7 @@ Partial Public Class Startform
                             For i = 0 To Me.DsLorvinixDB1.Auftragspositionen.Rows.Count - 1
                                 If Me.DsLorvinixDB1.Auftragspositionen.Item(i).Bestellmenge > 0 Then
                                     With Me.DsLorvinixDB1.Auftragspositionen.Item(i)
+                                        Dim laengeStandardVorher As Integer = artikelDatensatzStandard.Length
                                         Select Case .Artikelauftragsart
                                             Case "fuellung"
                                                 Dim fuellstoffBreite As String = String.Empty
@@ -140,6 +147,13 @@ Partial Public Class Startform
                                                 artikelDatensatzStandard = artikelDatensatzStandard & .BELSAROArtikelnummer & ";" & Replace(.Bestellmenge, ",", ".") & ";" & .Bezeichnungkurz & "|"
                                         End Select
                                         eigeneBestellungGesamt.Add(New Artikel(.BELSAROArtikelnummer, .Bezeichnungkurz, .EAN, .ProduzentenArtikelnummer, "", 0, .Bestellmenge))
+                                        If artikelDatensatzStandard.Length > laengeStandardVorher Then
+                                            eigeneBestellungStandard.Add(eigeneBestellungGesamt.Last)
+                                            zeilenStandard.Add(Me.DsLorvinixDB1.Auftragspositionen.Item(i))
+                                        Else
+                                            eigeneBestellungIfb.Add(eigeneBestellungGesamt.Last)
+                                            zeilenIfb.Add(Me.DsLorvinixDB1.Auftragspositionen.Item(i))
+                                        End If
                                     End With
                                 End If
                             Next
@@ -165,72 +179,84 @@ Partial Public Class Startform
                             ' string through easyScanPaket, whatever the delivery mode; the
                             ' delivery mode is only the text argument near the end.
                             If artikelDatensatzStandard.Length > 0 Then
-                                Select Case True
-                                    Case RadioButtonTour.Checked
-                                        ' The service answers with a string, and only exactly
-                                        ' "true" counts as success. Any other answer adds this
-                                        ' string to the error list shown to the user.
-                                        If easyScanTour.openTransOrderVersionForEasyScanIntern_2014_12_19("LAGERAUFTRAG", "easyScan " & My.Application.Info.Version.ToString, "<VERSIONSCODE>", LaenderModul.LaenderKuerzel, common.BELSAROKundennummer, common.KundennameAusKundenzugang, kommissionFinal, LabelKostenstelle.Text, artikelDatensatzStandard, Me.TextBoxAuftragsbemerkung.Text, "", "", "", "", "", "", "", "", "", "", "", "", "tour", Me.CheckBoxTeillieferung.Checked, Me.DateTimePickerWunschLiefertermin.Value.ToShortDateString, archivNummer) = "true" Then
-                                            ' The saved order always holds every position of the
-                                            ' basket, not only those in this call's string. A
-                                            ' basket with both stock and custom-cut items is saved
-                                            ' once per successful call.
-                                            BestelltenAuftragSpeichern(kommissionFinal, LabelKostenstelle.Text, Me.TextBoxLiefName1.Text, Me.CheckBoxTeillieferung.Checked, Me.TextBoxAuftragsbemerkung.Text, eigeneBestellungGesamt, "", "", "Bestellt", "")
-                                        Else
-                                            fehlerhafteArtikel = fehlerhafteArtikel & artikelDatensatzStandard
-                                            neueBestellungOk = False
-                                        End If
-                                    Case RadioButtonPaketdienst.Checked
-                                        ' Only "paketdienst" sends the free delivery address. Tour
-                                        ' and fixed-address parcel pass empty strings in those
-                                        ' positions.
-                                        If easyScanTour.openTransOrderVersionForEasyScanIntern_2014_12_19("LAGERAUFTRAG", "easyScan " & My.Application.Info.Version.ToString, "<VERSIONSCODE>", LaenderModul.LaenderKuerzel, common.BELSAROKundennummer, common.KundennameAusKundenzugang, kommissionFinal, LabelKostenstelle.Text, artikelDatensatzStandard, Me.TextBoxAuftragsbemerkung.Text, "", "", Me.TextBoxLiefName1.Text, Me.TextBoxLiefName2.Text, "", Me.TextBoxLiefStr.Text, Me.TextBoxHausnummer.Text, Me.TextBoxLiefPLZ.Text, TextBoxLiefOrt.Text, Me.TextBoxLiefLand.Text, Me.TextBoxKontaktName.Text, Me.TextBoxLiefTel.Text, "paketdienst", Me.CheckBoxTeillieferung.Checked, Me.DateTimePickerWunschLiefertermin.Value.ToShortDateString, archivNummer) = "true" Then
-                                            BestelltenAuftragSpeichern(kommissionFinal, LabelKostenstelle.Text, Me.TextBoxLiefName1.Text, Me.CheckBoxTeillieferung.Checked, Me.TextBoxAuftragsbemerkung.Text, eigeneBestellungGesamt, "", "", "Bestellt", "")
-                                        Else
-                                            fehlerhafteArtikel = fehlerhafteArtikel & artikelDatensatzStandard
-                                            neueBestellungOk = False
-                                        End If
-                                    Case RadioButtonPaketdienstKeineFreieAdresse.Checked
-                                        If easyScanTour.openTransOrderVersionForEasyScanIntern_2014_12_19("LAGERAUFTRAG", "easyScan " & My.Application.Info.Version.ToString, "<VERSIONSCODE>", LaenderModul.LaenderKuerzel, common.BELSAROKundennummer, common.KundennameAusKundenzugang, kommissionFinal, LabelKostenstelle.Text, artikelDatensatzStandard, Me.TextBoxAuftragsbemerkung.Text, "", "", "", "", "", "", "", "", "", "", "", "", "paketdienstFesteAdresse", Me.CheckBoxTeillieferung.Checked, Me.DateTimePickerWunschLiefertermin.Value.ToShortDateString, archivNummer) = "true" Then
-                                            BestelltenAuftragSpeichern(kommissionFinal, LabelKostenstelle.Text, Me.TextBoxLiefName1.Text, Me.CheckBoxTeillieferung.Checked, Me.TextBoxAuftragsbemerkung.Text, eigeneBestellungGesamt, "", "", "Bestellt", "")
-                                        Else
-                                            fehlerhafteArtikel = fehlerhafteArtikel & artikelDatensatzStandard
-                                            neueBestellungOk = False
-                                        End If
-                                End Select
+                                Try
+                                    Select Case True
+                                        Case RadioButtonTour.Checked
+                                            ' The service answers with a string, and only exactly
+                                            ' "true" counts as success. Any other answer adds this
+                                            ' string to the error list shown to the user.
+                                            If easyScanTour.openTransOrderVersionForEasyScanIntern_2014_12_19("LAGERAUFTRAG", "easyScan " & My.Application.Info.Version.ToString, "<VERSIONSCODE>", LaenderModul.LaenderKuerzel, common.BELSAROKundennummer, common.KundennameAusKundenzugang, kommissionFinal, LabelKostenstelle.Text, artikelDatensatzStandard, Me.TextBoxAuftragsbemerkung.Text, "", "", "", "", "", "", "", "", "", "", "", "", "tour", Me.CheckBoxTeillieferung.Checked, Me.DateTimePickerWunschLiefertermin.Value.ToShortDateString, archivNummer) = "true" Then
+                                                ' The saved order holds the positions of this call's
+                                                ' string only.
+                                                BestelltenAuftragSpeichern(kommissionFinal, LabelKostenstelle.Text, Me.TextBoxLiefName1.Text, Me.CheckBoxTeillieferung.Checked, Me.TextBoxAuftragsbemerkung.Text, eigeneBestellungStandard, "", "", "Bestellt", "")
+                                            Else
+                                                fehlerhafteArtikel = fehlerhafteArtikel & artikelDatensatzStandard
+                                                neueBestellungOk = False
+                                            End If
+                                        Case RadioButtonPaketdienst.Checked
+                                            ' Only "paketdienst" sends the free delivery address. Tour
+                                            ' and fixed-address parcel pass empty strings in those
+                                            ' positions.
+                                            If easyScanTour.openTransOrderVersionForEasyScanIntern_2014_12_19("LAGERAUFTRAG", "easyScan " & My.Application.Info.Version.ToString, "<VERSIONSCODE>", LaenderModul.LaenderKuerzel, common.BELSAROKundennummer, common.KundennameAusKundenzugang, kommissionFinal, LabelKostenstelle.Text, artikelDatensatzStandard, Me.TextBoxAuftragsbemerkung.Text, "", "", Me.TextBoxLiefName1.Text, Me.TextBoxLiefName2.Text, "", Me.TextBoxLiefStr.Text, Me.TextBoxHausnummer.Text, Me.TextBoxLiefPLZ.Text, TextBoxLiefOrt.Text, Me.TextBoxLiefLand.Text, Me.TextBoxKontaktName.Text, Me.TextBoxLiefTel.Text, "paketdienst", Me.CheckBoxTeillieferung.Checked, Me.DateTimePickerWunschLiefertermin.Value.ToShortDateString, archivNummer) = "true" Then
+                                                BestelltenAuftragSpeichern(kommissionFinal, LabelKostenstelle.Text, Me.TextBoxLiefName1.Text, Me.CheckBoxTeillieferung.Checked, Me.TextBoxAuftragsbemerkung.Text, eigeneBestellungStandard, "", "", "Bestellt", "")
+                                            Else
+                                                fehlerhafteArtikel = fehlerhafteArtikel & artikelDatensatzStandard
+                                                neueBestellungOk = False
+                                            End If
+                                        Case RadioButtonPaketdienstKeineFreieAdresse.Checked
+                                            If easyScanTour.openTransOrderVersionForEasyScanIntern_2014_12_19("LAGERAUFTRAG", "easyScan " & My.Application.Info.Version.ToString, "<VERSIONSCODE>", LaenderModul.LaenderKuerzel, common.BELSAROKundennummer, common.KundennameAusKundenzugang, kommissionFinal, LabelKostenstelle.Text, artikelDatensatzStandard, Me.TextBoxAuftragsbemerkung.Text, "", "", "", "", "", "", "", "", "", "", "", "", "paketdienstFesteAdresse", Me.CheckBoxTeillieferung.Checked, Me.DateTimePickerWunschLiefertermin.Value.ToShortDateString, archivNummer) = "true" Then
+                                                BestelltenAuftragSpeichern(kommissionFinal, LabelKostenstelle.Text, Me.TextBoxLiefName1.Text, Me.CheckBoxTeillieferung.Checked, Me.TextBoxAuftragsbemerkung.Text, eigeneBestellungStandard, "", "", "Bestellt", "")
+                                            Else
+                                                fehlerhafteArtikel = fehlerhafteArtikel & artikelDatensatzStandard
+                                                neueBestellungOk = False
+                                            End If
+                                    End Select
+                                Catch ex As Exception
+                                    ' An order the service could not be asked for counts as refused.
+                                    fehlerhafteArtikel = fehlerhafteArtikel & artikelDatensatzStandard
+                                    neueBestellungOk = False
+                                End Try
                             End If
+
+                            Dim standardGesendet As Boolean = neueBestellungOk AndAlso artikelDatensatzStandard.Length > 0
+                            Dim fehlerlaengeVorIfb As Integer = fehlerhafteArtikel.Length
 
                             If artikelDatensatzIfb.Length > 0 Then
-                                Select Case True
-                                    Case Me.RadioButtonTour.Checked
-                                        If easyScanPaket.openTransOrderVersionForEasyScanIntern_2014_12_19("FERTIGUNG", "easyScan " & My.Application.Info.Version.ToString, "<VERSIONSCODE>", LaenderModul.LaenderKuerzel, common.BELSAROKundennummer, common.KundennameAusKundenzugang, kommissionFinal, LabelKostenstelle.Text, artikelDatensatzIfb, Me.TextBoxAuftragsbemerkung.Text, "", "", "", "", "", "", "", "", "", "", "", "", "tour", Me.CheckBoxTeillieferung.Checked, Me.DateTimePickerWunschLiefertermin.Value.ToShortDateString, archivNummer) = "true" Then
-                                            BestelltenAuftragSpeichern(kommissionFinal, LabelKostenstelle.Text, Me.TextBoxLiefName1.Text, Me.CheckBoxTeillieferung.Checked, Me.TextBoxAuftragsbemerkung.Text, eigeneBestellungGesamt, "", "", "Bestellt", "")
-                                        Else
-                                            fehlerhafteArtikel = fehlerhafteArtikel & artikelDatensatzIfb
-                                            neueBestellungOk = False
-                                        End If
-                                    Case Me.RadioButtonPaketdienst.Checked
-                                        If easyScanPaket.openTransOrderVersionForEasyScanIntern_2014_12_19("FERTIGUNG", "easyScan " & My.Application.Info.Version.ToString, "<VERSIONSCODE>", LaenderModul.LaenderKuerzel, common.BELSAROKundennummer, common.KundennameAusKundenzugang, kommissionFinal, LabelKostenstelle.Text, artikelDatensatzIfb, Me.TextBoxAuftragsbemerkung.Text, "", "", Me.TextBoxLiefName1.Text, Me.TextBoxLiefName2.Text, "", Me.TextBoxLiefStr.Text, Me.TextBoxHausnummer.Text, Me.TextBoxLiefPLZ.Text, TextBoxLiefOrt.Text, Me.TextBoxLiefLand.Text, Me.TextBoxKontaktName.Text, Me.TextBoxLiefTel.Text, "paketdienst", Me.CheckBoxTeillieferung.Checked, Me.DateTimePickerWunschLiefertermin.Value.ToShortDateString, archivNummer) = "true" Then
-                                            BestelltenAuftragSpeichern(kommissionFinal, LabelKostenstelle.Text, Me.TextBoxLiefName1.Text, Me.CheckBoxTeillieferung.Checked, Me.TextBoxAuftragsbemerkung.Text, eigeneBestellungGesamt, "", "", "Bestellt", "")
-                                        Else
-                                            fehlerhafteArtikel = fehlerhafteArtikel & artikelDatensatzIfb
-                                            neueBestellungOk = False
-                                        End If
-                                    Case Me.RadioButtonPaketdienstKeineFreieAdresse.Checked
-                                        If easyScanPaket.openTransOrderVersionForEasyScanIntern_2014_12_19("FERTIGUNG", "easyScan " & My.Application.Info.Version.ToString, "<VERSIONSCODE>", LaenderModul.LaenderKuerzel, common.BELSAROKundennummer, common.KundennameAusKundenzugang, kommissionFinal, LabelKostenstelle.Text, artikelDatensatzIfb, Me.TextBoxAuftragsbemerkung.Text, "", "", "", "", "", "", "", "", "", "", "", "", "paketdienstFesteAdresse", Me.CheckBoxTeillieferung.Checked, Me.DateTimePickerWunschLiefertermin.Value.ToShortDateString, archivNummer) = "true" Then
-                                            BestelltenAuftragSpeichern(kommissionFinal, LabelKostenstelle.Text, Me.TextBoxLiefName1.Text, Me.CheckBoxTeillieferung.Checked, Me.TextBoxAuftragsbemerkung.Text, eigeneBestellungGesamt, "", "", "Bestellt", "")
-                                        Else
-                                            fehlerhafteArtikel = fehlerhafteArtikel & artikelDatensatzIfb
-                                            neueBestellungOk = False
-                                        End If
-                                End Select
+                                Try
+                                    Select Case True
+                                        Case Me.RadioButtonTour.Checked
+                                            If easyScanPaket.openTransOrderVersionForEasyScanIntern_2014_12_19("FERTIGUNG", "easyScan " & My.Application.Info.Version.ToString, "<VERSIONSCODE>", LaenderModul.LaenderKuerzel, common.BELSAROKundennummer, common.KundennameAusKundenzugang, kommissionFinal, LabelKostenstelle.Text, artikelDatensatzIfb, Me.TextBoxAuftragsbemerkung.Text, "", "", "", "", "", "", "", "", "", "", "", "", "tour", Me.CheckBoxTeillieferung.Checked, Me.DateTimePickerWunschLiefertermin.Value.ToShortDateString, archivNummer) = "true" Then
+                                                BestelltenAuftragSpeichern(kommissionFinal, LabelKostenstelle.Text, Me.TextBoxLiefName1.Text, Me.CheckBoxTeillieferung.Checked, Me.TextBoxAuftragsbemerkung.Text, eigeneBestellungIfb, "", "", "Bestellt", "")
+                                            Else
+                                                fehlerhafteArtikel = fehlerhafteArtikel & artikelDatensatzIfb
+                                                neueBestellungOk = False
+                                            End If
+                                        Case Me.RadioButtonPaketdienst.Checked
+                                            If easyScanPaket.openTransOrderVersionForEasyScanIntern_2014_12_19("FERTIGUNG", "easyScan " & My.Application.Info.Version.ToString, "<VERSIONSCODE>", LaenderModul.LaenderKuerzel, common.BELSAROKundennummer, common.KundennameAusKundenzugang, kommissionFinal, LabelKostenstelle.Text, artikelDatensatzIfb, Me.TextBoxAuftragsbemerkung.Text, "", "", Me.TextBoxLiefName1.Text, Me.TextBoxLiefName2.Text, "", Me.TextBoxLiefStr.Text, Me.TextBoxHausnummer.Text, Me.TextBoxLiefPLZ.Text, TextBoxLiefOrt.Text, Me.TextBoxLiefLand.Text, Me.TextBoxKontaktName.Text, Me.TextBoxLiefTel.Text, "paketdienst", Me.CheckBoxTeillieferung.Checked, Me.DateTimePickerWunschLiefertermin.Value.ToShortDateString, archivNummer) = "true" Then
+                                                BestelltenAuftragSpeichern(kommissionFinal, LabelKostenstelle.Text, Me.TextBoxLiefName1.Text, Me.CheckBoxTeillieferung.Checked, Me.TextBoxAuftragsbemerkung.Text, eigeneBestellungIfb, "", "", "Bestellt", "")
+                                            Else
+                                                fehlerhafteArtikel = fehlerhafteArtikel & artikelDatensatzIfb
+                                                neueBestellungOk = False
+                                            End If
+                                        Case Me.RadioButtonPaketdienstKeineFreieAdresse.Checked
+                                            If easyScanPaket.openTransOrderVersionForEasyScanIntern_2014_12_19("FERTIGUNG", "easyScan " & My.Application.Info.Version.ToString, "<VERSIONSCODE>", LaenderModul.LaenderKuerzel, common.BELSAROKundennummer, common.KundennameAusKundenzugang, kommissionFinal, LabelKostenstelle.Text, artikelDatensatzIfb, Me.TextBoxAuftragsbemerkung.Text, "", "", "", "", "", "", "", "", "", "", "", "", "paketdienstFesteAdresse", Me.CheckBoxTeillieferung.Checked, Me.DateTimePickerWunschLiefertermin.Value.ToShortDateString, archivNummer) = "true" Then
+                                                BestelltenAuftragSpeichern(kommissionFinal, LabelKostenstelle.Text, Me.TextBoxLiefName1.Text, Me.CheckBoxTeillieferung.Checked, Me.TextBoxAuftragsbemerkung.Text, eigeneBestellungIfb, "", "", "Bestellt", "")
+                                            Else
+                                                fehlerhafteArtikel = fehlerhafteArtikel & artikelDatensatzIfb
+                                                neueBestellungOk = False
+                                            End If
+                                    End Select
+                                Catch ex As Exception
+                                    fehlerhafteArtikel = fehlerhafteArtikel & artikelDatensatzIfb
+                                    neueBestellungOk = False
+                                End Try
                             End If
 
+                            Dim ifbGesendet As Boolean = artikelDatensatzIfb.Length > 0 AndAlso fehlerhafteArtikel.Length = fehlerlaengeVorIfb
 
                             ' The two orders are sent independently. If either returns something
-                            ' other than "true", the whole basket stays, including positions the
-                            ' other call already accepted, so sending again resends those
-                            ' positions too.
+                            ' other than "true", the rows of the other, accepted order leave the
+                            ' basket, so sending again transmits only the refused order.
                             If neueBestellungOk Then
 
                                 ' Printing has to happen before the positions are cleared below,
@@ -255,6 +281,12 @@ Partial Public Class Startform
                                 ' fehlerhafteArtikel holds the raw record strings of each failed
                                 ' part, one after another, separated only by their "|"
                                 ' terminators.
+                                If standardGesendet OrElse ifbGesendet Then
+                                    For Each zeile As Data.DataRow In If(standardGesendet, zeilenStandard, zeilenIfb)
+                                        Me.DsLorvinixDB1.Auftragspositionen.Rows.Remove(zeile)
+                                    Next
+                                    letzteOffeneBestellungSpeichern()
+                                End If
                                 MsgBox(lang_messages_FolgendeArtikelKonntenNicht & vbNewLine & vbNewLine & fehlerhafteArtikel)
                             End If
                         Else

@@ -326,58 +326,69 @@ Partial Public Class Startform
                         If Auftrag.Length > 0 Then
                             ' Only parcel service orders carry the delivery address fields. Tour
                             ' orders send them empty along with the mode "tour".
-                            If RadioButtonPaketdienst.Checked = True Then
-                                ' The wished delivery date is sent in the short date format of the
-                                ' current culture.
-                                If myWebService.openTransOrderVersionEasyOrder("LAGERAUFTRAG", "easyorder " & My.Application.Info.Version.ToString, "YOUR_APP_KEY", LaenderModul.LaenderKuerzel, common.BELSAROKundennummer, common.KundennameAusKundenzugang, Firma, LabelKostenstelle.Text, Auftrag, TextBoxAuftragsbemerkung.Text, "", "", TextBoxLiefName1.Text, TextBoxLiefName2.Text, "", TextBoxLiefStr.Text, TextBoxLiefPLZ.Text, TextBoxLiefOrt.Text, TextBoxLiefLand.Text, TextBoxKontaktName.Text, TextBoxLiefTel.Text, "paketdienst", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString, "") = "true" Then
-                                    'Bestellung Speichern
-                                    BestelltenAuftragSpeichern(Firma, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, lagerArtikel, "", "", "Bestellt", "")
-                                    lagerGesendet = True
+                            Try
+                                If RadioButtonPaketdienst.Checked = True Then
+                                    ' The wished delivery date is sent in the short date format of the
+                                    ' current culture.
+                                    If myWebService.openTransOrderVersionEasyOrder("LAGERAUFTRAG", "easyorder " & My.Application.Info.Version.ToString, "YOUR_APP_KEY", LaenderModul.LaenderKuerzel, common.BELSAROKundennummer, common.KundennameAusKundenzugang, Firma, LabelKostenstelle.Text, Auftrag, TextBoxAuftragsbemerkung.Text, "", "", TextBoxLiefName1.Text, TextBoxLiefName2.Text, "", TextBoxLiefStr.Text, TextBoxLiefPLZ.Text, TextBoxLiefOrt.Text, TextBoxLiefLand.Text, TextBoxKontaktName.Text, TextBoxLiefTel.Text, "paketdienst", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString, "") = "true" Then
+                                        'Bestellung Speichern
+                                        BestelltenAuftragSpeichern(Firma, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, lagerArtikel, "", "", "Bestellt", "")
+                                        lagerGesendet = True
+                                    Else
+                                        'Fehler beim Senden
+                                        myErfolglos += Auftrag
+                                        myErfolgreich = False
+                                    End If
                                 Else
-                                    'Fehler beim Senden
-                                    myErfolglos += Auftrag
-                                    myErfolgreich = False
+                                    ' The same stock order is sent without an address. Only the
+                                    ' delivery mode differs.
+                                    If myWebService.openTransOrderVersionEasyOrder("LAGERAUFTRAG", "easyorder " & My.Application.Info.Version.ToString, "YOUR_APP_KEY", LaenderModul.LaenderKuerzel, common.BELSAROKundennummer, common.KundennameAusKundenzugang, Firma, LabelKostenstelle.Text, Auftrag, TextBoxAuftragsbemerkung.Text, "", "", "", "", "", "", "", "", "", "", "", "tour", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString, "") = "true" Then
+                                        'Bestellung Speichern
+                                        BestelltenAuftragSpeichern(Firma, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, lagerArtikel, "", "", "Bestellt", "")
+                                        lagerGesendet = True
+                                    Else
+                                        'Fehler beim Senden
+                                        myErfolglos += Auftrag
+                                        myErfolgreich = False
+                                    End If
                                 End If
-                            Else
-                                ' The same stock order is sent without an address. Only the
-                                ' delivery mode differs.
-                                If myWebService.openTransOrderVersionEasyOrder("LAGERAUFTRAG", "easyorder " & My.Application.Info.Version.ToString, "YOUR_APP_KEY", LaenderModul.LaenderKuerzel, common.BELSAROKundennummer, common.KundennameAusKundenzugang, Firma, LabelKostenstelle.Text, Auftrag, TextBoxAuftragsbemerkung.Text, "", "", "", "", "", "", "", "", "", "", "", "tour", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString, "") = "true" Then
-                                    'Bestellung Speichern
-                                    BestelltenAuftragSpeichern(Firma, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, lagerArtikel, "", "", "Bestellt", "")
-                                    lagerGesendet = True
-                                Else
-                                    'Fehler beim Senden
-                                    myErfolglos += Auftrag
-                                    myErfolgreich = False
-                                End If
-                            End If
+                            Catch ex As Exception
+                                ' An order the service could not be asked for counts as refused.
+                                myErfolglos += Auftrag
+                                myErfolgreich = False
+                            End Try
                         End If
 
                         ' The production order is sent on its own after the stock order. If the
                         ' stock order went through and this one fails, the stock order has already
                         ' been sent and saved, and its positions leave the basket.
                         If Auftrag_2.Length > 0 Then
-                            If RadioButtonPaketdienst.Checked = True Then
-                                ' The production order uses the same parameters as the stock order
-                                ' except the order type and the position string.
-                                If myDelmiWebService.openTransOrderVersionEasyOrder("FERTIGUNG", "easyorder " & My.Application.Info.Version.ToString, "YOUR_APP_KEY", LaenderModul.LaenderKuerzel, common.BELSAROKundennummer, common.KundennameAusKundenzugang, Firma, LabelKostenstelle.Text, Auftrag_2, TextBoxAuftragsbemerkung.Text, "", "", TextBoxLiefName1.Text, TextBoxLiefName2.Text, "", TextBoxLiefStr.Text, TextBoxLiefPLZ.Text, TextBoxLiefOrt.Text, TextBoxLiefLand.Text, TextBoxKontaktName.Text, TextBoxLiefTel.Text, "paketdienst", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString, "") = "true" Then
-                                    'Bestellung Speichern
-                                    BestelltenAuftragSpeichern(Firma, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, fertigungArtikel, "", "", "Bestellt", "")
+                            Try
+                                If RadioButtonPaketdienst.Checked = True Then
+                                    ' The production order uses the same parameters as the stock order
+                                    ' except the order type and the position string.
+                                    If myDelmiWebService.openTransOrderVersionEasyOrder("FERTIGUNG", "easyorder " & My.Application.Info.Version.ToString, "YOUR_APP_KEY", LaenderModul.LaenderKuerzel, common.BELSAROKundennummer, common.KundennameAusKundenzugang, Firma, LabelKostenstelle.Text, Auftrag_2, TextBoxAuftragsbemerkung.Text, "", "", TextBoxLiefName1.Text, TextBoxLiefName2.Text, "", TextBoxLiefStr.Text, TextBoxLiefPLZ.Text, TextBoxLiefOrt.Text, TextBoxLiefLand.Text, TextBoxKontaktName.Text, TextBoxLiefTel.Text, "paketdienst", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString, "") = "true" Then
+                                        'Bestellung Speichern
+                                        BestelltenAuftragSpeichern(Firma, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, fertigungArtikel, "", "", "Bestellt", "")
+                                    Else
+                                        'Fehler beim Senden
+                                        myErfolglos += Auftrag_2
+                                        myErfolgreich = False
+                                    End If
                                 Else
-                                    'Fehler beim Senden
-                                    myErfolglos += Auftrag_2
-                                    myErfolgreich = False
+                                    If myDelmiWebService.openTransOrderVersionEasyOrder("FERTIGUNG", "easyorder " & My.Application.Info.Version.ToString, "YOUR_APP_KEY", LaenderModul.LaenderKuerzel, common.BELSAROKundennummer, common.KundennameAusKundenzugang, Firma, LabelKostenstelle.Text, Auftrag_2, TextBoxAuftragsbemerkung.Text, "", "", "", "", "", "", "", "", "", "", "", "tour", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString, "") = "true" Then
+                                        'Bestellung Speichern
+                                        BestelltenAuftragSpeichern(Firma, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, fertigungArtikel, "", "", "Bestellt", "")
+                                    Else
+                                        'Fehler beim Senden
+                                        myErfolglos += Auftrag_2
+                                        myErfolgreich = False
+                                    End If
                                 End If
-                            Else
-                                If myDelmiWebService.openTransOrderVersionEasyOrder("FERTIGUNG", "easyorder " & My.Application.Info.Version.ToString, "YOUR_APP_KEY", LaenderModul.LaenderKuerzel, common.BELSAROKundennummer, common.KundennameAusKundenzugang, Firma, LabelKostenstelle.Text, Auftrag_2, TextBoxAuftragsbemerkung.Text, "", "", "", "", "", "", "", "", "", "", "", "tour", CheckBoxTeillieferung.Checked, DateTimePickerWunschLiefertermin.Value.ToShortDateString, "") = "true" Then
-                                    'Bestellung Speichern
-                                    BestelltenAuftragSpeichern(Firma, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, fertigungArtikel, "", "", "Bestellt", "")
-                                Else
-                                    'Fehler beim Senden
-                                    myErfolglos += Auftrag_2
-                                    myErfolgreich = False
-                                End If
-                            End If
+                            Catch ex As Exception
+                                myErfolglos += Auftrag_2
+                                myErfolgreich = False
+                            End Try
                         End If
 
 

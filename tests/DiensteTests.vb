@@ -149,6 +149,22 @@ Public Class DiensteTests
     End Sub
 
     <Fact>
+    Public Sub AnOrderTheServiceCannotBeReachedForStaysToBeSentAgain()
+        NeuerStammordner()
+        Anmelden()
+        Hauptfenster.DsLorvinixDB1.Auftragspositionen.Clear()
+        Position("1000100001", 4, "lager")
+        Dim url = CStr(BelriLin.My.MySettings.Default("BelriLin_ws_lorvinix_OrderV1_belsaroTransOrder"))
+        Try
+            BelriLin.My.MySettings.Default("BelriLin_ws_lorvinix_OrderV1_belsaroTransOrder") = "http://127.0.0.1:1/none"
+            Assert.StartsWith(languageModule.lang_messages_FolgendeArtikelKonntenNicht, Senden().Single())
+        Finally
+            BelriLin.My.MySettings.Default("BelriLin_ws_lorvinix_OrderV1_belsaroTransOrder") = url
+        End Try
+        Assert.Equal(1, Hauptfenster.DsLorvinixDB1.Auftragspositionen.Count)
+    End Sub
+
+    <Fact>
     Public Sub InventoryWithAnUnreadablePositionSendsNothing()
         NeuerStammordner()
         Anmelden()
