@@ -271,9 +271,10 @@ Partial Public Class Startform
         'er speichert per default halt immer nach Close.
 
         Try
-            ' The catalogue is written on every close, even when unchanged. A failed write also
-            ' skips saving the splitter width, since both share one Try.
-            DsLorvinixDB1.Artikel.WriteXml(HauptDBFileInfo.FullName)
+            ' The catalogue is written on every close, even when unchanged, unless its file could
+            ' not be read. A failed write also skips saving the splitter width, since both share
+            ' one Try.
+            If Not ArtikeldatenbankUnlesbar Then DsLorvinixDB1.Artikel.WriteXml(HauptDBFileInfo.FullName)
 
             My.Settings.BreiteVomSplitter = SplitContainer1.SplitterDistance
 
@@ -462,6 +463,7 @@ Partial Public Class Startform
 
     Sub ArtikeldatenbankLaden()
         Try
+            ArtikeldatenbankUnlesbar = False
             ' Clear before ReadXml keeps rows from being doubled. When the file is missing the
             ' table is left as it is.
             If HauptDBFileInfo.Exists Then
@@ -469,8 +471,9 @@ Partial Public Class Startform
                 DsLorvinixDB1.Artikel.ReadXml(HauptDBFileInfo.FullName)
             End If
 
-        Catch
-
+        Catch ex As Exception
+            ArtikeldatenbankUnlesbar = True
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -17,6 +17,10 @@ Partial Public Class Startform
     ''' reading them if the database file may have changed since.
     ''' </summary>
     Public HauptDBFileInfo As System.IO.FileInfo
+    ''' <summary>
+    ''' True while the catalogue file could not be read, so closing does not write over it.
+    ''' </summary>
+    Private ArtikeldatenbankUnlesbar As Boolean
 
     Private btr As BHT300Read
 

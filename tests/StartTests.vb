@@ -34,6 +34,18 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub AnUnreadableCatalogueIsReportedAndNotWrittenOverOnExit()
+        Dim datei = Path.Combine(NeuerStammordner(), "db.xml")
+        File.WriteAllText(datei, "<?xml version=""1.0"" standalone=""yes""?><dsLorvinixDB xmlns=""http://tempuri.org/dsLorvinixDB.xsd""><Artikel><ID>-1</ID>")
+        Using form As New Startform
+            form.HauptDBFileInfo = New FileInfo(datei)
+            Assert.Single(Meldungen(Sub() form.ArtikeldatenbankLaden()))
+            GetType(Startform).GetMethod("Startform_FormClosing", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, New Object() {form, New FormClosingEventArgs(CloseReason.UserClosing, False)})
+        End Using
+        Assert.EndsWith("<ID>-1</ID>", File.ReadAllText(datei))
+    End Sub
+
+    <Fact>
     Public Sub SettingsSavedOnExitKeepTheirDefaults()
         ' The next start reads its folders from the saved settings: an empty OrdnerSettings loses the accounts, an empty OrdnerFertigung deletes the customer folder.
         Dim einstellungen = BelriLin.My.MySettings.Default
