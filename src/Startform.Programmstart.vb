@@ -420,6 +420,9 @@ Partial Public Class Startform
         End Select
 
 
+        ' The catalogue in use is saved, as on close, before the chosen account's catalogue replaces
+        ' it.
+        If HauptDBFileInfo IsNot Nothing AndAlso Not ArtikeldatenbankUnlesbar Then DsLorvinixDB1.Artikel.WriteXml(HauptDBFileInfo.FullName)
         ' Path is OrdnerStamm\<customer number>\db.xml, one catalogue per account.
         HauptDBFileInfo = New FileInfo(My.Settings.OrdnerStamm + "\" + common.BELSAROKundennummer + "\" + "db.xml")
 

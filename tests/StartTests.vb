@@ -46,6 +46,19 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub ArticlesAddedToTheCatalogueStayWhenTheAccountIsChosenAgain()
+        Dim konto = Directory.CreateDirectory(Path.Combine(NeuerStammordner(), "100234"))
+        File.WriteAllText(Path.Combine(konto.FullName, "db.xml"), "<dsLorvinixDB xmlns=""http://tempuri.org/dsLorvinixDB.xsd"" />")
+        Using form As New Startform
+            form.Show()
+            form.ArtikelInDatenbankHinzufuegen(New Artikel("1000100001", "Schraube"))
+            GetType(Startform).GetMethod("starteinstellungen", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, Nothing)
+            Assert.Equal(1, form.DsLorvinixDB1.Artikel.Count)
+            form.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SettingsSavedOnExitKeepTheirDefaults()
         ' The next start reads its folders from the saved settings: an empty OrdnerSettings loses the accounts, an empty OrdnerFertigung deletes the customer folder.
         Dim einstellungen = BelriLin.My.MySettings.Default
