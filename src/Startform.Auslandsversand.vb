@@ -104,16 +104,22 @@ Partial Public Class Startform
 
 
                         'Sammelparameter von BELSARO 24 Zugangsdaten
-                        Dim response As String = WebserviceBestellungen.addOrderVersion1(common.BELSARO24Username, common.BELSARO24Userpass, common.BELSAROKundennummer, common.KundennameAusKundenzugang, Me.TextBoxKommission.Text, Me.DateTimePickerWunschLiefertermin.Value.ToShortDateString(), Me.Text, artikelString)
-                        ' Only the exact reply "true" counts as success. Any other reply keeps
-                        ' the basket and lists the whole item string in the error message.
-                        If response = "true" Then
-                            ' The order is recorded only after the service has accepted it.
-                            BestelltenAuftragSpeichern(Me.TextBoxKommission.Text, Me.LabelKostenstelle.Text, Me.TextBoxLiefName1.Text, Me.CheckBoxTeillieferung.Checked, Me.TextBoxAuftragsbemerkung.Text, alleArtikel, "", "", "Bestellt", "")
-                        Else
+                        Try
+                            Dim response As String = WebserviceBestellungen.addOrderVersion1(common.BELSARO24Username, common.BELSARO24Userpass, common.BELSAROKundennummer, common.KundennameAusKundenzugang, Me.TextBoxKommission.Text, Me.DateTimePickerWunschLiefertermin.Value.ToShortDateString(), Me.Text, artikelString)
+                            ' Only the exact reply "true" counts as success. Any other reply keeps
+                            ' the basket and lists the whole item string in the error message.
+                            If response = "true" Then
+                                ' The order is recorded only after the service has accepted it.
+                                BestelltenAuftragSpeichern(Me.TextBoxKommission.Text, Me.LabelKostenstelle.Text, Me.TextBoxLiefName1.Text, Me.CheckBoxTeillieferung.Checked, Me.TextBoxAuftragsbemerkung.Text, alleArtikel, "", "", "Bestellt", "")
+                            Else
+                                Bestellfehlermeldung = Bestellfehlermeldung + artikelString
+                                AuftragErfolgreichBestellt = False
+                            End If
+                        Catch ex As Exception
+                            ' An order the service could not be asked for counts as refused.
                             Bestellfehlermeldung = Bestellfehlermeldung + artikelString
                             AuftragErfolgreichBestellt = False
-                        End If
+                        End Try
 
                     End If
 

@@ -216,15 +216,19 @@ Partial Public Class Startform
                                 End If
                             End With
                             Dim XMLclassKopf = BestellungMelravo.getRequestXMLOrderString(2)
-                            Dim XMLresult As String = BELSARO24Interface.orderRequestXml(XMLclassKopf)
-                            ' The order number is taken over and the order saved only when the
-                            ' service answer can be read as an order result. Otherwise OK stays
-                            ' False.
-                            If BestellungMelravo.resultDataOrderNumberXMLImport(XMLresult) = True Then
-                                Me.BELSAROAuftragsnummer = BestellungMelravo.Auftragsnummer
-                                BestelltenAuftragSpeichern(TextBoxKommission.Text, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, Aufzugebendeartikel, BELSAROAuftragsnummer, "", "Bestellt", "")
-                                OK = True
-                            End If
+                            Try
+                                Dim XMLresult As String = BELSARO24Interface.orderRequestXml(XMLclassKopf)
+                                ' The order number is taken over and the order saved only when the
+                                ' service answer can be read as an order result. Otherwise OK stays
+                                ' False.
+                                If BestellungMelravo.resultDataOrderNumberXMLImport(XMLresult) = True Then
+                                    Me.BELSAROAuftragsnummer = BestellungMelravo.Auftragsnummer
+                                    BestelltenAuftragSpeichern(TextBoxKommission.Text, LabelKostenstelle.Text, TextBoxLiefName1.Text, CheckBoxTeillieferung.Checked, TextBoxAuftragsbemerkung.Text, Aufzugebendeartikel, BELSAROAuftragsnummer, "", "Bestellt", "")
+                                    OK = True
+                                End If
+                            Catch ex As Exception
+                                ' A service that cannot be reached leaves OK False, as an unreadable answer does.
+                            End Try
 
                         End If
                         If OK = True Then

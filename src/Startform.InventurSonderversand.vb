@@ -140,15 +140,20 @@ Partial Public Class Startform
             If Auftrag.Length > 0 Then
                 ' Only the exact reply "true" counts as success. Only then are the basket and the
                 ' Kommission cleared. Any other reply keeps both, so the counts can be sent again.
-                If myWebService.inventurUebermitteln_2013_06_11("YOUR_APP_KEY", Auftrag, lang_startform_titel & My.Application.Info.Version.ToString, common.BELSAROKundennummer, common.KundennameAusKundenzugang, TextBoxKommission.Text) = "true" Then
-                    'Inventurdaten wurden übertragen
-                    DsLorvinixDB1.Auftragspositionen.Clear()
-                    letzteOffeneBestellungSpeichern()
-                    TextBoxKommission.Text = ""
-                    MsgBox("Inventurdaten wurden erfolgreich übermittelt.")
-                Else
+                Try
+                    If myWebService.inventurUebermitteln_2013_06_11("YOUR_APP_KEY", Auftrag, lang_startform_titel & My.Application.Info.Version.ToString, common.BELSAROKundennummer, common.KundennameAusKundenzugang, TextBoxKommission.Text) = "true" Then
+                        'Inventurdaten wurden übertragen
+                        DsLorvinixDB1.Auftragspositionen.Clear()
+                        letzteOffeneBestellungSpeichern()
+                        TextBoxKommission.Text = ""
+                        MsgBox("Inventurdaten wurden erfolgreich übermittelt.")
+                    Else
+                        MsgBox("Inventurdaten konnte nicht übertragen werden.")
+                    End If
+                Catch ex As Exception
+                    ' A service that cannot be reached keeps basket and Kommission, as a refusal does.
                     MsgBox("Inventurdaten konnte nicht übertragen werden.")
-                End If
+                End Try
             End If
         Else
             MsgBox(lang_messages_KeineArtikelVorhanden)

@@ -149,7 +149,7 @@ Public Class DiensteTests
     End Sub
 
     <Fact>
-    Public Sub AnOrderTheServiceCannotBeReachedForStaysToBeSentAgain()
+    Public Sub OrderAndInventoryStayToBeSentAgainWhenTheServiceCannotBeReached()
         NeuerStammordner()
         Anmelden()
         Hauptfenster.DsLorvinixDB1.Auftragspositionen.Clear()
@@ -158,6 +158,7 @@ Public Class DiensteTests
         Try
             BelriLin.My.MySettings.Default("BelriLin_ws_lorvinix_OrderV1_belsaroTransOrder") = "http://127.0.0.1:1/none"
             Assert.StartsWith(languageModule.lang_messages_FolgendeArtikelKonntenNicht, Senden().Single())
+            Assert.Equal({"Inventurdaten konnte nicht übertragen werden."}, Meldungen(Sub() Hauptfenster.SammelkorbAlsInventurÜbermittelnToolStripMenuItem.PerformClick()))
         Finally
             BelriLin.My.MySettings.Default("BelriLin_ws_lorvinix_OrderV1_belsaroTransOrder") = url
         End Try
