@@ -274,7 +274,7 @@ Partial Public Class Startform
             ' The catalogue is written on every close, even when unchanged, unless its file could
             ' not be read. A failed write also skips saving the splitter width, since both share
             ' one Try.
-            If Not ArtikeldatenbankUnlesbar Then DsLorvinixDB1.Artikel.WriteXml(HauptDBFileInfo.FullName)
+            ArtikeldatenbankSpeichern()
 
             My.Settings.BreiteVomSplitter = SplitContainer1.SplitterDistance
 
@@ -422,7 +422,7 @@ Partial Public Class Startform
 
         ' The catalogue in use is saved, as on close, before the chosen account's catalogue replaces
         ' it.
-        If HauptDBFileInfo IsNot Nothing AndAlso Not ArtikeldatenbankUnlesbar Then DsLorvinixDB1.Artikel.WriteXml(HauptDBFileInfo.FullName)
+        If HauptDBFileInfo IsNot Nothing Then ArtikeldatenbankSpeichern()
         ' Path is OrdnerStamm\<customer number>\db.xml, one catalogue per account.
         HauptDBFileInfo = New FileInfo(My.Settings.OrdnerStamm + "\" + common.BELSAROKundennummer + "\" + "db.xml")
 
@@ -478,6 +478,13 @@ Partial Public Class Startform
             ArtikeldatenbankUnlesbar = True
             MsgBox(ex.Message)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Writes the catalogue to its file, unless that file could not be read when it was loaded.
+    ''' </summary>
+    Private Sub ArtikeldatenbankSpeichern()
+        If Not ArtikeldatenbankUnlesbar Then DsLorvinixDB1.Artikel.WriteXml(HauptDBFileInfo.FullName)
     End Sub
 
     Private Sub LieferadressenStandardWaehlen()
